@@ -1,0 +1,152 @@
+Partial Public Class Result_AvailJudge_rib_wall
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ClipPictureBox As PictureBox
+
+
+    ''' <summary>
+    ''' The Back button goes to the calculation conditions step, like its menu item.
+    ''' </summary>
+    Private Sub BackButton_Click(sender As Object, e As EventArgs)
+
+        Call Result_back3()
+
+    End Sub
+
+
+    Private Sub BackCalcPartToolStripMenuItem_Click(sender As Object, e As EventArgs)
+
+        Call Result_back1()
+
+    End Sub
+
+
+    Private Sub BackWindLoadToolStripMenuItem_Click(sender As Object, e As EventArgs)
+
+        Call Result_back2()
+
+    End Sub
+
+
+    Private Sub BackCalCondToolStripMenuItem_Click(sender As Object, e As EventArgs)
+
+        Call Result_back3()
+
+    End Sub
+
+
+    Private Sub Result_back1()
+
+        WelbeRa.LX = Me.Location.X
+        WelbeRa.LY = Me.Location.Y
+
+        Me.Hide()
+
+        Dim select_part1 As New select_calc_part
+
+        ' ShowDialog blocks until the earlier step closes, and this form is not shown again here.
+        select_part1.ShowDialog()
+
+        ' A form shown modally is not disposed when it closes.
+        select_part1.Dispose()
+
+    End Sub
+
+
+    Private Sub Result_back2()
+
+        WelbeRa.LX = Me.Location.X
+        WelbeRa.LY = Me.Location.Y
+
+        Me.Hide()
+
+        Dim set_wind1 As New set_wind_load
+
+        set_wind1.ShowDialog()
+
+        set_wind1.Dispose()
+
+    End Sub
+
+
+    Private Sub Result_back3()
+
+        WelbeRa.LX = Me.Location.X
+        WelbeRa.LY = Me.Location.Y
+
+        Me.Hide()
+
+        Dim calc_cond1 As New set_calc_condition
+
+        calc_cond1.ShowDialog()
+
+        calc_cond1.Dispose()
+
+    End Sub
+
+
+    Private Sub ClipToolStripMenuItem_Click_1(sender As Object, e As EventArgs)
+
+        Clipboard.SetDataObject(ClipPictureBox.Image, True)
+
+    End Sub
+
+
+    Private Sub FileToolStripMenuItem_Click(sender As Object, e As EventArgs)
+
+        Dim sfd As New System.Windows.Forms.SaveFileDialog()
+
+        'ダイアログボックスのタイトル
+        sfd.Title = "計算結果ファイルを保存"
+        'デフォルトディレクトリ
+        sfd.InitialDirectory = "C:\"
+        'デフォルトファイル名
+        sfd.FileName = "新しいファイル.bmp"
+        '表示するフィルタ
+        sfd.Filter = _
+            "すべてのファイル|*.*|bmpファイル|*.bmp"
+        'デフォルトのフィルターインデックス
+        sfd.FilterIndex = 2
+        'ダイアログを閉じるときに現在のディレクトリを復元する
+        sfd.RestoreDirectory = True
+        'ヘルプボタンを表示
+        sfd.ShowHelp = True
+        '新しいファイルを作成するときに確認しない
+        sfd.CreatePrompt = False
+        '既存のファイルを指定したときに警告を表示する
+        sfd.OverwritePrompt = True
+        '存在しないパスを指定したときに警告を表示する
+        sfd.CheckPathExists = True
+        'ファイル名に拡張子を自動設定する
+        sfd.AddExtension = True
+
+        If sfd.ShowDialog() <> DialogResult.OK Then
+            sfd.Dispose()
+            Exit Sub
+        End If
+        sfd.Dispose()
+
+        Dim file_full_name As String = sfd.FileName
+
+        ' The overwrite was already confirmed in the dialog, so any existing file is removed
+        ' before the bitmap is written; a missing file is not an error here.
+        System.IO.File.Delete(sfd.FileName)
+
+        ' This replaces the user's clipboard contents; True keeps the picture there after the
+        ' program exits.
+        Clipboard.SetDataObject(ClipPictureBox.Image, True)
+
+        Dim data As IDataObject = Clipboard.GetDataObject()
+
+        ' If the clipboard gives back no bitmap, no file is written.
+        If data.GetDataPresent(DataFormats.Bitmap) Then
+
+            Dim image As Image = DirectCast(data.GetData(DataFormats.Bitmap, True), Image)
+
+            image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+
+        End If
+
+    End Sub
+
+End Class

@@ -1,0 +1,118 @@
+Partial Public Class Result_ReqThick_BM_wall
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ClipPictureBox As System.Windows.Forms.PictureBox
+
+    '戻るボタンをクリック
+    Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Same target as the calculation-condition menu item.
+        Call Result_back3()
+    End Sub
+
+    Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Call Result_back1()
+    End Sub
+
+    Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Call Result_back2()
+    End Sub
+
+    Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Call Result_back3()
+    End Sub
+    '計算部位選択へ
+    Private Sub Result_back1()
+        '入力点の位置を返す'
+        WelbeRa.LX = Me.Location.X
+        WelbeRa.LY = Me.Location.Y
+        '計算部位選択画面へ戻る'
+        Me.Hide()
+        Dim back1 As New select_calc_part
+        ' ShowDialog blocks until that screen closes; this form is not shown again here.
+        back1.ShowDialog()
+        back1.Dispose()
+    End Sub
+    '風荷重の計算へ
+    Private Sub Result_back2()
+        '入力点の位置を返す'
+        WelbeRa.LX = Me.Location.X
+        WelbeRa.LY = Me.Location.Y
+        '風荷重の計算画面へ戻る'
+        Me.Hide()
+        Dim back2 As New set_wind_load
+        back2.ShowDialog()
+        back2.Dispose()
+    End Sub
+    '計算条件選択へ
+    Private Sub Result_back3()
+
+        '入力点の位置を返す'
+        WelbeRa.LX = Me.Location.X
+        WelbeRa.LY = Me.Location.Y
+
+        '計算条件選択画面へ戻る'
+        Me.Hide()
+        Dim back3 As New set_calc_condition
+        back3.ShowDialog()
+        back3.Dispose()
+    End Sub
+
+    Private Sub ClipToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Clipboard.SetDataObject(Me.ClipPictureBox.Image, True)
+    End Sub
+
+    Private Sub FileToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim fileEx As New SaveFileDialog()
+        fileEx.Title = "計算結果ファイルを保存"
+        fileEx.InitialDirectory = "C:\"
+        fileEx.FileName = "新しいファイル.bmp"
+        fileEx.Filter = _
+            "すべてのファイル|*.*|" & _
+            "bmpファイル|*.bmp"
+
+        ' FilterIndex counts from 1, so 2 selects the bmp filter.
+        fileEx.FilterIndex = 2
+        fileEx.RestoreDirectory = True
+
+        fileEx.ShowHelp = True
+
+        fileEx.CreatePrompt = False
+        fileEx.OverwritePrompt = True
+
+        fileEx.CheckPathExists = True
+        fileEx.AddExtension = True
+
+        If fileEx.ShowDialog() <> DialogResult.OK Then
+            fileEx.Dispose()
+            Exit Sub
+        End If
+
+        fileEx.Dispose()
+
+        Dim fname As String
+        fname = fileEx.FileName()
+
+
+        ' Removes any file already at the chosen path; overwriting was confirmed by
+        ' OverwritePrompt, and a missing file raises no error.
+        Call System.IO.File.Delete(fileEx.FileName)
+
+        ' The image is saved by way of the clipboard, so saving also replaces the clipboard
+        ' contents; True keeps them after the program exits.
+        Clipboard.SetDataObject(Me.ClipPictureBox.Image, True)
+
+        Dim d As IDataObject = Clipboard.GetDataObject()
+
+
+        ' A file is written only when the clipboard holds bitmap data.
+        If d.GetDataPresent(DataFormats.Bitmap) Then
+            '実際に取り出したデータを、System.Drawing.Imageオブジェクト
+            '型として取得
+            Dim destImg2 As Image = _
+                DirectCast(d.GetData(DataFormats.Bitmap, True), Image)
+            'イメージを出力する
+            destImg2.Save(fileEx.FileName(), System.Drawing.Imaging.ImageFormat.Bmp)
+        End If
+
+    End Sub
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Each picture loads from resources keyed by its control's name.
+''' </summary>
+Public Class Result_image
+
+End Class

@@ -1,0 +1,49 @@
+Partial Class set_calc_condition
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SupportMethodGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents CalcContGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents GlassSpec11Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec12Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec13Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec14Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec15Button As System.Windows.Forms.Button
+    Friend WithEvents SuppMethod5RadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents SuppMethod4RadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents SuppMethod3RadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents SuppMethod7RadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents SuppMethod6RadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents SuppMethod2RadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents SuppMethod1RadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents SuppMethod0RadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents CalCont2RadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents CalCont1RadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents CalCont0RadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents SetCalcCalcButton As System.Windows.Forms.Button
+    Friend WithEvents SetCalcBackButton As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec21Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec22Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec23Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec24Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec25Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec31Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec32Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec33Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec34Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec35Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec41Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec42Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec43Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec44Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec45Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec51Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec52Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec53Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec54Button As System.Windows.Forms.Button
+    Friend WithEvents GlassSpec55Button As System.Windows.Forms.Button
+    Friend WithEvents WindLDirLabel As System.Windows.Forms.Label
+    Friend WithEvents WindLDir1TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents WindLDir2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents WindLDir3TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents WindLDir4TextBox As System.Windows.Forms.TextBox
+End Class
