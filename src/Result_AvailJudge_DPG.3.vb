@@ -1453,7 +1453,7 @@ Partial Public Class Result_AvailJudge_DPG
 
             ' The blind picture goes right of the two-group result tables, at dp_x_32 + 20 = 620.
             ' Its top is level with them at 640 and it is 338 × 200.
-            g3.DrawImage(Result_image.BlindPictureBox.Image, dp_x_32 + 20.0, dp_y_55, Pic1_x0, Pic1_y0)
+            g3.DrawImage(Result_image.BlindPictureBox.Image, dp_x_32 + 20.0F, dp_y_55, Pic1_x0, Pic1_y0)
             ' The glass picture's top is 100 + 8 × 20 = 260 and its height is 360. It therefore
             ' runs from dp_y_1 = 260 to dp_y_14 = 620, exactly beside the glass table. Changing
             ' dp_pic, Pic3_y0 or the glass table rows breaks this match.

@@ -14,6 +14,7 @@ Public Class WelbeRa
     Public PrintDate As Date
     Public DepartID As String
     Public Lorsanor_Flag As Integer
+    Public Nsg_Flag As Integer
     ''' <summary>
     ''' Custom .NET numeric format strings with 0 to 4 decimals; for example 1.23456 with Format2
     ''' gives "1.23".
@@ -614,6 +615,7 @@ Public Class WelbeRa
 
         GetUserName()
         Lorsanor_Flag = 2
+        Nsg_Flag = 2
         Bldg_name = ""
         ' Atan(1) is π/4, so Pai is π.
         Pai = System.Math.Atan(1.0#) * 4
