@@ -78,13 +78,6 @@ Partial Public Class Result_ReqThick_rib_wall
     Dim PicBox_W, PicBox_bottom, ns, ne, nnn, dispThickFlag, ko_num1, ko_num2, Koushin_num, Koushin_num_page As Integer
 End Class
 
-' Result_ReqThick_wall — issue "Result_ReqThick_wall: write its main part so the summary report opens and works"
-Partial Public Class Result_ReqThick_wall
-    Friend WithEvents ReqThickPictureBox As System.Windows.Forms.PictureBox
-    Dim stringFormat1 As StringFormat
-    Dim PicBox_W, PicBox_bottom, ns, ne, nnn, dispThickFlag As Integer
-End Class
-
 ' Result_AvailJudge — issue "Result_AvailJudge: write its report routines (screen, clipboard copy, printed page)"
 Partial Public Class Result_AvailJudge
     Private Sub Result_display()

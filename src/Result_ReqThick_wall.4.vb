@@ -2,11 +2,11 @@ Partial Public Class Result_ReqThick_wall
     Inherits System.Windows.Forms.Form
 
     Private ct As Integer
-    Private dispCalThickFlag(,) As Integer
-    Private maxPage As Integer
+    Private dispCalThickFlag(2500, 5) As Integer
+    Private maxPage As Integer = 1000
     '--- ページ制限 ---
-    Dim c1 As Integer
-    Dim c2 As Integer
+    Dim c1 As Integer = 12
+    Dim c2 As Integer = 16
     Dim np As Integer
 
 
@@ -86,12 +86,12 @@ Partial Public Class Result_ReqThick_wall
 
     End Sub
 
-    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
         Me.Close()
     End Sub
 
 
-    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
 
         'ページ制限
         For i As Integer = 0 To maxPage

@@ -9,7 +9,7 @@ Partial Public Class Result_ReqThick_wall
     '栈 杠栈杠 杠憋碍:计算结果画面のBackButton
     '        杠禄碍:栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
 
-    Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackButton.Click
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
         Call Result_back3()
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
@@ -17,7 +17,7 @@ Partial Public Class Result_ReqThick_wall
 
     '栈 杠栈杠 杠憋碍:BackCalcPartToolStripMenuItem 伐
     '        杠禄碍:BackCalcPartToolStripMenuItem伐栈栈栈BackCalcPartToolStripMenuItem伐栈栈
-    Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
         Call Result_back1()
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
@@ -25,7 +25,7 @@ Partial Public Class Result_ReqThick_wall
 
     '栈 杠栈杠 杠憋碍:BackWindLoadToolStripMenuItem 伐
     '        杠禄碍:BackWindLoadToolStripMenuItem伐栈栈栈BackWindLoadToolStripMenuItem伐栈栈栈
-    Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
         Call Result_back2()
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
@@ -33,7 +33,7 @@ Partial Public Class Result_ReqThick_wall
 
     '栈 杠栈杠 杠憋碍:BackCalCondToolStripMenuItem 伐
     '        杠禄碍:BackCalCondToolStripMenuItem伐栈栈栈BackCalCondToolStripMenuItem伐栈栈
-    Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
         Call Result_back3()
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
@@ -97,7 +97,7 @@ Partial Public Class Result_ReqThick_wall
     End Sub
 
     'クリップボードへコピー
-    Private Sub ClipToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClipToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClipToolStripMenuItem.Click
         ' Passing True keeps the picture on the clipboard after the application exits.
         Clipboard.SetDataObject(Me.ClipPictureBox.Image, True)
     End Sub
