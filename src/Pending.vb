@@ -57,13 +57,6 @@ Partial Public Class Result_AvailJudge_rib_wall
     Dim PicBox_W, PicBox_bottom, ns, ne, nnn, Kaisuu As Integer
 End Class
 
-' Result_ReqArea_wall — issue "Result_ReqArea_wall: write its main part so the summary report opens and works"
-Partial Public Class Result_ReqArea_wall
-    Friend WithEvents ReqAreaPictureBox As System.Windows.Forms.PictureBox
-    Dim stringFormat1 As StringFormat
-    Dim PicBox_W, PicBox_bottom, ns, ne, nnn, kaisuu_max, Tmono_kaisuu, MaxG As Integer
-End Class
-
 ' Result_ReqThick_BM_wall — issue "Result_ReqThick_BM_wall: write its main part so the summary report opens and works"
 Partial Public Class Result_ReqThick_BM_wall
     Friend WithEvents ReqThickPictureBox As System.Windows.Forms.PictureBox

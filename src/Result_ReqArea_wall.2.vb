@@ -332,7 +332,7 @@ Partial Public Class Result_ReqArea_wall
 
         Dim pos_ng_y_end As Single
 
-        For Kaisuu As Integer = 1 To kaisuu_max
+        For Kaisuu As Integer = 1 To ca
             ' The y argument is the midpoint of row Kaisuu. pos_y12b_4 is 320, so row 1 spans 320
             ' to 370 and its text is centred at 345.
             gr.DrawString(CStr(Kaisuu), New Font(Font_type, Font_size_T), Brushes.Black, (pos_b_x + pos_li_x) / 2, (pos_y12b_4 + (Kaisuu - 1) * pos_W0 + pos_y12b_4 + Kaisuu * pos_W0) / 2, stringFormat1)
@@ -495,8 +495,8 @@ Partial Public Class Result_ReqArea_wall
             End If
 
             gr.DrawLine(New Pen(Color.Black), pos_li_x, pos_y12b_4 + Kaisuu * pos_W0, pos_g_x10, pos_y12b_4 + Kaisuu * pos_W0)          'ガラス構成欄の行の下線
-            ' pos_ng_y_end ends as the bottom of the last row, 320 + 50 × kaisuu_max. If
-            ' kaisuu_max is below 1 the loop never runs and this stays 0, so the next table starts
+            ' pos_ng_y_end ends as the bottom of the last row, 320 + 50 × ca. If
+            ' ca is below 1 the loop never runs and this stays 0, so the next table starts
             ' at y = pos_Wq.
             pos_ng_y_end = pos_y12b_4 + Kaisuu * pos_W0
         Next
@@ -592,7 +592,7 @@ Partial Public Class Result_ReqArea_wall
 
         Dim pos_yd_end As Single
 
-        For Kaisuu As Integer = 1 To kaisuu_max
+        For Kaisuu As Integer = 1 To ca
             gr.DrawString(CStr(Kaisuu), New Font(Font_type, Font_size_T), Brushes.Black, (pos_ya_x + pos_ya_yz) / 2, (pos_yd + (Kaisuu - 1) * pos_Ws + pos_yd + Kaisuu * pos_Ws) / 2, stringFormat1)
             gr.DrawString(CStr(WelbeRa.dispW_kaisuu(Kaisuu)), New Font(Font_type, Font_size_T), Brushes.Black, (pos_ya_yz + pos_ya_hv_kk) / 2, (pos_yd + (Kaisuu - 1) * pos_Ws + pos_yd + Kaisuu * pos_Ws) / 2, stringFormat1)
             ' Index 0 feeds the positive-pressure pair, 1 the general-zone negative pair and 2 the
@@ -677,7 +677,7 @@ Partial Public Class Result_ReqArea_wall
         gr.DrawString(WelbeRa.Notes(19), New Font(Font_type, Font_size_B), Brushes.Black, x_Start + pos_note_x1, y_start + y_x * pos_note_y2)
         y_x = y_x + 1
 
-        ' The box height is the bottom of the sixth note line, 540 + 90 × kaisuu_max. For example,
+        ' The box height is the bottom of the sixth note line, 540 + 90 × ca. For example,
         ' 3 floors give pos_yd_end = 670, y_start = 690 and a height of 810.
         PicBox_bottom = CInt(y_start + y_x * pos_note_y2)
         '##################印刷用備考欄（壁）ここまで#######################

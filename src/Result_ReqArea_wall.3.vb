@@ -334,12 +334,12 @@ Partial Public Class Result_ReqArea_wall
         ' 階数
         Dim disp_h17 As Single
 
-        ' disp_h17 is set only inside this loop. If Tmono_kaisuu is below 1, no rows are drawn and
+        ' disp_h17 is set only inside this loop. If ca is below 1, no rows are drawn and
         ' disp_h17 stays 0. The vertical lines below then run up to the top edge, and every later
         ' block is placed from y = 0.
-        For i = 1 To Tmono_kaisuu
+        For i = 1 To ca
             ' Row i is centred at disp_h16 + (i - 0.5) * shift_kaisou_h. For i = 1 that is 320 +
-            ' 25 = 345. The arrays are read from index 1 up to Tmono_kaisuu.
+            ' 25 = 345. The arrays are read from index 1 up to ca.
             graph1.DrawString(i, New Font(Font_name_Ko, Font_size_Title), Brushes.Black, (disp_w1 + disp_w2) / 2, (disp_h16 + (i - 1) * shift_kaisou_h + disp_h16 + i * shift_kaisou_h) / 2, stringFormat1)
             graph1.DrawString(WelbeRa.dispW_kaisuu(i), New Font(Font_name_Ko, Font_size_Title), Brushes.Black, (disp_w2 + disp_w3) / 2, (disp_h16 + (i - 1) * shift_kaisou_h + disp_h16 + i * shift_kaisou_h) / 2, stringFormat1)
             If WelbeRa.Wind_load_set_Flag = False Then
@@ -626,7 +626,7 @@ Partial Public Class Result_ReqArea_wall
         ' 階数
         Dim disp_h22 As Single
 
-        For i = 1 To Tmono_kaisuu
+        For i = 1 To ca
             ' Wall rows are 40 high: row i is centred at disp_h21 + (i - 0.5) * 40, so row 1 is at
             ' 570 when disp_h21 is 550.
             graph1.DrawString(i, New Font(Font_name_Ko, Font_size_Title), Brushes.Black, (disp_w20 + disp_w21) / 2, (disp_h21 + (i - 1) * shift_wall_row_h + disp_h21 + i * shift_wall_row_h) / 2, stringFormat1)

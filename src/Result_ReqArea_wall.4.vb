@@ -3,9 +3,9 @@ Partial Public Class Result_ReqArea_wall
 
     '改頁用
     Dim ca As Integer '全体行数カウント
-    Dim maxPage As Integer 'ページ数
-    Dim c1 As Integer '１ページ目の行数
-    Dim c2 As Integer 'ｎページ目以降の行数 割り付け行数c2（整数)
+    Dim maxPage As Integer = 1000 'ページ数
+    Dim c1 As Integer = 12 '１ページ目の行数
+    Dim c2 As Integer = 16 'ｎページ目以降の行数 割り付け行数c2（整数)
     Dim np As Integer 'PageOfの差し込みページ番号
     '==========
     Private Sub wall_kekka_matome()
@@ -73,11 +73,11 @@ Partial Public Class Result_ReqArea_wall
 
     End Sub
 
-    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
         Me.Close()
     End Sub
 
-    Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintToolStripMenuItem.Click
         For ip = 0 To maxPage  '余計なページが印刷されないためのＩＦ文　2014/7/17
 
             ' Each page after the first holds c2 rows, so ip extra pages hold c1 + c2*ip rows.

@@ -423,11 +423,11 @@ Partial Public Class Result_ReqArea_wall
             ns = 1
         End If
 
-        ' The last page is cut off at MaxG. If ns ends up above ne, neither row loop draws
+        ' The last page is cut off at ca. If ns ends up above ne, neither row loop draws
         ' anything. En_Y_Table2 and En_Y_Table3 then stay at 0, so the closing vertical lines and
         ' Table 3 are placed from the top of the page.
-        If Not (ne < MaxG) Then
-            ne = MaxG
+        If Not (ne < ca) Then
+            ne = ca
         End If
 
         For z = ns To ne

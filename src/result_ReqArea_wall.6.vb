@@ -10,19 +10,19 @@ Partial Public Class Result_ReqArea_wall
     ''' <summary>
     ''' Goes to the same step as BackCalCondToolStripMenuItem_Click.
     ''' </summary>
-    Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackButton.Click
         Result_back3()
     End Sub
 
-    Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
         Result_back1()
     End Sub
 
-    Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
         Result_back2()
     End Sub
 
-    Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
         Result_back3()
     End Sub
 
@@ -62,7 +62,7 @@ Partial Public Class Result_ReqArea_wall
     ''' <summary>
     ''' True keeps the image on the clipboard after the program exits.
     ''' </summary>
-    Private Sub ClipToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClipToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClipToolStripMenuItem.Click
         'クリップボードにコピー
         Clipboard.SetDataObject(ClipPictureBox.Image, True)
     End Sub
