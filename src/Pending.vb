@@ -1,11 +1,6 @@
 ' Temporary placeholders: only what the compiler needs until the issues named below fill each
 ' class. Every later issue deletes its entries; this file is deleted with the last.
 
-' VerInfo — issue "VerInfo: the version dialog that Title's ヘルプ → バージョン情報 opens"
-Public Class VerInfo
-    Inherits System.Windows.Forms.Form
-End Class
-
 ' show_wind_load_2 — issue "show_wind_load_2: the rooftop screen wall's wind-load screen for low, compact buildings"
 Public Class show_wind_load_2
     Inherits System.Windows.Forms.Form

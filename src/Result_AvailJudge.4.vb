@@ -92,13 +92,15 @@ Partial Public Class Result_AvailJudge
         ' 対処ここまで
 
         Clipboard.SetDataObject(Me.ClipPictureBox.Image, True)
-        ' The image makes a round trip through the clipboard, and the file is written only if the
-        ' clipboard offers it in Bitmap format.
+        ' The image makes a round trip through the clipboard; where the clipboard offers no Bitmap
+        ' format back, the image handed to it is saved instead.
         Dim iData As IDataObject = Clipboard.GetDataObject()
         If iData.GetDataPresent(DataFormats.Bitmap) Then
             Dim myImage As Image = _
                    CType(iData.GetData(DataFormats.Bitmap, True), Image)
             myImage.Save(saveDl.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+        Else
+            Me.ClipPictureBox.Image.Save(saveDl.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
     End Sub
 

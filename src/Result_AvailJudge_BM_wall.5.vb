@@ -124,7 +124,7 @@ Partial Public Class Result_AvailJudge_BM_wall
         'クリップボードからデータを取り出す
         Dim d As System.Windows.Forms.IDataObject = Clipboard.GetDataObject
         ' The image goes through the clipboard, which replaces whatever the user had copied. If no
-        ' bitmap is available there, nothing is written and the deleted file stays gone.
+        ' bitmap is available there, the image handed to it is saved instead.
         If d.GetDataPresent(System.Windows.Forms.DataFormats.Bitmap) Then
             'Bitmap形式データを取り出す
             Dim img As Image = _
@@ -132,6 +132,8 @@ Partial Public Class Result_AvailJudge_BM_wall
 
             img.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
 
+        Else
+            ClipPictureBox.Image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
 
     End Sub

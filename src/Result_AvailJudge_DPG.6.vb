@@ -99,11 +99,13 @@ Partial Public Class Result_AvailJudge_DPG
         'クリップボードから画像を貼り付けにより得る
         Dim d As IDataObject = Clipboard.GetDataObject()
         ' The image reaches the file through the clipboard. If no bitmap format is present,
-        ' nothing is written and the user gets no message.
+        ' the image handed to the clipboard is saved instead.
         If d.GetDataPresent(DataFormats.Bitmap) Then
             Dim img As Image = CType(d.GetData(DataFormats.Bitmap, True), Image)
             ' The file is always written as BMP, whatever extension the user typed.
             img.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+        Else
+            ClipPictureBox.Image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
     End Sub
 End Class

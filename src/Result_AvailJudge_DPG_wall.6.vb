@@ -88,12 +88,14 @@ Partial Public Class Result_AvailJudge_DPG_wall
         Dim obj As IDataObject
         obj = Clipboard.GetDataObject
 
-        ' With no bitmap format present nothing is written, though the old file is already gone.
+        ' With no bitmap format present, the image handed to the clipboard is saved instead.
         If obj.GetDataPresent(DataFormats.Bitmap) Then
             Dim img As Image
             img = CType(obj.GetData(DataFormats.Bitmap, True), Image)
             ' Always written as BMP, whatever extension the user typed.
             img.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+        Else
+            ClipPictureBox.Image.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
 
     End Sub

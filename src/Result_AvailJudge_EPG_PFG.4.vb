@@ -154,13 +154,15 @@ Partial Public Class Result_AvailJudge_EPG_PFG
 		Data = Clipboard.GetDataObject
 		
 		' The image goes through the clipboard to come back as a Bitmap, so saving also replaces
-		' whatever the user had on the clipboard. If no bitmap format is found, nothing is
-		' written, but any existing file at that path has already been deleted.
+		' whatever the user had on the clipboard. If no bitmap format is found, the image
+		' handed to the clipboard is saved instead.
 		If Data.GetDataPresent(DataFormats.Bitmap) Then
 			Dim img As Image
 			img = Data.GetData(DataFormats.Bitmap, True)
 			'++++++++++++++++++++++++++++++++++(3B)
 			img.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+		Else
+			Me.ClipPictureBox.Image.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
 		End If
 		
 	End Sub

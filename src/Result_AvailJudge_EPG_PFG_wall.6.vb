@@ -134,12 +134,14 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
         ' clipboard keeps the picture after a save as well.
         Clipboard.SetDataObject(ClipPictureBox.Image, True)
         Data = Clipboard.GetDataObject()
-        ' If the clipboard offers no Bitmap format, nothing is written and no message is shown.
+        ' If the clipboard offers no Bitmap format, the picture handed to it is saved instead.
         If Data.GetDataPresent(DataFormats.Bitmap) Then
             Buff = CType(Data.GetData(DataFormats.Bitmap, True), Image)
             ' The data is always written in BMP format, even when another extension was typed
             ' under the all-files filter.
             Call Buff.Save(sf.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+        Else
+            ClipPictureBox.Image.Save(sf.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
 
     End Sub

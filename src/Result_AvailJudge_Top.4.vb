@@ -126,6 +126,8 @@ Partial Public Class Result_AvailJudge_Top
 
 			' bmpとして保存
 			img.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
+		Else
+			ClipPictureBox.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
 		End If
 	End Sub
 

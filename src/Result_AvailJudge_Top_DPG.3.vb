@@ -109,11 +109,12 @@ Partial Public Class Result_AvailJudge_Top_DPG
         Windows.Forms.Clipboard.SetDataObject(ClipPictureBox.Image, True)
 
         Dim d As IDataObject = Windows.Forms.Clipboard.GetDataObject()
-        ' If the clipboard holds no bitmap, for example because the picture box is empty, nothing
-        ' is written and no message is shown.
+        ' If the clipboard gives no bitmap back, the image handed to it is saved instead.
         If d.GetDataPresent(DataFormats.Bitmap) Then
             Dim ret_img As Image = CType(d.GetData(DataFormats.Bitmap, True), Image)
             ret_img.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
+        Else
+            ClipPictureBox.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
         End If
 
     End Sub

@@ -84,7 +84,7 @@ Partial Public Class Result_AvailJudge_Top_EPG_PFG
         ' File.Delete raises no error when the file does not exist, so a new name passes here.
         System.IO.File.Delete(sfd.FileName)
 
-        ' This replaces the user's clipboard content; if no bitmap comes back, no file is written.
+        ' This replaces the user's clipboard content; if no bitmap comes back, the image handed to it is saved.
         Clipboard.SetDataObject(ClipPictureBox.Image, True)
         'クリップボードから取得する
         Dim iData As IDataObject = Clipboard.GetDataObject()
@@ -92,6 +92,8 @@ Partial Public Class Result_AvailJudge_Top_EPG_PFG
             Dim img As Image
             img = CType(iData.GetData(DataFormats.Bitmap, True), Image)
             img.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
+        Else
+            ClipPictureBox.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
         End If
     End Sub
 

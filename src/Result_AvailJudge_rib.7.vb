@@ -94,11 +94,13 @@ Partial Public Class Result_AvailJudge_rib
         Clipboard.SetDataObject(ClipPictureBox.Image, True)
 
         Dim data As IDataObject = Clipboard.GetDataObject()
-        ' If no bitmap comes back from the clipboard, no file is written and the user is not told.
+        ' If no bitmap comes back from the clipboard, the image handed to it is saved instead.
         If data.GetDataPresent(DataFormats.Bitmap) Then
             Dim img As Image = CType(data.GetData( _
                                          DataFormats.Bitmap, True), Image)
             img.Save(FD.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+        Else
+            ClipPictureBox.Image.Save(FD.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
 
     End Sub

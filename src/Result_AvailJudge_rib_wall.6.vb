@@ -138,13 +138,15 @@ Partial Public Class Result_AvailJudge_rib_wall
 
         Dim data As IDataObject = Clipboard.GetDataObject()
 
-        ' If the clipboard gives back no bitmap, no file is written.
+        ' If the clipboard gives back no bitmap, the image handed to it is saved instead.
         If data.GetDataPresent(DataFormats.Bitmap) Then
 
             Dim image As Image = DirectCast(data.GetData(DataFormats.Bitmap, True), Image)
 
             image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
 
+        Else
+            ClipPictureBox.Image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
 
     End Sub

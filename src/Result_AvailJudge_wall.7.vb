@@ -104,8 +104,7 @@ Partial Public Class Result_AvailJudge_wall
 
         'クリップボードにデータ（Bitmap形式）があるときは、取得
         Dim data As System.Windows.Forms.IDataObject = Clipboard.GetDataObject()
-        ' If no bitmap comes back, nothing is written, and an existing file at the chosen path has
-        ' already been deleted.
+        ' If no bitmap comes back, the image handed to the clipboard is saved instead.
         If data.GetDataPresent(DataFormats.Bitmap) Then
 
             'bmpで書き込むので、Bitmap形式で取得
@@ -114,6 +113,8 @@ Partial Public Class Result_AvailJudge_wall
             'BMP形式で保存
             img.Save(SaveFileDialog1.FileName, ImageFormat.Bmp)
 
+        Else
+            ClipPictureBox.Image.Save(SaveFileDialog1.FileName, ImageFormat.Bmp)
         End If
 
     End Sub

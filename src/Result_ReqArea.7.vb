@@ -108,13 +108,15 @@ Partial Public Class Result_ReqArea
 
         Dim data_ClipPictureBox As IDataObject, NewBmp As Image
         ' The image reaches the file through the clipboard, so this replaces whatever the user had
-        ' copied; if no bitmap comes back, nothing is written.
+        ' copied; if no bitmap comes back, the image handed to it is saved instead.
         Clipboard.SetDataObject(ClipPictureBox.Image, True)
 
         data_ClipPictureBox = Clipboard.GetDataObject()
         If data_ClipPictureBox.GetDataPresent(DataFormats.Bitmap) = True Then
             NewBmp = CType(data_ClipPictureBox.GetData(DataFormats.Bitmap, True), Image)
             NewBmp.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+        Else
+            ClipPictureBox.Image.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
 
     End Sub

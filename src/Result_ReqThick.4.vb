@@ -118,12 +118,14 @@ Partial Public Class Result_ReqThick
         'データが図の場合のみ処理
         If iData.GetDataPresent(DataFormats.Bitmap) Then
             ' The image is read back from the clipboard as a Bitmap. If no bitmap is present,
-            ' nothing is written, although the chosen file was already deleted.
+            ' the image handed to the clipboard is saved instead (Else below).
             Dim orgImage As System.Drawing.Image = DirectCast(iData.GetData(DataFormats.Bitmap, True), System.Drawing.Image)
             '（キャプチャ結果がダイアログにより削除される場合があるので、事前に一旦クリップボードに張り付けてる）
 
             '図の保存
             orgImage.Save(f.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+        Else
+            ClipPictureBox.Image.Save(f.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
 
     End Sub

@@ -104,7 +104,7 @@ Partial Public Class Result_ReqThick_BM_wall
         Dim d As IDataObject = Clipboard.GetDataObject()
 
 
-        ' A file is written only when the clipboard holds bitmap data.
+        ' When the clipboard holds no bitmap data, the image handed to it is saved instead.
         If d.GetDataPresent(DataFormats.Bitmap) Then
             '実際に取り出したデータを、System.Drawing.Imageオブジェクト
             '型として取得
@@ -112,6 +112,8 @@ Partial Public Class Result_ReqThick_BM_wall
                 DirectCast(d.GetData(DataFormats.Bitmap, True), Image)
             'イメージを出力する
             destImg2.Save(fileEx.FileName(), System.Drawing.Imaging.ImageFormat.Bmp)
+        Else
+            Me.ClipPictureBox.Image.Save(fileEx.FileName(), System.Drawing.Imaging.ImageFormat.Bmp)
         End If
 
     End Sub

@@ -111,12 +111,14 @@ Partial Public Class Result_ReqThick_Top
         Windows.Forms.Clipboard.SetDataObject(ClipPictureBox.Image, True)
         'クリップボードの取得
         Dim cbData As IDataObject = Windows.Forms.Clipboard.GetDataObject()
-        ' If no bitmap comes back, no file is written.
+        ' If no bitmap comes back, the image handed to the clipboard is saved instead.
         If cbData.GetDataPresent(DataFormats.Bitmap) Then
 
             Dim img = DirectCast(cbData.GetData(DataFormats.Bitmap, True), Image)
             img.Save(Dialog.FileName, Imaging.ImageFormat.Bmp)
 
+        Else
+            ClipPictureBox.Image.Save(Dialog.FileName, Imaging.ImageFormat.Bmp)
         End If
 
     End Sub

@@ -101,10 +101,12 @@ Partial Public Class Result_ReqThick_rib
 
         'クリップボードからデータを取得する
         Dim iData As IDataObject = Clipboard.GetDataObject()
-        ' When the clipboard holds no bitmap, nothing is written and no message is shown.
+        ' When the clipboard holds no bitmap, the image handed to it is saved instead.
         If (iData.GetDataPresent(DataFormats.Bitmap)) Then
             Dim tmpImg As Image = iData.GetData(DataFormats.Bitmap, True)
             tmpImg.Save(sfd.FileName, ImageFormat.Bmp)
+        Else
+            ClipPictureBox.Image.Save(sfd.FileName, ImageFormat.Bmp)
         End If
 
     End Sub

@@ -85,6 +85,8 @@ Partial Public Class Result_ReqThick_rib_wall
             Dim retImage As Image = _
                 CType(iData.GetData(DataFormats.Bitmap, True), Image)
             retImage.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+        Else
+            ClipPictureBox.Image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
     End Sub
 

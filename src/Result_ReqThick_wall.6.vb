@@ -141,11 +141,13 @@ Partial Public Class Result_ReqThick_wall
         Clipboard.SetDataObject(Me.ClipPictureBox.Image, True)
         Dim data As IDataObject = Clipboard.GetDataObject()
 
-        ' A file is written only when bitmap data is present.
+        ' When no bitmap data is present, the image handed to the clipboard is saved instead.
         If data.GetDataPresent(DataFormats.Bitmap) Then
             ' Passing True lets other image formats be converted to a bitmap.
             Dim data1 As Image = DirectCast(data.GetData(DataFormats.Bitmap, True), Image)
             data1.Save(DIALOG.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+        Else
+            Me.ClipPictureBox.Image.Save(DIALOG.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
 
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈

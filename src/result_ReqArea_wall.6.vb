@@ -98,7 +98,7 @@ Partial Public Class Result_ReqArea_wall
         Clipboard.SetDataObject(ClipPictureBox.Image, True)
 
         ' The image is saved by way of the clipboard, which replaces whatever the clipboard held.
-        ' If no Bitmap format is present, no file is written.
+        ' If no Bitmap format is present, the image handed to it is saved instead.
         Dim data As IDataObject
         Dim img As Image
         '作り出された新しいオブジェクトを、クリップボードから取得し格納
@@ -109,6 +109,8 @@ Partial Public Class Result_ReqArea_wall
             img = CType(data.GetData(DataFormats.Bitmap, True), Image)
             'bmpファイルとして保存
             img.Save(cd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+        Else
+            ClipPictureBox.Image.Save(cd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
 
     End Sub

@@ -1715,11 +1715,13 @@ Friend Class show_wind_load
         'Bitmapフォーマットのデータが取得できる時だけ、貼り付ける
         If iData.GetDataPresent(DataFormats.Bitmap) Then
             ' With autoConvert True, clipboard content is converted to a bitmap where possible. If
-            ' no bitmap format is present, nothing is written and the file deleted above stays
-            ' absent.
+            ' no bitmap format is present, the image handed to the clipboard is saved instead
+            ' (Else below).
             Dim img As Image = CType(iData.GetData(DataFormats.Bitmap, True), Image)
             ' The file is always written in BMP format, whatever extension the chosen name has.
             img.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
+        Else
+            ClipPictureBox.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
         End If
     End Sub
 

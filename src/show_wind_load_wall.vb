@@ -1801,7 +1801,7 @@ Public Class show_wind_load_wall
         System.IO.File.Delete(sfd.FileName)
 
         ' The image is read back from the clipboard before saving. If the clipboard holds no
-        ' Bitmap at that point, nothing is saved and no message is shown.
+        ' Bitmap at that point, the image handed to it is saved instead.
         Clipboard.SetDataObject(ClipPictureBox.Image, True)
 
         'クリップボードのデータを取得するための IDataObject 
@@ -1815,6 +1815,8 @@ Public Class show_wind_load_wall
 
             'ファイルに保存する 
             img.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
+        Else
+            ClipPictureBox.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
         End If
     End Sub
 
