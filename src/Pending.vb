@@ -6,11 +6,6 @@ Public Class VerInfo
     Inherits System.Windows.Forms.Form
 End Class
 
-' show_wind_load_2 — issue "show_wind_load_2: the rooftop screen wall's wind-load screen for low, compact buildings"
-Public Class show_wind_load_2
-    Inherits System.Windows.Forms.Form
-End Class
-
 ' EPG_type — issue "EPG_type and PFG_sup_L: the two glass-spec help dialogs"
 Public Class EPG_type
     Inherits System.Windows.Forms.Form

@@ -46,7 +46,7 @@ Friend Class show_wind_load
     End Sub
 
     '### Result_display #############################################################################
-    Private Sub Result_display()
+    Protected Overridable Sub Result_display()
 
         ' The window opens at the position held in WelbeRa.LX and WelbeRa.LY.
         Me.DesktopLocation = New Point(WelbeRa.LX, WelbeRa.LY)
@@ -609,7 +609,7 @@ Friend Class show_wind_load
     '### Result_display ##########################################################################################
 
     '### Result_display_Clip #############################################################################
-    Private Sub Result_display_Clip()
+    Protected Overridable Sub Result_display_Clip()
 
         ' This routine has the same layout and values as Result_display, but draws on white with
         ' the W equation images and stores the result in the hidden ClipPictureBox. Any change to
@@ -1167,7 +1167,7 @@ Friend Class show_wind_load
     End Sub
 
     '印刷イベント
-    Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Protected Overridable Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
 
         ' This routine draws the single printed page directly from WelbeRa, not from either
         ' bitmap. HasMorePages is never set, so printing ends after this page. Coordinates are in
