@@ -1,11 +1,6 @@
 ' Temporary placeholders: only what the compiler needs until the issues named below fill each
 ' class. Every later issue deletes its entries; this file is deleted with the last.
 
-' show_wind_load_2 — issue "show_wind_load_2: the rooftop screen wall's wind-load screen for low, compact buildings"
-Public Class show_wind_load_2
-    Inherits System.Windows.Forms.Form
-End Class
-
 ' EPG_type — issue "EPG_type and PFG_sup_L: the two glass-spec help dialogs"
 Public Class EPG_type
     Inherits System.Windows.Forms.Form
