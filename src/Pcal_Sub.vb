@@ -652,5 +652,108 @@ Module Pcal_Sub
 
     End Sub
 
+    ''' <summary>
+    ''' DPG (point-supported) plate: hole stress Planar_StrH and edge stress Planar_StrE in kgf/cm²
+    ''' and deflection Planar_Disp in cm, for the load Planar_Q (kgf/m²) on a pane Planar_W
+    ''' (short side) × Planar_H (long side) mm, Planar_Thick mm thick, held by Planar_Num.
+    ''' DG_file1.dat (Plan_Data_File) holds the coefficients as random-access records of
+    ''' WelbeRa.Plan (Plandata, 44 bytes, record 1 first):
+    '''   Ii1     support: 0, 1, 2 = 4, 6, 8 points (Plan_Siji_Name)
+    '''   Dd2     side ratio Planar_H / Planar_W (1 to 5); a support's records in rising Dd2
+    '''   Ddd(0)  hole stress coefficient β_H: stress = β × q × a² / t²
+    '''   Ddd(1)  edge stress coefficient β_E
+    '''   Ddd(2)  deflection coefficient α: deflection = α × q × a⁴ / D, D = E × t³ / 12(1 − Po²)
+    '''   Ddd(3) to Ddd(8), Ii2  0, not read; the coefficients hold for every thickness.
+    ''' a is the short side, t the thickness, in cm; q in kgf/cm²; E = Yng_E / G_Tani_Str.
+    ''' The coefficients are interpolated linearly between the two records whose side ratios
+    ''' enclose Planar_H / Planar_W (past either end, the end pair is extended). DG_file2.dat is not
+    ''' read here.
+    ''' Without the file all three results are +∞, so the pane is judged × and not ○.
+    ''' </summary>
+    Sub Planar_Cal()
+        Dim n As Integer, Lo As Integer, Hi As Integer
+        Dim R As Single, F As Single, a2 As Single, q As Single
+        Dim Co(2) As Single, LoD(2) As Single
+        Dim LoR As Single, HiR As Single
+
+        If WelbeRa.Plan_Data_File = Nothing OrElse System.IO.File.Exists(WelbeRa.Plan_Data_File) = False Then
+            MessageBox.Show("DG_file1.dat がありません")
+            WelbeRa.Planar_StrH = Single.PositiveInfinity
+            WelbeRa.Planar_StrE = Single.PositiveInfinity
+            WelbeRa.Planar_Disp = Single.PositiveInfinity
+            Exit Sub
+        End If
+
+        R = WelbeRa.Planar_H / WelbeRa.Planar_W
+        WelbeRa.Plan.Initialize()
+        FileOpen(1, WelbeRa.Plan_Data_File, OpenMode.Random, , , Len(WelbeRa.Plan))
+        ' Lo and Hi are the last two records of the support read; the reading stops once Hi's
+        ' ratio reaches R.
+        For n = 1 To LOF(1) \ Len(WelbeRa.Plan)
+            FileGet(1, WelbeRa.Plan, n)
+            If WelbeRa.Plan.Ii1 = WelbeRa.Planar_Num Then
+                Lo = Hi
+                LoR = HiR
+                LoD(0) = Co(0)
+                LoD(1) = Co(1)
+                LoD(2) = Co(2)
+                Hi = n
+                HiR = WelbeRa.Plan.Dd2
+                Co(0) = WelbeRa.Plan.Ddd(0)
+                Co(1) = WelbeRa.Plan.Ddd(1)
+                Co(2) = WelbeRa.Plan.Ddd(2)
+                If Lo > 0 And HiR >= R Then Exit For
+            End If
+        Next n
+        FileClose(1)
+
+        ' 1.5 between records of ratios 1 and 2 gives F = 0.5, halfway between their coefficients.
+        If Lo > 0 Then
+            F = (R - LoR) / (HiR - LoR)
+            For n = 0 To 2
+                Co(n) = LoD(n) + (Co(n) - LoD(n)) * F
+            Next n
+        End If
+
+        q = WelbeRa.Planar_Q / 10000
+        a2 = (WelbeRa.Planar_W / 10) ^ 2
+        WelbeRa.Planar_StrH = Co(0) * q * a2 / (WelbeRa.Planar_Thick / 10) ^ 2
+        WelbeRa.Planar_StrE = Co(1) * q * a2 / (WelbeRa.Planar_Thick / 10) ^ 2
+        WelbeRa.Planar_Disp = Co(2) * q * a2 * a2 * 12 * (1 - WelbeRa.Po * WelbeRa.Po) / (WelbeRa.Yng_E / WelbeRa.G_Tani_Str) / (WelbeRa.Planar_Thick / 10) ^ 3
+    End Sub
+
+    ''' <summary>
+    ''' Inverse of Planar_Cal for the same pane: the load in N/m² that gives In_Data as edge stress
+    ''' (Vl(1)) and as hole stress (Vl(2)) when Input_No is 1 (MPa, or kgf/cm² when Tani_Flag is
+    ''' not 0), or as deflection (Vl(3), mm) otherwise. The results are linear in the load, so the
+    ''' load is In_Data over Planar_Cal's result for 1 kgf/cm². Planar_Q and the results of
+    ''' Planar_Cal are left as they were.
+    ''' </summary>
+    Sub Planar_Cal2()
+        Dim Q As Single = WelbeRa.Planar_Q
+        Dim StrH As Single = WelbeRa.Planar_StrH
+        Dim StrE As Single = WelbeRa.Planar_StrE
+        Dim Disp As Single = WelbeRa.Planar_Disp
+        Dim In_Value As Single
+
+        WelbeRa.Planar_Q = 10000
+        Call Planar_Cal()
+        If WelbeRa.Input_No = 1 Then
+            If WelbeRa.Tani_Flag = 0 Then
+                In_Value = WelbeRa.In_Data * 100 / WelbeRa.G_Tani
+            Else
+                In_Value = WelbeRa.In_Data
+            End If
+            WelbeRa.Vl(1) = In_Value / WelbeRa.Planar_StrE * 10000 * WelbeRa.G_Tani
+            WelbeRa.Vl(2) = In_Value / WelbeRa.Planar_StrH * 10000 * WelbeRa.G_Tani
+        Else
+            WelbeRa.Vl(3) = WelbeRa.In_Data / 10 / WelbeRa.Planar_Disp * 10000 * WelbeRa.G_Tani
+        End If
+
+        WelbeRa.Planar_Q = Q
+        WelbeRa.Planar_StrH = StrH
+        WelbeRa.Planar_StrE = StrE
+        WelbeRa.Planar_Disp = Disp
+    End Sub
 
 End Module

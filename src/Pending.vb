@@ -21,14 +21,6 @@ Public Class PFG_sup_L
     Inherits System.Windows.Forms.Form
 End Class
 
-' Pcal_Sub.Planar_Cal, Planar_Cal2 — issue "Planar_Cal and Planar_Cal2: the DPG plate routine"
-Partial Module Pcal_Sub
-    Sub Planar_Cal()
-    End Sub
-    Sub Planar_Cal2()
-    End Sub
-End Module
-
 ' Result_AvailJudge_BM_wall — issue "Result_AvailJudge_BM_wall: write its main part so the summary report opens and works"
 Partial Public Class Result_AvailJudge_BM_wall
     Friend WithEvents AvailJudgePictureBox As System.Windows.Forms.PictureBox
