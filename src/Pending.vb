@@ -11,16 +11,6 @@ Public Class show_wind_load_2
     Inherits System.Windows.Forms.Form
 End Class
 
-' EPG_type — issue "EPG_type and PFG_sup_L: the two glass-spec help dialogs"
-Public Class EPG_type
-    Inherits System.Windows.Forms.Form
-End Class
-
-' PFG_sup_L — issue "EPG_type and PFG_sup_L: the two glass-spec help dialogs"
-Public Class PFG_sup_L
-    Inherits System.Windows.Forms.Form
-End Class
-
 ' Result_AvailJudge_BM_wall — issue "Result_AvailJudge_BM_wall: write its main part so the summary report opens and works"
 Partial Public Class Result_AvailJudge_BM_wall
     Friend WithEvents AvailJudgePictureBox As System.Windows.Forms.PictureBox
