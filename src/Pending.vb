@@ -29,13 +29,6 @@ Partial Module Pcal_Sub
     End Sub
 End Module
 
-' Result_AvailJudge_BM_wall — issue "Result_AvailJudge_BM_wall: write its main part so the summary report opens and works"
-Partial Public Class Result_AvailJudge_BM_wall
-    Friend WithEvents AvailJudgePictureBox As System.Windows.Forms.PictureBox
-    Dim stringFormat1 As StringFormat
-    Dim PicBox_W, PicBox_bottom, ns, ne, nnn, table_n, Dan As Integer
-End Class
-
 ' Result_AvailJudge_DPG_wall — issue "Result_AvailJudge_DPG_wall: write its main part so the summary report opens and works"
 Partial Public Class Result_AvailJudge_DPG_wall
     Friend WithEvents AvailJudgePictureBox As System.Windows.Forms.PictureBox

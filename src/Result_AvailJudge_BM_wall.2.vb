@@ -5,7 +5,7 @@ Partial Public Class Result_AvailJudge_BM_wall
     ''' <summary>
     ''' Renders the whole report into a new bitmap: the top data block, the per-floor glass build-up
     ''' table, the load check table, the images and the notes. It then sizes ClipPictureBox and
-    ''' shows the bitmap there. It reads WelbeRa and Dan, and it overwrites PicBox_W, PicBox_bottom
+    ''' shows the bitmap there. It reads WelbeRa and cj, and it overwrites PicBox_W, PicBox_bottom
     ''' and the alignment of stringFormat1.
     ''' </summary>
     Private Sub Result_display_Clip()
@@ -307,11 +307,11 @@ Partial Public Class Result_AvailJudge_BM_wall
         g.DrawLine(New Pen(Color.Black), num_d_x, h_N_E_y, num_G_7, h_N_E_y)
         ' データ表示部分
         Dim y_space1 As Single
-        ' The loop is 1-based and runs Dan times, so every per-row display array is read at
-        ' indices 1 to Dan. If Dan is below 1 the body never runs and y_space1 stays 0. The column
+        ' The loop is 1-based and runs cj times, so every per-row display array is read at
+        ' indices 1 to cj. If cj is below 1 the body never runs and y_space1 stays 0. The column
         ' rules then run from h_N_S_y up to 0, and the load table starts near the top of the
         ' image.
-        For kai_ As Integer = 1 To Dan
+        For kai_ As Integer = 1 To cj
             ' 枠と列名
             g.DrawString(CStr(kai_), New Font(Font_type1, Basic_font_size), Brushes.Black, (num_w_x + num_d_x) / 2, (h_N_E_y + (kai_ - 1) * h_K_G + h_N_E_y + kai_ * h_K_G) / 2, stringFormat1)
             ' Both layouts print dispW_kaisuu here; only the header changes between floors and
@@ -491,7 +491,7 @@ Partial Public Class Result_AvailJudge_BM_wall
                     End If
                 End If
             End If
-            ' After the loop y_space1 is the bottom of the last row, h_N_E_y + Dan × h_K_G. For
+            ' After the loop y_space1 is the bottom of the last row, h_N_E_y + cj × h_K_G. For
             ' three rows that is 320 + 3 × 50 = 470. The vertical rules and the load table
             ' position depend on it.
             g.DrawLine(New Pen(Color.Black), num_d_x, h_N_E_y + kai_ * h_K_G, num_G_7, h_N_E_y + kai_ * h_K_G)
@@ -626,7 +626,7 @@ Partial Public Class Result_AvailJudge_BM_wall
         g.DrawLine(New Pen(Color.Black), w_kai_x, h_E_y, w_table_end, h_E_y)
 
         Dim y_space2 As Single
-        For kai_ As Integer = 1 To Dan
+        For kai_ As Integer = 1 To cj
             g.DrawString(CStr(kai_), New Font(Font_type1, Basic_font_size), Brushes.Black, (w_no_x + w_kai_x) / 2, (h_E_y + (kai_ - 1) * h_N_D + h_E_y + kai_ * h_N_D) / 2, stringFormat1)
             g.DrawString(WelbeRa.dispW_kaisuu(kai_), New Font(Font_type1, Basic_font_size), Brushes.Black, (w_kai_x + w_G_w_x) / 2, (h_E_y + (kai_ - 1) * h_N_D + h_E_y + kai_ * h_N_D) / 2, stringFormat1)
             g.DrawString(WelbeRa.dispW_K_G_size(kai_, 0), New Font(Font_type1, Basic_font_size), Brushes.Black, (w_G_w_x + w_G_h_x) / 2, (h_E_y + (kai_ - 1) * h_N_D + h_E_y + kai_ * h_N_D) / 2, stringFormat1)
@@ -646,8 +646,8 @@ Partial Public Class Result_AvailJudge_BM_wall
                 g.DrawString(WelbeRa.dispW_AvailJudge_wall(kai_, 2), New Font(Font_type1, Basic_font_size), Brushes.Black, (w_AvailJudge_neg_sumi + w_sepaLine_neg_sumi) / 2, (h_E_y + (kai_ - 1) * h_N_D + h_E_y + kai_ * h_N_D) / 2, stringFormat1)
             End If
             g.DrawLine(New Pen(Color.Black), w_kai_x, h_E_y + kai_ * h_N_D, w_table_end, h_E_y + kai_ * h_N_D)
-            ' After the loop y_space2 is h_E_y + Dan × h_N_D, for example 550 + 120 = 670 with
-            ' three rows. The notes are placed from it. It stays 0 when Dan is below 1.
+            ' After the loop y_space2 is h_E_y + cj × h_N_D, for example 550 + 120 = 670 with
+            ' three rows. The notes are placed from it. It stays 0 when cj is below 1.
             y_space2 = h_E_y + kai_ * h_N_D
         Next
 

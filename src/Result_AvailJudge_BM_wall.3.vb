@@ -7,9 +7,9 @@ Partial Public Class Result_AvailJudge_BM_wall
 #Region "変数宣言"
     Dim cj As Integer                               '印字データカウント用
     '***印字設定関係***
-    Dim maxPage As Integer                      '印刷ページ数
-    Dim c1 As Integer
-    Dim c2 As Integer
+    Dim maxPage As Integer = 1000               '印刷ページ数
+    Dim c1 As Integer = 12
+    Dim c2 As Integer = 16
     Dim np As Integer                               '印刷するページ
     Dim f As Integer
 #End Region
@@ -85,7 +85,7 @@ Partial Public Class Result_AvailJudge_BM_wall
 #End Region
 
 #Region "印刷"
-    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
         Dim i As Integer
         '*****印字ページ数チェック********
         For i = 0 To maxPage

@@ -3,21 +3,21 @@ Partial Public Class Result_AvailJudge_BM_wall
 
     Friend WithEvents ClipPictureBox As System.Windows.Forms.PictureBox
 
-    Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackButton.Click
 
         ' The back button returns to the calculation condition step, the same as its menu item.
         Result_back3()
     End Sub
-    Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
 
         Result_back1()
     End Sub
-    Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
 
         Result_back2()
     End Sub
 
-    Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
 
         Result_back3()
 
@@ -65,7 +65,7 @@ Partial Public Class Result_AvailJudge_BM_wall
 
     End Sub
     '完全コピー
-    Private Sub ClipToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClipToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClipToolStripMenuItem.Click
 
 
         ' True keeps the image on the clipboard after the application exits.

@@ -384,10 +384,10 @@ Partial Public Class Result_AvailJudge_BM_wall
         '------------------------------------------------------------------
 
 
-        For iRow As Integer = 1 To table_n
+        For iRow As Integer = 1 To cj
 
             ' iRow is an Integer passed where a string is expected, so VB converts it
-            ' implicitly. The per-floor arrays are read from index 1 to table_n; index 0 is
+            ' implicitly. The per-floor arrays are read from index 1 to cj; index 0 is
             ' not shown.
             g.DrawString(iRow, New Font(FontName, FontA), Brushes.Black, (B_col0 + B_col1) / 2, (B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y) / 2, stringFormat1)
             g.DrawString(WelbeRa.dispW_kaisuu(iRow), New Font(FontName, FontA), Brushes.Black, (B_col1 + B_col2) / 2, (B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y) / 2, stringFormat1)
@@ -639,7 +639,7 @@ Partial Public Class Result_AvailJudge_BM_wall
             ' B_col13 sit outside the grid.
             g.DrawLine(New Pen(Color.Black), B_col1, B_row3 + iRow * paper_cont_y, B_col13, B_row3 + iRow * paper_cont_y)
 
-            ' Only the last pass leaves its value here. If table_n is below 1 the loop body
+            ' Only the last pass leaves its value here. If cj is below 1 the loop body
             ' never runs and this stays 0. The vertical rules then run from B_row0 up to y =
             ' 0, and the load table starts at y = 20.
             B_rowAreaEnd_y = B_row3 + iRow * paper_cont_y
@@ -661,7 +661,7 @@ Partial Public Class Result_AvailJudge_BM_wall
         g.DrawLine(New Pen(Color.Black), B_col13, B_row0, B_col13, B_rowAreaEnd_y)
 
         ' The load table starts B_part_G_G_W_x... its header rows are B_part_G_G_W_x (20)
-        ' apart, and each floor row is B_part_G_G_A_x (40) high. Example: with table_n = 3,
+        ' apart, and each floor row is B_part_G_G_A_x (40) high. Example: with cj = 3,
         ' B_rowAreaEnd_y = 470, so F_row0 = 490, F_row3 = 550 and the last row ends at 670.
         Dim F_row0 As Single = B_rowAreaEnd_y + B_part_G_siyou_y
         Dim F_row1 As Single = F_row0 + 1 * B_part_G_G_W_x
@@ -800,7 +800,7 @@ Partial Public Class Result_AvailJudge_BM_wall
 
         Dim end_B_row_y_fuatsu As Single
 
-        For iRow As Integer = 1 To table_n
+        For iRow As Integer = 1 To cj
 
             ' Row text is centred at F_row3 + (iRow − 0.5) × 40. Example: row 1 sits at 570
             ' when F_row3 is 550.
@@ -828,7 +828,7 @@ Partial Public Class Result_AvailJudge_BM_wall
 
             g.DrawLine(New Pen(Color.Black), F_col1, F_row3 + iRow * B_part_G_G_A_x, F_col16, F_row3 + iRow * B_part_G_G_A_x)
 
-            ' Same rule as the glass table: if table_n is below 1 this stays 0, and the notes
+            ' Same rule as the glass table: if cj is below 1 this stays 0, and the notes
             ' start at y = 20.
             end_B_row_y_fuatsu = F_row3 + iRow * B_part_G_G_A_x
 
@@ -910,7 +910,7 @@ Partial Public Class Result_AvailJudge_BM_wall
         g.DrawString(WelbeRa.Notes(19), New Font(FontName, FontC), Brushes.Black, NoteX + Note_text_x, NoteY + i_Note * Note_line_y) : i_Note += 1
 
         ' The bottom is the y of the line after the last note, seven note lines below NoteY.
-        ' Example: with table_n = 3, the load table ends at 670, the notes start at 690, and
+        ' Example: with cj = 3, the load table ends at 670, the notes start at 690, and
         ' the bottom is 690 + 7 × 20 = 830.
         PicBox_bottom = CInt(NoteY + i_Note * Note_line_y)
         ' Resizing here fixes the bitmap size for the next call, because the bitmap at the top

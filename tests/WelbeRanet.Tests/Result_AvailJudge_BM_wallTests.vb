@@ -1,0 +1,17 @@
+Public Class Result_AvailJudge_BM_wallTests
+    <Fact>
+    Sub Calculate_ShowsARowPerOpeningAndPane()
+        ShowWallResult(Of Result_AvailJudge_BM_wall)(7, 2,
+            Sub(f)
+                AssertRowsFromCalculation(RowCount(f, "cj"), f.AvailJudgePictureBox)
+                For r = 1 To Rows
+                    Assert.Equal(Program.AvailJudge(0, (r - 1) \ 2, (r - 1) Mod 2, 0), Program.dispW_AvailJudge_wall(r, 0))
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Print_PutsTwelveRowsOnPageOneAndTheRestOnPageTwo()
+        ShowWallResult(Of Result_AvailJudge_BM_wall)(7, 2, Sub(f) Assert.Equal(2, PrintedPages(f, f.PrintToolStripMenuItem)))
+    End Sub
+End Class
