@@ -43,13 +43,6 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
     Dim PicBox_W, PicBox_bottom, ninzu, w_flow As Integer
 End Class
 
-' Result_AvailJudge_rib_wall — issue "Result_AvailJudge_rib_wall: write its main part so the summary report opens and works"
-Partial Public Class Result_AvailJudge_rib_wall
-    Friend WithEvents AvailJudgePictureBox As System.Windows.Forms.PictureBox
-    Dim stringFormat1 As StringFormat
-    Dim PicBox_W, PicBox_bottom, ns, ne, nnn, Kaisuu As Integer
-End Class
-
 ' Result_ReqArea_wall — issue "Result_ReqArea_wall: write its main part so the summary report opens and works"
 Partial Public Class Result_ReqArea_wall
     Friend WithEvents ReqAreaPictureBox As System.Windows.Forms.PictureBox

@@ -122,7 +122,7 @@ Partial Class Result_AvailJudge_rib_wall
         Dim Glass_size4_x1 As Single = 50.0!
         Dim Glass_size5_x0 As Single = 60.0!
         Dim Glass_size5_x1 As Single = 60.0!
-        Dim Wall_count As Integer
+        Dim Wall_count As Integer = cj
         Dim Glass_size6_x0 As Single = 45.0!
         Dim Glass_size6_x1 As Single = 50.0!
         ' Under support method 0 the three rib width columns of the result table get zero

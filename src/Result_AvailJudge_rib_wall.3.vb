@@ -123,7 +123,7 @@ Partial Public Class Result_AvailJudge_rib_wall
         Dim Fuatsu_Rib_W As Single = 50
         Dim Sumi_Sekkei_W As Single = 60
         Dim Sumi_Kyoyou_W As Single = 60
-        Dim Bunkatsu As Integer
+        Dim Bunkatsu As Integer = cj
         Dim Sumi_Hantei_W As Single = 45
         Dim Sumi_Rib_W As Single = 50
 

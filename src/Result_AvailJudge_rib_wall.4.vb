@@ -3,9 +3,9 @@ Partial Public Class Result_AvailJudge_rib_wall
 
 
     Dim cj As Integer                 '行ｶｳﾝﾀｰ
-    Dim maxPage As Integer
-    Dim c1 As Integer
-    Dim c2 As Integer
+    Dim maxPage As Integer = 1000
+    Dim c1 As Integer = 12
+    Dim c2 As Integer = 16
     Dim np As Integer
 
     Private Sub wall_kekka_matome()
@@ -102,11 +102,11 @@ Partial Public Class Result_AvailJudge_rib_wall
 
     End Sub
 
-    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
         Me.Close()
     End Sub
 
-    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
         Dim i As Integer
 
         For i = 0 To maxPage

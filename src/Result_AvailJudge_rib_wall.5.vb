@@ -385,10 +385,10 @@ Partial Class Result_AvailJudge_rib_wall
         ne = c1 + c2 * (Flag_2 - 1)    '2ページ目以降
         If Flag_2 = 1 Then ns = 1
 
-        ' ne is clamped so the last page stops at row Kaisuu. ns is not checked, so when ns > ne
+        ' ne is clamped so the last page stops at row cj. ns is not checked, so when ns > ne
         ' neither row loop below runs.
-        If ne >= Kaisuu Then
-            ne = Kaisuu
+        If ne >= cj Then
+            ne = cj
         End If
 
         For k1 As Integer = ns To ne

@@ -7,28 +7,28 @@ Partial Public Class Result_AvailJudge_rib_wall
     ''' <summary>
     ''' The Back button goes to the calculation conditions step, like its menu item.
     ''' </summary>
-    Private Sub BackButton_Click(sender As Object, e As EventArgs)
+    Private Sub BackButton_Click(sender As Object, e As EventArgs) Handles BackButton.Click
 
         Call Result_back3()
 
     End Sub
 
 
-    Private Sub BackCalcPartToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub BackCalcPartToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalcPartToolStripMenuItem.Click
 
         Call Result_back1()
 
     End Sub
 
 
-    Private Sub BackWindLoadToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub BackWindLoadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackWindLoadToolStripMenuItem.Click
 
         Call Result_back2()
 
     End Sub
 
 
-    Private Sub BackCalCondToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub BackCalCondToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalCondToolStripMenuItem.Click
 
         Call Result_back3()
 
@@ -85,7 +85,7 @@ Partial Public Class Result_AvailJudge_rib_wall
     End Sub
 
 
-    Private Sub ClipToolStripMenuItem_Click_1(sender As Object, e As EventArgs)
+    Private Sub ClipToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles ClipToolStripMenuItem.Click
 
         Clipboard.SetDataObject(ClipPictureBox.Image, True)
 
