@@ -3,8 +3,8 @@ Option Explicit On
 Partial Public Class Result_ReqThick_BM_wall
     Inherits System.Windows.Forms.Form
     Dim ct As Integer '計算書用カウント
-    Dim dispCalThickFlag(,) As Integer
-    Dim maxPage As Integer
+    Dim dispCalThickFlag(2500, 5) As Integer
+    Dim maxPage As Integer = 1000
     Private Sub wall_kekka_matome()
         '┌────────────────────────────────┐
         '│　部材集計表示　横WRWG壁　2015/02/09　
@@ -74,13 +74,13 @@ Partial Public Class Result_ReqThick_BM_wall
         Next
     End Sub
     '------------------------------------------------------
-    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
         Me.Close()
     End Sub
-    Dim c1 As Integer
-    Dim c2 As Integer
+    Dim c1 As Integer = 12
+    Dim c2 As Integer = 16
     Dim np As Integer
-    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
 
         For i = 0 To maxPage
             ' Finds the page count: the first page holds c1 rows and each later page c2. For

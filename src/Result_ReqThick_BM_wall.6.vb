@@ -4,20 +4,20 @@ Partial Public Class Result_ReqThick_BM_wall
     Friend WithEvents ClipPictureBox As System.Windows.Forms.PictureBox
 
     '戻るボタンをクリック
-    Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackButton.Click
         ' Same target as the calculation-condition menu item.
         Call Result_back3()
     End Sub
 
-    Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BackCalcPartToolStripMenuItem.Click
         Call Result_back1()
     End Sub
 
-    Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BackWindLoadToolStripMenuItem.Click
         Call Result_back2()
     End Sub
 
-    Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BackCalCondToolStripMenuItem.Click
         Call Result_back3()
     End Sub
     '計算部位選択へ
@@ -57,7 +57,7 @@ Partial Public Class Result_ReqThick_BM_wall
         back3.Dispose()
     End Sub
 
-    Private Sub ClipToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ClipToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ClipToolStripMenuItem.Click
         Clipboard.SetDataObject(Me.ClipPictureBox.Image, True)
     End Sub
 
