@@ -50,13 +50,6 @@ Partial Public Class Result_ReqArea_wall
     Dim PicBox_W, PicBox_bottom, ns, ne, nnn, kaisuu_max, Tmono_kaisuu, MaxG As Integer
 End Class
 
-' Result_ReqThick_rib_wall — issue "Result_ReqThick_rib_wall: write its main part so the summary report opens and works"
-Partial Public Class Result_ReqThick_rib_wall
-    Friend WithEvents ReqThickPictureBox As System.Windows.Forms.PictureBox
-    Dim stringFormat1 As StringFormat
-    Dim PicBox_W, PicBox_bottom, ns, ne, nnn, dispThickFlag, ko_num1, ko_num2, Koushin_num, Koushin_num_page As Integer
-End Class
-
 ' Result_ReqThick_wall — issue "Result_ReqThick_wall: write its main part so the summary report opens and works"
 Partial Public Class Result_ReqThick_wall
     Friend WithEvents ReqThickPictureBox As System.Windows.Forms.PictureBox

@@ -3,12 +3,12 @@ Partial Public Class Result_ReqThick_rib_wall
     Inherits Form
 
     Dim ct As Integer
-    Dim dispCalThickFlag() As Integer
+    Dim dispCalThickFlag(2500) As Integer
 
     '印刷用の変数宣言
-    Dim maxPage As Integer
-    Dim c1 As Integer
-    Dim c2 As Integer
+    Dim maxPage As Integer = 1000
+    Dim c1 As Integer = 12
+    Dim c2 As Integer = 16
     Dim np As Integer
 
     '************************************************************************************
@@ -91,12 +91,12 @@ Partial Public Class Result_ReqThick_rib_wall
         Next
     End Sub
 
-    Private Sub CloseToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CloseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CloseToolStripMenuItem.Click
         Close()
 
     End Sub
 
-    Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintToolStripMenuItem.Click
         For page As Integer = 0 To maxPage
             ' The first page holds c1 rows and each further page c2. For example, with c1 = 10, c2
             ' = 20 and ct = 25, page 0 fails (25 > 10) and page 1 passes (25 <= 30), so np = 2.

@@ -448,12 +448,12 @@ Partial Public Class Result_ReqThick_rib_wall
         e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Kaisuu_col, Size_row, Rib_end_col, Size_row)
 
         '最大列数をオーバーした場合に次ページへ
-        ns = ko_num1 + ko_num2 * (ページ数 - 2) + 1
-        ' Page 1 holds rows 1 to ko_num1, and each later page holds ko_num2 more. Page p
-        ' therefore shows ko_num1 + ko_num2 × (p − 2) + 1 through ko_num1 + ko_num2 × (p − 1).
-        ' For example, with ko_num1 = 10 and ko_num2 = 15, page 2 shows rows 11 to 25 and page
+        ns = c1 + c2 * (ページ数 - 2) + 1
+        ' Page 1 holds rows 1 to c1, and each later page holds c2 more. Page p
+        ' therefore shows c1 + c2 × (p − 2) + 1 through c1 + c2 × (p − 1).
+        ' For example, with c1 = 10 and c2 = 15, page 2 shows rows 11 to 25 and page
         ' 3 shows 26 to 40. Both tables use this same slice.
-        ne = ko_num1 + ko_num2 * (ページ数 - 1)
+        ne = c1 + c2 * (ページ数 - 1)
 
         ' On page 1 the start formula gives 10 − 15 + 1 = −4 for the example above, so page 1
         ' is pinned to start at row 1.
@@ -461,10 +461,10 @@ Partial Public Class Result_ReqThick_rib_wall
             ns = 1
         End If
 
-        ' The last page is cut at Koushin_num, the total row count. If ns ends above ne,
+        ' The last page is cut at ct, the total row count. If ns ends above ne,
         ' neither row loop runs and Koumoku_row_nn and Koumoku_row2_nn keep their initial 0.
-        If ne >= Koushin_num Then   'Koushin_num までに設定
-            ne = Koushin_num
+        If ne >= ct Then   'ct までに設定
+            ne = ct
         End If
 
         Dim Koumoku_row_nn As Single
@@ -1630,11 +1630,11 @@ Partial Public Class Result_ReqThick_rib_wall
             gyousuu += 1
         End If
 
-        ' HasMorePages stays True until this counter reaches Koushin_num_page, whether or not
-        ' all Koushin_num rows are already printed. On the last page the counter is set to 0,
+        ' HasMorePages stays True until this counter reaches np, whether or not
+        ' all ct rows are already printed. On the last page the counter is set to 0,
         ' and the increment below turns it into 1 for the next job. The increment must stay
         ' last because every page test above reads the current number.
-        If ページ数 < Koushin_num_page Then
+        If ページ数 < np Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False

@@ -7,16 +7,16 @@ Partial Public Class Result_ReqThick_rib_wall
 
     Friend WithEvents ClipPictureBox As System.Windows.Forms.PictureBox
 
-    Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackButton.Click
         Result_back3()
     End Sub
-    Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
         Result_back1()
     End Sub
-    Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
         Result_back2()
     End Sub
-    Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
         Result_back3()
     End Sub
     Private Sub Result_back1()
@@ -46,7 +46,7 @@ Partial Public Class Result_ReqThick_rib_wall
         fm.ShowDialog()
         fm.Dispose()
     End Sub
-    Private Sub ClipToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClipToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClipToolStripMenuItem.Click
         ' True keeps the picture on the clipboard after the application exits.
         Clipboard.SetDataObject(ClipPictureBox.Image, True)
     End Sub

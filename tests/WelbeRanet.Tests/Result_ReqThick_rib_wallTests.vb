@@ -1,0 +1,17 @@
+Public Class Result_ReqThick_rib_wallTests
+    <Fact>
+    Sub Calculate_ShowsARowPerOpeningAndPane()
+        ShowWallResult(Of Result_ReqThick_rib_wall)(6, 0,
+            Sub(f)
+                AssertRowsFromCalculation(RowCount(f, "ct"), f.ReqThickPictureBox)
+                For r = 1 To Rows
+                    Assert.Equal(Program.ReqThick(0, (r - 1) \ 2, (r - 1) Mod 2, 0, 0), Program.dispW_ReqThick_wall(r, 0, 0))
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Print_PutsTwelveRowsOnPageOneAndTheRestOnPageTwo()
+        ShowWallResult(Of Result_ReqThick_rib_wall)(6, 0, Sub(f) Assert.Equal(2, PrintedPages(f, f.PrintToolStripMenuItem)))
+    End Sub
+End Class
