@@ -21,6 +21,8 @@ Partial Public Class Cal_stress_displace
         xc1 = 715 : yc1 = 25 : xv1 = 900 : yv1 = yc1
         '------------------------------------------
         dy = 20
+        ' 単板・室外側が 0、室内側が 1
+        ReDim delta(1), sigma(1), EstiP(1)
 
         read_load_input()
 

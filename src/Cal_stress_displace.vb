@@ -34,9 +34,9 @@ Partial Public Class Cal_stress_displace
     Friend WithEvents EpfPfgLbl22 As System.Windows.Forms.Label
 
     ''' <summary>
-    ''' Declared without bounds, these arrays stay Nothing until ReDim or assignment gives them
-    ''' storage. Indexing them before that throws a NullReferenceException. At class level Dim is
-    ''' Private, so only this class reaches them.
+    ''' Declared without bounds; Cal_stress_displace_Load gives them storage (index 0 for the single
+    ''' or outdoor pane, 1 for the indoor one). At class level Dim is Private, so only this class
+    ''' reaches them.
     ''' </summary>
     Dim delta() As Single  'MAX/MIN 計算用ジッパ
     Dim sigma() As Single  'MAX/MIN計算用ジッパ

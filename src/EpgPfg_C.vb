@@ -239,9 +239,9 @@ Module EpgPfg_C
                     WelbeRa.Disp_EPG_PFG(i, Nar_No, k, Nar_Pitch) = Format$(WelbeRa.Disp_EPG_PFG(i, Nar_No, k, Nar_Pitch), WelbeRa.Format1)
                     WelbeRa.Strs_EPG_PFG(i, Nar_No, k, Nar_Pitch, 0, m) = Format$(WelbeRa.Strs_EPG_PFG(i, Nar_No, k, Nar_Pitch, 0, m), WelbeRa.Format1)
                     WelbeRa.Strs_EPG_PFG(i, Nar_No, k, Nar_Pitch, 1, m) = Format$(WelbeRa.Strs_EPG_PFG(i, Nar_No, k, Nar_Pitch, 1, m), WelbeRa.Format1)
-                    ' With sd_load_Flag 0, stresses are divided by 1,000,000 and the allowable
-                    ' deflection is stored. Otherwise raw values are kept; deflections are never
-                    ' divided.
+                    ' With sd_load_Flag 0, stresses are divided by 1,000,000. Otherwise raw values
+                    ' are kept; deflections are never divided. The allowable deflection is stored
+                    ' in every mode.
                     If WelbeRa.sd_load_Flag = 0 Then
                         WelbeRa.EpgPfg_sd_Face(m_sd) = WelbeRa.Vl(0) / 1000000.0F
                         WelbeRa.EpgPfg_sd_EdgeL_Free(m_sd) = WelbeRa.Vl(1) / 1000000.0F
@@ -254,7 +254,6 @@ Module EpgPfg_C
                             WelbeRa.EpgPfg_sd_EdgeL_Fix_End(m_sd) = WelbeRa.Vl(5) / 1000000.0F
                             WelbeRa.EpgPfg_sd_Disp(m_sd) = WelbeRa.Vl(6)
                         End If
-                        WelbeRa.DpgEpgPfg_sd_allow_Disp = WelbeRa.KyoYou(2)
                     Else
                         WelbeRa.EpgPfg_sd_Face(m_sd) = WelbeRa.Vl(0)
                         WelbeRa.EpgPfg_sd_EdgeL_Free(m_sd) = WelbeRa.Vl(1)
@@ -268,6 +267,7 @@ Module EpgPfg_C
                             WelbeRa.EpgPfg_sd_Disp(m_sd) = WelbeRa.Vl(6)
                         End If
                     End If
+                    WelbeRa.DpgEpgPfg_sd_allow_Disp = WelbeRa.KyoYou(2)
                     ' 0, 1 and 2 map to the fail, pass and deflection-exceeded marks.
                     If WelbeRa.K_G_KahiT(Nar_Pitch, 0, m) = 0 Then
                         WelbeRa.AvailJudgeEPG_PFG(i, Nar_No, k, Nar_Pitch) = "×"
