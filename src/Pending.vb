@@ -85,45 +85,9 @@ Partial Public Class Result_ReqThick_wall
     Dim PicBox_W, PicBox_bottom, ns, ne, nnn, dispThickFlag As Integer
 End Class
 
-' Result_AvailJudge — issue "Result_AvailJudge: write its report routines (screen, clipboard copy, printed page)"
-Partial Public Class Result_AvailJudge
-    Private Sub Result_display()
-    End Sub
-    Private Sub Result_display_Clip()
-    End Sub
-    Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-    End Sub
-End Class
 
-' Result_AvailJudge_EPG_PFG — issue "Result_AvailJudge_EPG_PFG: write its report routines (screen, clipboard copy, printed page)"
-Partial Public Class Result_AvailJudge_EPG_PFG
-    Private Sub Result_display()
-    End Sub
-    Private Sub Result_display_Clip()
-    End Sub
-    Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-    End Sub
-End Class
 
-' Result_ReqThick — issue "Result_ReqThick: write its report routines (screen, clipboard copy, printed page)"
-Partial Public Class Result_ReqThick
-    Private Sub Result_display()
-    End Sub
-    Private Sub Result_display_Clip()
-    End Sub
-    Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-    End Sub
-End Class
 
-' Result_ReqThick_rib — issue "Result_ReqThick_rib: write its report routines (screen, clipboard copy, printed page)"
-Partial Public Class Result_ReqThick_rib
-    Private Sub Result_display()
-    End Sub
-    Private Sub Result_display_Clip()
-    End Sub
-    Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-    End Sub
-End Class
 
 ' Result_AvailJudge_Top — issue "Result_AvailJudge_Top: write its report routines (screen, clipboard copy, printed page)"
 Partial Public Class Result_AvailJudge_Top

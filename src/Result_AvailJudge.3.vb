@@ -33,4 +33,22 @@ Partial Public Class Result_AvailJudge
 
     End Sub
 
+    '計算書（Report_sheet）を灰色の画面用に描く
+    Private Sub Result_display()
+        Dim sheet_h As Single
+        AvailJudgePictureBox.Image = Sheet_Bitmap(AvailJudgePictureBox.Width, AvailJudgePictureBox.Height, Color.FromArgb(255, 242, 242, 242), sheet_h)
+        AvailJudgePictureBox.Size = New Size(1030, CInt(sheet_h))
+    End Sub
+
+    '同じ計算書を白地でクリップボード・ファイル用に描く
+    Private Sub Result_display_Clip()
+        Dim sheet_h As Single
+        ClipPictureBox.Image = Sheet_Bitmap(AvailJudgePictureBox.Width, AvailJudgePictureBox.Height, Color.White, sheet_h)
+        ClipPictureBox.Size = New Size(1030, CInt(sheet_h))
+    End Sub
+
+    Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        Print_Sheet(e)
+    End Sub
+
 End Class
