@@ -81,9 +81,9 @@ Module Report_sheet
                     If ng And Calc_pane(k, j) Then Return "××"
                 Next
                 Return WelbeRa.ReqThick_KaJyu_KY(0, 0, k, iin, 0)
-            Case "S0", "S1" '最大応力と（許容値）。室内側の応力が 0 なら -
+            Case "S0", "S1" '最大応力と（許容値）。単板、または室内側の応力が 0 なら室内側は -
                 j = Val(code.Substring(1))
-                If j = 1 And WelbeRa.Strs_EPG_PFG(0, 0, k, iin, 1, 0) = 0 Then Return "-"
+                If j = 1 And (WelbeRa.Num_glass(0, k) = 0 Or WelbeRa.Strs_EPG_PFG(0, 0, k, iin, 1, 0) = 0) Then Return "-"
                 Return WelbeRa.Strs_EPG_PFG(0, 0, k, iin, j, 0) & vbCrLf & "(" & WelbeRa.Strs_KY_EPG_PFG(0, 0, k, iin, j, 0) & ")"
             Case "DE" : Return WelbeRa.Disp_EPG_PFG(0, 0, k, iin) & vbCrLf & "(" & WelbeRa.Disp_KY_EPG_PFG(0, 0, k, iin) & ")"
             Case "JE" : Return WelbeRa.AvailJudgeEPG_PFG(0, 0, k, iin)
@@ -123,7 +123,8 @@ Module Report_sheet
         Rule(g, 10, 60, 630, 60)
         Rule(g, 10, 240, 630, 240, 2)
 
-        '(2) ガラス寸法・ガラス構成の表（260〜620、ガラス1枚につき 60）
+        '(2) ガラス寸法・ガラス構成の表（260〜620、ガラス1枚につき 60）。ガラスの略図はその右（注記の印が上に乗る）
+        Img(g, My.Forms.Result_image.GlassAbbrGPictureBox.Image, 700, 260, 240, 360)
         Dim side As Boolean = rib Or epg
         Dim right_w As Single = If(side, 680, 630)
         Dim notes_Flag As Integer = 0
@@ -249,8 +250,11 @@ Module Report_sheet
                                 Next
                             Next
                         ElseIf WelbeRa.Calc_Flag(0, k) = 1 And c <> "T1" Then
-                            Dim s As String = Load_cell(c, k, r * 3 + iin)
-                            Txt(g, s, x + w / 2, y, If(s = "××", 8, 10))
+                            '（許容値）付きのセルは 2 行
+                            Dim s() As String = Split(Load_cell(c, k, r * 3 + iin), vbCrLf)
+                            For j = 0 To s.Length - 1
+                                Txt(g, s(j), x + w / 2, y + 20 * j - 10 * (s.Length - 1), If(s(j) = "××", 8, 10))
+                            Next
                         End If
                     Next
                     x += w
@@ -301,7 +305,6 @@ Module Report_sheet
             Next
             Img(g, My.Forms.Result_image.BalconyPictureBox.Image, 700, 0, 292, 132)
         End If
-        Img(g, My.Forms.Result_image.GlassAbbrGPictureBox.Image, 700, 260, 240, 360)
 
         '(5) 注記
         Dim method As New List(Of Integer) From {1, 0}
