@@ -10,17 +10,18 @@ Module Report_sheet
     '描く倍率（画面は 1 倍）
     Private sc As Single
 
-    ''' <summary>計算書を scale 倍で w×h、背景色 back のビットマップに描く。sheet_h に計算書の高さを返す。</summary>
-    Function Sheet_Bitmap(ByVal w As Integer, ByVal h As Integer, ByVal back As Color, ByRef sheet_h As Single, Optional ByVal scale As Single = 1) As Bitmap
+    ''' <summary>計算書を w×h、背景色 back のビットマップに描く。sheet_h に計算書の高さを返す。</summary>
+    Function Sheet_Bitmap(ByVal w As Integer, ByVal h As Integer, ByVal back As Color, ByRef sheet_h As Single) As Bitmap
         Dim bm As New Bitmap(w, h)
         Dim g As Graphics = Graphics.FromImage(bm)
         g.Clear(back)
-        sheet_h = Draw_Sheet(g, scale)
+        sheet_h = Draw_Sheet(g, 1)
         g.Dispose()
         Return bm
     End Function
 
-    '印刷ページ：1/100 インチ単位で 0.64 倍、左端 50、上端 45 に置く（ポイント単位で描く）
+    '印刷ページ：画面の 0.64 倍（1/100 インチ単位）で左端 50、上端 45 に置く。罫線・文字・図が同じ単位に
+    'なるよう、ページの単位はポイント（1/100 インチ = 0.72 ポイント）にして描く
     Sub Print_Sheet(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         e.Graphics.PageUnit = GraphicsUnit.Point
         e.Graphics.TranslateTransform((50 - 10 * 0.64) * 0.72, 45 * 0.72)
