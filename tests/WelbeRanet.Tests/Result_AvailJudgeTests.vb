@@ -49,7 +49,7 @@ Friend Module ReportFlow
     End Sub
 
     ''' <summary>A glass-spec filler: size w x h, then "ControlName=item or text" choices.</summary>
-    Function Pane(w As String, h As String, ParamArray choices() As String) As Action(Of set_glass_spec)
+    Function Spec_pane(w As String, h As String, ParamArray choices() As String) As Action(Of set_glass_spec)
         Return Sub(gs)
                    gs.GlassWTextBox.Text = w
                    gs.GlassHTextBox.Text = h
@@ -65,7 +65,7 @@ Public Class Result_AvailJudgeTests
     <Fact>
     Sub Calc_DrawsEachPanesLoadsOnTheReport()
         WithProgram(Sub(intro)
-                        Run_report(Of Result_AvailJudge)(1, 1, 2, {Pane("1500", "2000"), Pane("1500", "1100")},
+                        Run_report(Of Result_AvailJudge)(1, 1, 2, {Spec_pane("1500", "2000"), Spec_pane("1500", "1100")},
                             Sub(r)
                                 Assert.NotNull(r.AvailJudgePictureBox.Image)
                                 Assert.Equal(r.AvailJudgePictureBox.Height, r.ClipPictureBox.Height)

@@ -18,7 +18,7 @@ Public Class Result_AvailJudge_EPG_PFGTests
                         Write_plate_table()
                         Program.EpgPfg_Data_File = "Dg_file3.dat"
                         EP_out.EpgPfg_DTREAD()
-                        Run_report(Of Result_AvailJudge_EPG_PFG)(1, 4, 2, {Pane("1500", "2000", "GlassThickComboBox1=8", "SupTypeComboBox=B1"), Pane("1500", "1100", "GlassThickComboBox1=6", "KindComboBox2=強　化", "GlassThickComboBox2=6", "GapKind1ComboBox=空気層", "GapThickTextBox1=12", "SupTypeComboBox=B1")},
+                        Run_report(Of Result_AvailJudge_EPG_PFG)(1, 4, 2, {Spec_pane("1500", "2000", "GlassThickComboBox1=8", "SupTypeComboBox=B1"), Spec_pane("1500", "1100", "GlassThickComboBox1=6", "KindComboBox2=強　化", "GlassThickComboBox2=6", "GapKind1ComboBox=空気層", "GapThickTextBox1=12", "SupTypeComboBox=B1")},
                             Sub(r)
                                 Assert.NotNull(r.AvailJudgePictureBox.Image)
                                 For k = 0 To 1

@@ -2,7 +2,7 @@ Public Class Result_ReqThickTests
     <Fact>
     Sub Calc_DrawsRequiredThicknessesAndCrossesWhereNoneWasFound()
         WithProgram(Sub(intro)
-                        Run_report(Of Result_ReqThick)(1, 1, 0, {Pane("1500", "2000"), Pane("1500", "1100", "KindComboBox2=強　化", "GlassThickComboBox2=6", "GapKind1ComboBox=空気層", "GapThickTextBox1=12")},
+                        Run_report(Of Result_ReqThick)(1, 1, 0, {Spec_pane("1500", "2000"), Spec_pane("1500", "1100", "KindComboBox2=強　化", "GlassThickComboBox2=6", "GapKind1ComboBox=空気層", "GapThickTextBox1=12")},
                             Sub(r)
                                 Assert.NotNull(r.ReqThickPictureBox.Image)
                                 For Each iin In {0, 1, 3, 4}

@@ -2,7 +2,7 @@ Public Class Result_ReqThick_ribTests
     <Fact>
     Sub Calc_DrawsThicknessesAndRibWidthsForEveryBalconyZone()
         WithProgram(Sub(intro)
-                        Run_report(Of Result_ReqThick_rib)(2, 6, 0, {Pane("1500", "2000", "RibThickTextBox=19"), Pane("1500", "1100", "RibThickTextBox=15")},
+                        Run_report(Of Result_ReqThick_rib)(2, 6, 0, {Spec_pane("1500", "2000", "RibThickTextBox=19"), Spec_pane("1500", "1100", "RibThickTextBox=15")},
                             Sub(r)
                                 Assert.NotNull(r.ReqThickPictureBox.Image)
                                 For k = 0 To 1
