@@ -3,21 +3,21 @@ Partial Public Class Result_AvailJudge_BM_wall
 
     Friend WithEvents ClipPictureBox As System.Windows.Forms.PictureBox
 
-    Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackButton.Click
 
         ' The back button returns to the calculation condition step, the same as its menu item.
         Result_back3()
     End Sub
-    Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
 
         Result_back1()
     End Sub
-    Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
 
         Result_back2()
     End Sub
 
-    Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
 
         Result_back3()
 
@@ -65,7 +65,7 @@ Partial Public Class Result_AvailJudge_BM_wall
 
     End Sub
     '完全コピー
-    Private Sub ClipToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClipToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClipToolStripMenuItem.Click
 
 
         ' True keeps the image on the clipboard after the application exits.
@@ -124,7 +124,7 @@ Partial Public Class Result_AvailJudge_BM_wall
         'クリップボードからデータを取り出す
         Dim d As System.Windows.Forms.IDataObject = Clipboard.GetDataObject
         ' The image goes through the clipboard, which replaces whatever the user had copied. If no
-        ' bitmap is available there, nothing is written and the deleted file stays gone.
+        ' bitmap is available there, the image handed to it is saved instead.
         If d.GetDataPresent(System.Windows.Forms.DataFormats.Bitmap) Then
             'Bitmap形式データを取り出す
             Dim img As Image = _
@@ -132,6 +132,8 @@ Partial Public Class Result_AvailJudge_BM_wall
 
             img.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
 
+        Else
+            ClipPictureBox.Image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
 
     End Sub

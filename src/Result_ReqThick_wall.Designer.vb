@@ -4,6 +4,7 @@ Partial Public Class Result_ReqThick_wall
 
     Public Sub New()
         InitializeComponent()
+        ' Joins the pieces' file-save handler to its menu item.
         AddHandler FileToolStripMenuItem.Click, AddressOf FileToolStripMenuItem_Click
     End Sub
 
@@ -206,10 +207,12 @@ Partial Public Class Result_ReqThick_wall
     Friend WithEvents CloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
     Dim stringFormat1 As New System.Drawing.StringFormat
+    ' Result_display fills the background from these before it sets them: they start at the
+    ' result box's size.
     Private PicBox_W As Integer = 1110
     Private PicBox_bottom As Integer = 20000
     Private ns, ne, nnn As Integer
-    Private dispThickFlag As Integer
+    Private dispThickFlag As Integer       ' set to 1 per row by the report routines, 0 when a pane shows ××
 
     Private Sub Result_ReqThick_wall_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

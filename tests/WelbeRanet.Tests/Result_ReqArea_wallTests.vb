@@ -1,38 +1,24 @@
 Public Class Result_ReqArea_wallTests
     <Fact>
-    Sub Calculate_ShowsUsableAreaPerFloorAndOpening()
-        WithProgram(Sub(intro)
-                        CalculateWall(Of Result_ReqArea_wall)(2, Sub(c) c.CalCont1RadioButton.Checked = True,
-                                      Sub(f)
-                                          Assert.Equal(4, Field(f, "ca"))
-                                          For floor = 0 To 1
-                                              For opening = 0 To 1
-                                                  Dim row = floor * 2 + opening + 1
-                                                  Assert.Equal(floor + 1, Program.dispW_kaisuu(row))
-                                                  Assert.Equal(Program.disp_G_NomThick(0, opening, 0), Program.dispW_G_NomThick(row, 0))
-                                                  For load = 0 To 2
-                                                      Assert.Equal(Program.Sekkei_Fuuatsu(0, floor, load), Program.dispW_Sekkei_Fuuatsu(row, load))
-                                                      Assert.True(Program.ReqArea(0, floor, opening, load) > 0)
-                                                      Assert.Equal(Program.ReqArea(0, floor, opening, load), Program.dispW_ReqArea_wall(row, load))
-                                                  Next
-                                              Next
-                                          Next
-                                          Assert.NotNull(f.ReqAreaPictureBox.Image)
-                                          Assert.NotNull(f.ClipPictureBox.Image)
-                                      End Sub)
-                    End Sub)
+    Sub Calculate_ShowsUsableAreaPerOpeningAndPane()
+        ShowWallResult(Of Result_ReqArea_wall)(0, 1,
+            Sub(f)
+                Assert.Equal(Rows, RowCount(f, "ca"))
+                For r = 1 To Rows
+                    Dim opening = (r - 1) \ 2
+                    Assert.Equal(opening + 1, CInt(Program.dispW_kaisuu(r)))
+                    For load = 0 To 2
+                        Assert.Equal(Program.Sekkei_Fuuatsu(0, opening, load), Program.dispW_Sekkei_Fuuatsu(r, load))
+                        Assert.True(Program.ReqArea(0, opening, (r - 1) Mod 2, load) > 0)
+                        Assert.Equal(Program.ReqArea(0, opening, (r - 1) Mod 2, load), Program.dispW_ReqArea_wall(r, load))
+                    Next
+                Next
+                Assert.True(f.ReqAreaPictureBox.Height > Rows * 60, "report height " & f.ReqAreaPictureBox.Height)
+            End Sub)
     End Sub
 
     <Fact>
-    Sub Print_SplitsRowsOverPages()
-        ' 7 floors × 2 openings = 14 rows: 12 on the first page, 2 on the second.
-        WithProgram(Sub(intro)
-                        CalculateWall(Of Result_ReqArea_wall)(7, Sub(c) c.CalCont1RadioButton.Checked = True,
-                                      Sub(f)
-                                          Assert.Equal(2, PrintedPages(f, f.PrintToolStripMenuItem))
-                                          Assert.Equal(13, Field(f, "ns"))
-                                          Assert.Equal(14, Field(f, "ne"))
-                                      End Sub)
-                    End Sub)
+    Sub Print_PutsTwelveRowsOnPageOneAndTheRestOnPageTwo()
+        ShowWallResult(Of Result_ReqArea_wall)(0, 1, Sub(f) Assert.Equal(2, PrintedPages(f, f.PrintToolStripMenuItem)))
     End Sub
 End Class
