@@ -8,13 +8,6 @@ Partial Public Class Result_AvailJudge_DPG_wall
     Dim PicBox_W, PicBox_bottom, ns, ne, nnn, CardNum_kt_row, notes_Flag As Integer
 End Class
 
-' Result_AvailJudge_EPG_PFG_wall — issue "Result_AvailJudge_EPG_PFG_wall: write its main part so the summary report opens and works"
-Partial Public Class Result_AvailJudge_EPG_PFG_wall
-    Friend WithEvents AvailJudgePictureBox As System.Windows.Forms.PictureBox
-    Dim stringFormat1 As StringFormat
-    Dim PicBox_W, PicBox_bottom, ninzu, w_flow As Integer
-End Class
-
 ' Result_AvailJudge_Top — issue "Result_AvailJudge_Top: write its report routines (screen, clipboard copy, printed page)"
 Partial Public Class Result_AvailJudge_Top
     Private Sub Result_display()

@@ -408,10 +408,10 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
         Dim mx21 As Single
 
 
-        ' One row per pane entry, ii from 1 to ninzu, each dxy4F = 50 tall below x21C = 320. The
+        ' One row per pane entry, ii from 1 to cj, each dxy4F = 50 tall below x21C = 320. The
         ' row center is x21C + (ii - 0.5) * dxy4F; for ii = 1 that is (320 + 370) / 2 = 345. If
-        ' ninzu is below 1 the body never runs and mx21 stays 0.
-        For ii As Integer = 1 To ninzu
+        ' cj is below 1 the body never runs and mx21 stays 0.
+        For ii As Integer = 1 To cj
 
             g.DrawString(ii, New Font(font_style, Font_size_A3), Brushes.Black, (xx2 + xx2A) / 2, (x21C + (ii - 1) * dxy4F + x21C + ii * dxy4F) / 2, stringFormat1)
             g.DrawString(WelbeRa.dispW_kaisuu(ii), New Font(font_style, Font_size_A3), Brushes.Black, (xx2A + xx2B) / 2, (x21C + (ii - 1) * dxy4F + x21C + ii * dxy4F) / 2, stringFormat1)
@@ -854,7 +854,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
 
         Dim my7 As Single
 
-        For g_no As Integer = 1 To ninzu
+        For g_no As Integer = 1 To cj
             ' Result rows are dxy4J = 40 tall from mx21P4. Single values sit at the row center,
             ' and paired values at the center minus and plus 10 (dxy4J / 4). g_no is drawn through
             ' implicit Integer-to-String conversion, which Option Strict On would reject.
@@ -923,7 +923,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
             End If
 
             g.DrawLine(New Pen(Color.Black), mx21Q0, mx21P4 + g_no * dxy4J, mx21Q16, mx21P4 + g_no * dxy4J)  ' 行ごとに横線
-            ' my7 holds the last row's bottom. It stays 0 when ninzu is below 1, and the notes
+            ' my7 holds the last row's bottom. It stays 0 when cj is below 1, and the notes
             ' then start at y = 20.
             my7 = mx21P4 + g_no * dxy4J
 

@@ -3,8 +3,8 @@ Imports System.Drawing.Printing
 Partial Public Class Result_AvailJudge_EPG_PFG_wall
 
     Dim cj As Integer
-    Dim maxPage As Integer
-    Dim c1, c2 As Integer
+    Dim maxPage As Integer = 1000
+    Dim c1 As Integer = 12, c2 As Integer = 16
     Dim np As Integer
 
 
@@ -100,7 +100,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
     End Sub
 
     '閉じるメニュー阿を押し入れた時
-    Private Sub CloseToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CloseToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CloseToolStripMenuItem.Click
         Me.Close()
     End Sub
 
@@ -108,7 +108,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
     'プレビューの印刷メニューを押され時
 
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As Object, _
-                                                 ByVal e As EventArgs)
+                                                 ByVal e As EventArgs) Handles PrintToolStripMenuItem.Click
 
         ' Page i holds up to c1 + c2*i rows, so the first page takes c1 rows and each later page
         ' c2 more. With c1=10, c2=20 and cj=25, i=0 fails (25>10) and i=1 fits (25<=30), so np=2.

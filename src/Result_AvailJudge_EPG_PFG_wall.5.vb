@@ -440,10 +440,10 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
         If p = 1 Then
             ns = 1
         End If
-        ' The last page is cut at w_flow. If ns is already past w_flow, ns > ne and both row loops
+        ' The last page is cut at cj. If ns is already past cj, ns > ne and both row loops
         ' run zero times.
-        If (ne >= w_flow) Then
-            ne = w_flow
+        If (ne >= cj) Then
+            ne = cj
         End If
 
         ' Keeps its default of 0 when the loop below runs zero times, so the closing vertical

@@ -9,22 +9,22 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
     '前に戻るボタンの設定
 
     Private Sub BackButton_Click(ByVal sender As System.Object, _
-                                         ByVal e As System.EventArgs)
+                                         ByVal e As System.EventArgs) Handles BackButton.Click
         Result_back3()
     End Sub
 
     Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, _
-                                                 ByVal e As System.EventArgs)
+                                                 ByVal e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
         Result_back1()
     End Sub
 
     Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, _
-                                                 ByVal e As System.EventArgs)
+                                                 ByVal e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
         Result_back2()
     End Sub
 
     Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, _
-                                                 ByVal e As System.EventArgs)
+                                                 ByVal e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
         Result_back3()
     End Sub
 
@@ -69,7 +69,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
 
 
     Private Sub ClipToolStripMenuItem_Click_1(ByVal sender As System.Object, _
-                                            ByVal e As System.EventArgs)
+                                            ByVal e As System.EventArgs) Handles ClipToolStripMenuItem.Click
         ' True keeps the image on the clipboard after the application exits.
         Clipboard.SetDataObject(ClipPictureBox.Image, True)
     End Sub

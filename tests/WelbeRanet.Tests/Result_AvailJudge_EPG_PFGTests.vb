@@ -1,6 +1,6 @@
 Public Class Result_AvailJudge_EPG_PFGTests
     ''' <summary>A small Dg_file3.dat in EP_out.EpgPfg_DTREAD's order: edge positions 0..38, curves rising with them, weights 1.</summary>
-    Private Sub Write_plate_table()
+    Friend Shared Sub Write_plate_table()
         Using w As New IO.BinaryWriter(IO.File.Create("Dg_file3.dat"))
             For Each part In {New Integer() {21, 20 * 6, 21 * 6 * 20 * 9 * 6}, New Integer() {13, 7 * 7, 6 * 13 * 9 * 7 * 7}}
                 For i = 0 To 38 : w.Write(CSng(i)) : Next

@@ -10,8 +10,11 @@ Imports System.Reflection
 Friend Module WallSummaryRun
     Friend Const Rows As Integer = 20
 
-    ''' <summary>Runs the path with the given support and calculation content; act sees the open result form.</summary>
-    Sub ShowWallResult(Of T As Form)(suppMethod As Integer, calcContent As Integer, act As Action(Of T))
+    ''' <summary>
+    ''' Runs the path with the given support and calculation content; act sees the open result form.
+    ''' edition, if given, runs first behind the edition check (plus-edition flags and tables).
+    ''' </summary>
+    Sub ShowWallResult(Of T As Form)(suppMethod As Integer, calcContent As Integer, act As Action(Of T), Optional edition As Action = Nothing)
         Dim failure As Exception = Nothing
         Dim shown As Boolean
         ' Exceptions inside the nested dialogs are kept and thrown once every dialog has closed.
@@ -24,6 +27,7 @@ Friend Module WallSummaryRun
                     End Sub
         WithProgram(
             Sub(intro)
+                If edition IsNot Nothing Then edition()
                 Using part As New select_calc_part
                     part.Show()
                     part.CalcPart1RadioButton.Checked = True
