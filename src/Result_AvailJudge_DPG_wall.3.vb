@@ -471,8 +471,8 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
         Dim TG_l As Single
         ' Rows are numbered from 1, so every per-row array is read from index 1 up to
-        ' CardNum_kt_row. With zero rows the loop body does not run.
-        For j As Integer = 1 To CardNum_kt_row Step 1
+        ' cj. With zero rows the loop body does not run.
+        For j As Integer = 1 To cj Step 1
             'ここから行末までが繰り返しの処理
 
             e.DrawString(j, New System.Drawing.Font(fontName, fnt1), System.Drawing.Brushes.Black, (TG0_base + TG1_base) / 2, (TGt4_base + (j - 1) * cond_h + TGt4_base + j * cond_h) / 2, stringFormat1)
@@ -769,7 +769,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
         Dim G_l As Single = 0
 
-        For j As Integer = 1 To CardNum_kt_row Step 1
+        For j As Integer = 1 To cj Step 1
             'ここから行末までが繰り返しの処理
 
             e.DrawString(j, New System.Drawing.Font(fontName, fnt1), System.Drawing.Brushes.Black, (G0_base + G1_base) / 2, (Gt5_base + (j - 1) * cond2_gdo_h_w + Gt5_base + j * cond2_gdo_h_w) / 2, stringFormat1)

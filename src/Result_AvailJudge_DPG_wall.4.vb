@@ -5,10 +5,10 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
     '印刷用変数
     Private cj As Integer                     '表タイトル付加後の行数
-    Private DPG_notes() As String             '許容応力度計算結果表：備考
-    Private maxPage As Integer                '印刷最大ページ数
-    Private c1 As Integer                     '１ページ目の行数
-    Private c2 As Integer                     '２ページ目以降の行数
+    Private DPG_notes(2500) As String         '許容応力度計算結果表：備考
+    Private maxPage As Integer = 1000         '印刷最大ページ数
+    Private c1 As Integer = 12                '１ページ目の行数
+    Private c2 As Integer = 16                '２ページ目以降の行数
 
     Private np As Integer                     '印刷ページ
 
@@ -110,7 +110,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
     End Sub
 
-    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
         Dim i As Integer
         For i = 0 To maxPage
             ' Page 1 holds c1 rows and each later page holds c2. For example, with c1=20, c2=30
@@ -133,7 +133,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
     End Sub
 
 
-    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
         Me.Close()
     End Sub
 

@@ -4,19 +4,19 @@ Partial Public Class Result_AvailJudge_DPG_wall
     Friend WithEvents ClipPictureBox As System.Windows.Forms.PictureBox
 
     ' データボタン、その他メニュー関連
-    Private Sub BackButton_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BackButton_Click(sender As System.Object, e As System.EventArgs) Handles BackButton.Click
         Result_back3()
 
     End Sub
-    Private Sub BackCalcPartToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BackCalcPartToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
         Result_back1()
 
     End Sub
-    Private Sub BackWindLoadToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BackWindLoadToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
         Result_back2()
 
     End Sub
-    Private Sub BackCalCondToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BackCalCondToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
         Result_back3()
 
     End Sub
@@ -46,7 +46,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
         set_calc_condition.ShowDialog()
         set_calc_condition.Dispose()    'フォームを破棄
     End Sub
-    Private Sub ClipToolStripMenuItem_Click_1(sender As System.Object, e As System.EventArgs)
+    Private Sub ClipToolStripMenuItem_Click_1(sender As System.Object, e As System.EventArgs) Handles ClipToolStripMenuItem.Click
         Clipboard.SetDataObject(ClipPictureBox.Image, True)
     End Sub
     Private Sub FileToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)

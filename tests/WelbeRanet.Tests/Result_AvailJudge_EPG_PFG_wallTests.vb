@@ -14,11 +14,11 @@ Public Class Result_AvailJudge_EPG_PFG_wallTests
             Sub(f)
                 AssertRowsFromCalculation(RowCount(f, "cj"), f.AvailJudgePictureBox)
                 For r = 1 To Rows
-                    Dim opening = (r - 1) \ 2, pane = (r - 1) Mod 2
-                    Assert.True(Program.Strs_EPG_PFG(0, opening, pane, 0, 0, 0) > 0)
-                    Assert.Equal(Program.Strs_EPG_PFG(0, opening, pane, 0, 0, 0), Program.dispW_Strs_EPG_PFG(r, 0, 0, 0))
-                    Assert.Equal(Program.Disp_EPG_PFG(0, opening, pane, 0), Program.dispW_Disp_EPG_PFG(r, 0))
-                    Assert.Equal(Program.AvailJudgeEPG_PFG(0, opening, pane, 0), Program.dispW_AvailJudgeEPG_PFG(r, 0))
+                    Dim floor = (r - 1) \ 2, glass = (r - 1) Mod 2
+                    Assert.True(Program.Strs_EPG_PFG(0, floor, glass, 0, 0, 0) > 0)
+                    Assert.Equal(Program.Strs_EPG_PFG(0, floor, glass, 0, 0, 0), Program.dispW_Strs_EPG_PFG(r, 0, 0, 0))
+                    Assert.Equal(Program.Disp_EPG_PFG(0, floor, glass, 0), Program.dispW_Disp_EPG_PFG(r, 0))
+                    Assert.Equal(Program.AvailJudgeEPG_PFG(0, floor, glass, 0), Program.dispW_AvailJudgeEPG_PFG(r, 0))
                 Next
             End Sub, AddressOf PlusEdition)
         IO.File.Delete("Dg_file3.dat")
