@@ -207,25 +207,33 @@ Partial Public Class Result_ReqThick_wall
     Friend WithEvents CloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
     Dim stringFormat1 As New System.Drawing.StringFormat
-    ' Result_display fills the background from these before it sets them: they start at the
-    ' result box's size.
-    Private PicBox_W As Integer = 1110
-    Private PicBox_bottom As Integer = 20000
+    Private PicBox_W As Integer
+    Private PicBox_bottom As Integer
     Private ns, ne, nnn As Integer
     Private dispThickFlag As Integer       ' set to 1 per row by the report routines, 0 when a pane shows ××
 
     Private Sub Result_ReqThick_wall_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        ' A fixed border stops resizing, since every control sits at a fixed position set in the
+        ' designer.
         Me.FormBorderStyle = FormBorderStyle.FixedSingle
         Me.DesktopLocation = New Point(WelbeRa.LX, WelbeRa.LY)
 
         Set_Flow_Image()
         wall_kekka_matome()
 
+        ' Parks the box at 10000,10000, far outside the client area, so it never shows on screen
+        ' while it stays on the form.
         ClipPictureBox.Location = New Point(10000, 10000)
+        ' Result_display fills the background from PicBox_W and PicBox_bottom before it sets them,
+        ' so they start at the result box's size.
+        PicBox_W = ReqThickPictureBox.Width
+        PicBox_bottom = ReqThickPictureBox.Height
         Call Result_display()
         Call Result_display_Clip()
 
+        ' Focus goes to the auto-scrolling panel so the mouse wheel and arrow keys scroll the
+        ' 20000-pixel-tall result box straight away.
         Panel1.Focus()
 
     End Sub
