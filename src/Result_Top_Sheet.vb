@@ -158,13 +158,14 @@ Module Result_Top_Sheet
                 For p As Integer = 0 To Math.Min(CInt(WelbeRa.Num_glass(0, k)), 2)
                     Cell(g, WelbeRa.disp_G_name2(0, k, p, 0), x(4 + 2 * p), x(5 + 2 * p), y, y + dy)
                     Cell(g, WelbeRa.disp_G_name2(0, k, p, 1), x(4 + 2 * p), x(5 + 2 * p), y + dy, y + 2 * dy)
-                    Cell(g, WelbeRa.disp_G_NomThick(0, k, p), x(4 + 2 * p), x(5 + 2 * p), y + 2 * dy, y + 3 * dy)
+                    Cell(g, If(WelbeRa.K_G_Thick_No(0, k, p) = -2, "計算", CStr(WelbeRa.disp_G_NomThick(0, k, p))), x(4 + 2 * p), x(5 + 2 * p), y + 2 * dy, y + 3 * dy)
                     If p < WelbeRa.Num_glass(0, k) Then
                         Cell(g, WelbeRa.disp_G_G_gap(0, k, p), x(5 + 2 * p), x(6 + 2 * p), y, y + 2 * dy)
                         If WelbeRa.disp_G_G_gap(0, k, p) = "A" Then Cell(g, WelbeRa.K_G_Air_m(0, k, p), x(5 + 2 * p), x(6 + 2 * p), y + 2 * dy, y + 3 * dy)
                     End If
                 Next
-                Cell(g, Format(WelbeRa.G_mass(k, 0), WelbeRa.Format0) & If(WelbeRa.Num_glass(0, k) > 0, " / " & Format(WelbeRa.G_mass(k, 1), WelbeRa.Format0), ""), x(9), x(10), y, y + 3 * dy)
+                ' 必要板厚（Cal_No 0）の自重は荷重ケースごとに違うので、荷重の表の方に出す
+                If WelbeRa.Cal_No <> 0 Then Cell(g, Format(WelbeRa.G_mass(k, 0), WelbeRa.Format0) & If(WelbeRa.Num_glass(0, k) > 0, " / " & Format(WelbeRa.G_mass(k, 1), WelbeRa.Format0), ""), x(9), x(10), y, y + 3 * dy)
                 If sup_h IsNot Nothing Then Cell(g, sup(k), x(10), x(11), y, y + 3 * dy)
                 y = y + 3 * dy
             End If
