@@ -132,11 +132,3 @@ Partial Public Class Result_AvailJudge_Top_DPG
     Private Sub Result_display_Clip()
     End Sub
 End Class
-
-' Result_AvailJudge_Top_EPG_PFG — issue "Result_AvailJudge_Top_EPG_PFG: write its report routines, PrintForm and its Print/Close handlers"
-Partial Public Class Result_AvailJudge_Top_EPG_PFG
-    Private Sub Result_display()
-    End Sub
-    Private Sub Result_display_Clip()
-    End Sub
-End Class

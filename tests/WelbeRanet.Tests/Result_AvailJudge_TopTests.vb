@@ -12,9 +12,10 @@ Public Class Result_AvailJudge_TopTests
     ''' enters pane 1 (float 6) and pane 2 (float 5 + air 6 + tempered 5), arms inspect for the
     ''' result form T and presses 計算.
     ''' </summary>
-    Friend Shared Sub RunTopLight(Of T As Form)(siji As Func(Of set_calc_condition, RadioButton), cal As Func(Of set_calc_condition, RadioButton), spec As Action(Of set_glass_spec, Integer), inspect As Action(Of T))
+    Friend Shared Sub RunTopLight(Of T As Form)(siji As Func(Of set_calc_condition, RadioButton), cal As Func(Of set_calc_condition, RadioButton), spec As Action(Of set_glass_spec, Integer), inspect As Action(Of T), Optional plus As Boolean = False)
         Dim failure As Exception = Nothing
         WithProgram(Sub(intro)
+                        If plus Then PlusEdition()
                         Using part As New select_calc_part
                             part.Show()
                             part.CalcPart4RadioButton.Checked = True
@@ -70,6 +71,34 @@ Public Class Result_AvailJudge_TopTests
             gs.KindComboBox2.SelectedIndex = 2
             gs.GlassThickComboBox2.SelectedIndex = 1
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The plus edition, from behind the edition check: its flag and a small EPG/PFG plate table in
+    ''' EP_out.EpgPfg_DTREAD's order (abscissae 0, 10, .., 380; curves rising with the abscissa;
+    ''' weights 1), read as WelbeRa_Load reads it in that edition.
+    ''' </summary>
+    Friend Shared Sub PlusEdition()
+        Program.Lorsanor_Flag = 0
+        Program.EpgPfg_Data_File = IO.Path.Combine(IO.Path.GetTempPath(), "welbera_Dg_file3.dat")
+        Using w As New IO.BinaryWriter(IO.File.Create(Program.EpgPfg_Data_File))
+            For Each t In {({21, 20 * 6, 21 * 6 * 20 * 9 * 6}), ({13, 7 * 7, 6 * 13 * 9 * 7 * 7})}
+                For i = 0 To 38
+                    w.Write(CSng(i * 10))
+                Next
+                For o = 1 To t(0)
+                    For i = 0 To 38
+                        For v = 1 To t(1)
+                            w.Write(CSng((i + 1) / 10))
+                        Next
+                    Next
+                Next
+                For v = 1 To t(2)
+                    w.Write(1.0F)
+                Next
+            Next
+        End Using
+        EP_out.EpgPfg_DTREAD()
     End Sub
 
     ''' <summary>The report's printed page as text, all white space taken out.</summary>

@@ -1,0 +1,29 @@
+Public Class Result_AvailJudge_Top_EPG_PFGTests
+
+    ''' <summary>The two panes of Result_AvailJudge_TopTests, held by EPG fittings of the first type.</summary>
+    Shared Sub EpgPanes(gs As set_glass_spec, pane As Integer)
+        Result_AvailJudge_TopTests.TwoPanes(gs, pane)
+        gs.SupTypeComboBox.SelectedIndex = 0
+    End Sub
+
+    <Fact>
+    Sub AvailJudgeTopEpg_ShowsEachPanesCasesAsCalculated()
+        Result_AvailJudge_TopTests.RunTopLight(Of Result_AvailJudge_Top_EPG_PFG)(
+            Function(c) c.SuppMethod4RadioButton, Function(c) c.CalCont2RadioButton, AddressOf EpgPanes,
+            Sub(f)
+                Dim text As String = Result_AvailJudge_TopTests.PrintedText(f)
+                Dim P = Program
+                For k = 0 To 1
+                    Assert.Contains(P.disp_EPG_type(0, k), text)
+                    For c = 0 To 4
+                        For n = 0 To If(c = 0, 2, 0) Step 2
+                            Assert.Contains(Case_Name(c, n) & Format(P.disp_SHG_PP(k, c), "0") & Format(P.disp_SHG_PT(k, c, 0, n), "0") &
+                                Format(P.disp_SHG_ST(k, c, 0, n), "0.0") & "(" & Format(P.disp_SHG_SYT(k, c, 0, n), "0.0") & ")" &
+                                Format(P.disp_SHG_DISPT(k, c, 0, n), "0.0") & "(" & Format(P.Disp_KY_EPG_PFG(0, 0, k, 0), "0.0") & ")", text)
+                        Next
+                    Next
+                Next
+            End Sub, plus:=True)
+    End Sub
+
+End Class
