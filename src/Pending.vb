@@ -28,15 +28,3 @@ Partial Public Class Result_ReqThick_wall
     Dim stringFormat1 As StringFormat
     Dim PicBox_W, PicBox_bottom, ns, ne, nnn, dispThickFlag As Integer
 End Class
-
-
-
-
-
-' Result_AvailJudge_Top_DPG — issue "Result_AvailJudge_Top_DPG: write its report routines, PrintForm and its Print/Close handlers"
-Partial Public Class Result_AvailJudge_Top_DPG
-    Private Sub Result_display()
-    End Sub
-    Private Sub Result_display_Clip()
-    End Sub
-End Class

@@ -10,7 +10,7 @@ Public Class PlanarCalTests
     ''' DG_file1.dat in Planar_Cal's record layout: 9 Singles Ddd, Short Ii1 (support),
     ''' Single Dd2 (side ratio), Short Ii2, 44 bytes. Ddd(0..2) = hole, edge, deflection.
     ''' </summary>
-    Private Shared Sub WriteTable()
+    Friend Shared Sub WriteTable()
         Using w As New BinaryWriter(File.Create("DG_file1.dat"))
             For Each r In {New Single() {0, 1, 1.0F, 0.5F, 0.05F}, New Single() {0, 2, 3.0F, 2.5F, 0.07F},
                            New Single() {1, 1, 9, 9, 9}, New Single() {1, 2, 9, 9, 9}}

@@ -74,12 +74,14 @@ Public Class Result_AvailJudge_TopTests
     End Sub
 
     ''' <summary>
-    ''' The plus edition, from behind the edition check: its flag and a small EPG/PFG plate table in
-    ''' EP_out.EpgPfg_DTREAD's order (abscissae 0, 10, .., 380; curves rising with the abscissa;
-    ''' weights 1), read as WelbeRa_Load reads it in that edition.
+    ''' The plus edition, from behind the edition check: its flag, PlanarCalTests' DPG table and a
+    ''' small EPG/PFG plate table in EP_out.EpgPfg_DTREAD's order (abscissae 0, 10, .., 380; curves
+    ''' rising with the abscissa; weights 1), read as WelbeRa_Load reads it in that edition.
     ''' </summary>
     Friend Shared Sub PlusEdition()
         Program.Lorsanor_Flag = 0
+        Program.Plan_Data_File = "DG_file1.dat"
+        PlanarCalTests.WriteTable()
         Program.EpgPfg_Data_File = IO.Path.Combine(IO.Path.GetTempPath(), "welbera_Dg_file3.dat")
         Using w As New IO.BinaryWriter(IO.File.Create(Program.EpgPfg_Data_File))
             For Each t In {({21, 20 * 6, 21 * 6 * 20 * 9 * 6}), ({13, 7 * 7, 6 * 13 * 9 * 7 * 7})}

@@ -1,0 +1,73 @@
+Partial Public Class Result_AvailJudge_Top_DPG
+    Inherits System.Windows.Forms.Form
+
+    Private Sub CloseToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
+    Private Sub PrintToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
+        ' Set before the dialog opens, so the print date changes even when the user cancels
+        ' printing.
+        My.Forms.WelbeRa.PrintDate = DateTime.Now
+        Me.PrintForm()
+    End Sub
+    Public Sub PrintForm()
+        Dim pd = New Drawing.Printing.PrintDocument()
+
+        ' Attached before Print, which raises PrintPage.
+        AddHandler pd.PrintPage, AddressOf Me.pd_PrintPage
+
+        Dim ppd = New PrintDialog
+        ppd.Document = pd
+
+        ' Cancelling the dialog prints nothing.
+        If ppd.ShowDialog() = DialogResult.OK Then
+            pd.Print()
+        End If
+
+    End Sub
+
+    '計算結果を画面に表示（灰色の地）
+    Private Sub Result_display()
+        AvailJudgePictureBox.Image = Top_Sheet(AvailJudgePictureBox, Color.FromArgb(255, 242, 242, 242), AddressOf Draw_Sheet)
+    End Sub
+
+    'クリップボード・ファイル用（白の地）
+    Private Sub Result_display_Clip()
+        ClipPictureBox.Image = Top_Sheet(ClipPictureBox, Color.White, AddressOf Draw_Sheet)
+    End Sub
+
+    Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        Top_Print(e, AddressOf Draw_Sheet)
+    End Sub
+
+    ''' <summary>
+    ''' DPG の使用可否判定のシート。ガラス k ごとに荷重ケース j 0～4、ケース 0 は副ケース jj 0 と 2
+    ''' の行で、Top_Plan_KaHi_Cal（Plan_Stress_Disp_Cal）の結果（設計荷重、穴部とエッジの応力と
+    ''' 許容応力、たわみとその目安 Disp_KY_DPG、判定 AvailJudgeDPG）を描く。支持欄は支持点数。
+    ''' </summary>
+    Private Function Draw_Sheet(g As Graphics) As Single
+        Dim y As Single = Top_Head(g, {"支持", "点数", "[点]"}, Function(n) WelbeRa.Plan_Siji_Name(WelbeRa.K_G_Siji(0, n)))
+        Dim rows As New List(Of String())
+        For k = 0 To 4
+            If WelbeRa.Calc_Flag(0, k) = 1 Then
+                For j = 0 To 4
+                    For jj As Integer = 0 To If(j = 0, 2, 0) Step 2
+                        Dim r As String() = {If(j + jj = 0, CStr(k + 1), ""), Case_Name(j, jj), Format(WelbeRa.disp_SHG_PP(k, j), WelbeRa.Format0), Format(WelbeRa.disp_SHG_PT(k, j, 0, jj), WelbeRa.Format0), "", "",
+                            Format(WelbeRa.disp_SHG_DISPT(k, j, 0, jj), WelbeRa.Format1) & " (" & Format(WelbeRa.Disp_KY_DPG(0, 0, k, j), WelbeRa.Format1) & ")", WelbeRa.AvailJudgeDPG(0, 0, k, j, jj)}
+                        For h As Integer = 0 To 1
+                            r(4 + h) = Format(WelbeRa.disp_SHG_ST(k, j, h, jj), WelbeRa.Format1) & " (" & Format(WelbeRa.disp_SHG_SYT(k, j, h, jj), WelbeRa.Format1) & ")"
+                        Next
+                        rows.Add(r)
+                    Next
+                Next
+            End If
+        Next
+        y = Table(g, 10, y + 20, {30, 90, 60, 60, 100, 100, 100, 40},
+                  {{"No.", "荷重ケース", "風圧力", "設計荷重", "応力（許容値）", "応力（許容値）", "たわみ（目安）", "判定"},
+                   {"", "", "", "", "穴部", "エッジ", "", ""},
+                   {"", "", "[N/m2]", "[N/m2]", "[MPa]", "[MPa]", "[mm]", ""}}, rows)
+        Return Top_Notes(g, y, {2, 3, 5, 29}, {12, 15})
+    End Function
+
+End Class
