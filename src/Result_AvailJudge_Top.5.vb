@@ -27,7 +27,7 @@ Partial Public Class Result_AvailJudge_Top
             If WelbeRa.Calc_Flag(0, k) = 1 Then
                 For Wi As Integer = 0 To 4
                     For j = 0 To If(Wi = 0, 2, 0)
-                        Dim r As String() = {If(Wi + j = 0, CStr(k + 1), ""), Case_Name(Wi, j), Format(WelbeRa.disp_SHG_PP(k, Wi), WelbeRa.Format0),
+                        Dim r As String() = {If(Wi + j = 0, CStr(k + 1), ""), Top_Case_Name(Wi, j), Format(WelbeRa.disp_SHG_PP(k, Wi), WelbeRa.Format0),
                             Format(WelbeRa.disp_SHG_PT(k, Wi, 0, j), WelbeRa.Format0), Format(WelbeRa.disp_SHG_K_PT(k, Wi, 0, j), WelbeRa.Format0), "-", "-", "-", "-", WelbeRa.disp_K_G_KahiT(k, Wi, 0, j)}
                         For L As Integer = 0 To If(WelbeRa.K_G_kousei(0, k) > 0, 1, 0)
                             r(5 + L) = Format(WelbeRa.disp_SHG_ST(k, Wi, L, j), WelbeRa.Format1) & " (" & Format(WelbeRa.disp_SHG_SYT(k, Wi, L, j), WelbeRa.Format1) & ")"
@@ -38,7 +38,7 @@ Partial Public Class Result_AvailJudge_Top
                 Next
             End If
         Next
-        y = Table(g, 10, y + 20, {30, 90, 60, 60, 60, 100, 100, 60, 60, 40},
+        y = Top_Table(g, 10, y + 20, {30, 90, 60, 60, 60, 100, 100, 60, 60, 40},
                   {{"No.", "荷重ケース", "風圧力", "設計荷重", "許容荷重", "応力（許容値）", "応力（許容値）", "たわみ", "たわみ", "判定"},
                    {"", "", "", "", "", "室外側", "室内側", "室外側", "室内側", ""},
                    {"", "", "[N/m2]", "[N/m2]", "[N/m2]", "[MPa]", "[MPa]", "[mm]", "[mm]", ""}}, rows)

@@ -53,7 +53,7 @@ Partial Public Class Result_AvailJudge_Top_DPG
             If WelbeRa.Calc_Flag(0, k) = 1 Then
                 For j = 0 To 4
                     For jj As Integer = 0 To If(j = 0, 2, 0) Step 2
-                        Dim r As String() = {If(j + jj = 0, CStr(k + 1), ""), Case_Name(j, jj), Format(WelbeRa.disp_SHG_PP(k, j), WelbeRa.Format0), Format(WelbeRa.disp_SHG_PT(k, j, 0, jj), WelbeRa.Format0), "", "",
+                        Dim r As String() = {If(j + jj = 0, CStr(k + 1), ""), Top_Case_Name(j, jj), Format(WelbeRa.disp_SHG_PP(k, j), WelbeRa.Format0), Format(WelbeRa.disp_SHG_PT(k, j, 0, jj), WelbeRa.Format0), "", "",
                             Format(WelbeRa.disp_SHG_DISPT(k, j, 0, jj), WelbeRa.Format1) & " (" & Format(WelbeRa.Disp_KY_DPG(0, 0, k, j), WelbeRa.Format1) & ")", WelbeRa.AvailJudgeDPG(0, 0, k, j, jj)}
                         For h As Integer = 0 To 1
                             r(4 + h) = Format(WelbeRa.disp_SHG_ST(k, j, h, jj), WelbeRa.Format1) & " (" & Format(WelbeRa.disp_SHG_SYT(k, j, h, jj), WelbeRa.Format1) & ")"
@@ -63,7 +63,7 @@ Partial Public Class Result_AvailJudge_Top_DPG
                 Next
             End If
         Next
-        y = Table(g, 10, y + 20, {30, 90, 60, 60, 100, 100, 100, 40},
+        y = Top_Table(g, 10, y + 20, {30, 90, 60, 60, 100, 100, 100, 40},
                   {{"No.", "荷重ケース", "風圧力", "設計荷重", "応力（許容値）", "応力（許容値）", "たわみ（目安）", "判定"},
                    {"", "", "", "", "穴部", "エッジ", "", ""},
                    {"", "", "[N/m2]", "[N/m2]", "[MPa]", "[MPa]", "[mm]", ""}}, rows)

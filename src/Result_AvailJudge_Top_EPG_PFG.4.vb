@@ -54,14 +54,14 @@ Partial Public Class Result_AvailJudge_Top_EPG_PFG
             If WelbeRa.Calc_Flag(0, k) = 1 Then
                 For c As Integer = 0 To 4
                     For n As Integer = 0 To If(c = 0, 2, 0) Step 2
-                        rows.Add({If(c + n = 0, CStr(k + 1), ""), Case_Name(c, n), Format(WelbeRa.disp_SHG_PP(k, c), WelbeRa.Format0), Format(WelbeRa.disp_SHG_PT(k, c, 0, n), WelbeRa.Format0),
+                        rows.Add({If(c + n = 0, CStr(k + 1), ""), Top_Case_Name(c, n), Format(WelbeRa.disp_SHG_PP(k, c), WelbeRa.Format0), Format(WelbeRa.disp_SHG_PT(k, c, 0, n), WelbeRa.Format0),
                                   Format(WelbeRa.disp_SHG_ST(k, c, 0, n), WelbeRa.Format1) & " (" & Format(WelbeRa.disp_SHG_SYT(k, c, 0, n), WelbeRa.Format1) & ")",
                                   Format(WelbeRa.disp_SHG_DISPT(k, c, 0, n), WelbeRa.Format1) & " (" & Format(WelbeRa.Disp_KY_EPG_PFG(0, 0, k, 0), WelbeRa.Format1) & ")", WelbeRa.disp_K_G_KahiT(k, c, 0, n)})
                     Next
                 Next
             End If
         Next
-        y = Table(g, 10, y + 20, {30, 90, 60, 60, 100, 100, 40},
+        y = Top_Table(g, 10, y + 20, {30, 90, 60, 60, 100, 100, 40},
                   {{"No.", "荷重ケース", "風圧力", "設計荷重", "応力（許容値）", "たわみ（目安）", "判定"},
                    {"", "", "[N/m2]", "[N/m2]", "[MPa]", "[mm]", ""}}, rows)
         Return Top_Notes(g, y, {2, 3, 5, 29}, {12, 15})

@@ -30,7 +30,7 @@ Partial Class Result_ReqThick_Top
                 For ii As Integer = 0 To 4
                     For j = 0 To If(ii = 0, 2, 0) Step If(WelbeRa.K_G_kousei(0, k) = 2, 2, 1)
                         dispThickFlag(j) = WelbeRa.CalThickTopFlag(0, 0, k, ii, j)
-                        Dim r As String() = {If(ii + j = 0, CStr(k + 1), ""), Case_Name(ii, j), Format(WelbeRa.disp_SHG_PP(k, ii), WelbeRa.Format0),
+                        Dim r As String() = {If(ii + j = 0, CStr(k + 1), ""), Top_Case_Name(ii, j), Format(WelbeRa.disp_SHG_PP(k, ii), WelbeRa.Format0),
                             Format(WelbeRa.disp_SHG_PT(k, ii, 0, j), WelbeRa.Format0), If(dispThickFlag(j) = 1, Format(WelbeRa.disp_SHG_K_PT(k, ii, 0, j), WelbeRa.Format0), "××"), "", "", "",
                             Format(WelbeRa.G_mass_reqTop(k, ii, 0, j), WelbeRa.Format0) & If(WelbeRa.K_G_kousei(0, k) > 0, " / " & Format(WelbeRa.G_mass_reqTop(k, ii, 1, j), WelbeRa.Format0), ""),
                             If(dispThickFlag(j) = 1, Format(WelbeRa.disp_SHG_ST(k, ii, 0, j), WelbeRa.Format1) & " (" & Format(WelbeRa.disp_SHG_SYT(k, ii, 0, j), WelbeRa.Format1) & ")", "××"),
@@ -46,7 +46,7 @@ Partial Class Result_ReqThick_Top
                 Next
             End If
         Next
-        y = Table(g, 10, y + 20, {30, 90, 60, 60, 60, 50, 50, 50, 80, 100, 60},
+        y = Top_Table(g, 10, y + 20, {30, 90, 60, 60, 60, 50, 50, 50, 80, 100, 60},
                   {{"No.", "荷重ケース", "風圧力", "設計荷重", "許容荷重", "板厚1", "板厚2", "板厚3", "自重", "応力（許容値）", "たわみ"},
                    {"", "", "", "", "", "室外側", "", "室内側", "", "", ""},
                    {"", "", "[N/m2]", "[N/m2]", "[N/m2]", "[ミリ]", "[ミリ]", "[ミリ]", "[N/m2]", "[MPa]", "[mm]"}}, rows, bold)

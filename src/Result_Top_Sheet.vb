@@ -12,7 +12,7 @@ Module Result_Top_Sheet
 
     ''' <summary>シートを地の色 back の Bitmap に描き、pic を内容の高さにしてその Bitmap を返す。</summary>
     Function Top_Sheet(pic As PictureBox, back As Color, draw As Func(Of Graphics, Single)) As Bitmap
-        Dim bmp As New Bitmap(x_end, 1700)
+        Dim bmp As New Bitmap(x_end, 2000)
         Dim g As Graphics = Graphics.FromImage(bmp)
         g.Clear(back)
         Sc = 1 : Ox = 0 : Oy = 0
@@ -34,26 +34,26 @@ Module Result_Top_Sheet
     End Sub
 
     ''' <summary>size ポイント（画面の 96 dpi で size * 96 / 72 ピクセル）の文字を今の縮尺で作る。</summary>
-    Function Fnt(size As Single, style As FontStyle) As Font
+    Private Function Fnt(size As Single, style As FontStyle) As Font
         Return New Font("MS UI Gothic", size * 96 / 72 * Sc, style, GraphicsUnit.World)
     End Function
 
     ''' <summary>(x, y) を左上にして文字を書く。</summary>
-    Sub Txt(g As Graphics, s As String, x As Single, y As Single, Optional size As Single = 10)
+    Private Sub Txt(g As Graphics, s As String, x As Single, y As Single, Optional size As Single = 10)
         g.DrawString(s, Fnt(size, FontStyle.Regular), Brushes.Black, Ox + x * Sc, Oy + y * Sc)
     End Sub
 
     ''' <summary>x0～x1, y0～y1 の枠の中央に文字を書く。</summary>
-    Sub Cell(g As Graphics, s As String, x0 As Single, x1 As Single, y0 As Single, y1 As Single, Optional style As FontStyle = FontStyle.Regular)
+    Private Sub Cell(g As Graphics, s As String, x0 As Single, x1 As Single, y0 As Single, y1 As Single, Optional style As FontStyle = FontStyle.Regular)
         g.DrawString(s, Fnt(10, style), Brushes.Black, Ox + (x0 + x1) / 2 * Sc, Oy + (y0 + y1) / 2 * Sc, sfC)
     End Sub
 
-    Sub Ln(g As Graphics, x0 As Single, y0 As Single, x1 As Single, y1 As Single, Optional w As Single = 1)
+    Private Sub Ln(g As Graphics, x0 As Single, y0 As Single, x1 As Single, y1 As Single, Optional w As Single = 1)
         g.DrawLine(New Pen(Color.Black, w), Ox + x0 * Sc, Oy + y0 * Sc, Ox + x1 * Sc, Oy + y1 * Sc)
     End Sub
 
     ''' <summary>左端 x0、幅 w() の列で、見出し head(段, 列) と行 rows を罫線付きで描く。戻り値は表の下端。</summary>
-    Function Table(g As Graphics, x0 As Single, y0 As Single, w() As Single, head(,) As String, rows As List(Of String()), Optional bold As List(Of Boolean()) = Nothing) As Single
+    Function Top_Table(g As Graphics, x0 As Single, y0 As Single, w() As Single, head(,) As String, rows As List(Of String()), Optional bold As List(Of Boolean()) = Nothing) As Single
         Dim xs(w.Length) As Single
         xs(0) = x0
         For c As Integer = 0 To w.Length - 1
@@ -83,7 +83,7 @@ Module Result_Top_Sheet
     End Function
 
     ''' <summary>荷重ケース Wi（0 正圧、1～4 負圧の部位）と副ケース j（0 短期、1 積雪の短期、2 積雪の長期）の名前。</summary>
-    Function Case_Name(Wi As Integer, j As Integer) As String
+    Function Top_Case_Name(Wi As Integer, j As Integer) As String
         If Wi > 0 Then Return "負圧（部位" & Wi & "）"
         Return {"正圧・短期", "積雪・短期", "積雪・長期"}(j)
     End Function
@@ -117,7 +117,7 @@ Module Result_Top_Sheet
         For Wi As Integer = 0 To 4
             peak.Add({If(Wi = 0, "正圧", "負圧（部位" & Wi & "）"), Format(WelbeRa.SHG_Cpe(Wi), WelbeRa.Format2), Format(WelbeRa.SHG_CGpi(Wi), WelbeRa.Format2), Format(WelbeRa.SHG_Cf(Wi), WelbeRa.Format2), Format(WelbeRa.SHG_PP(Wi), WelbeRa.Format0)})
         Next
-        Dim y As Single = Table(g, 650, dy, {100, 70, 70, 60, 70}, {{"ピーク風力係数", "Cpe・Gpe", "Cpi・Gpi", "Cf", "風圧力"}, {"", "", "", "", "[N/m2]"}}, peak)
+        Dim y As Single = Top_Table(g, 650, dy, {100, 70, 70, 60, 70}, {{"ピーク風力係数", "Cpe・Gpe", "Cpi・Gpi", "Cf", "風圧力"}, {"", "", "", "", "[N/m2]"}}, peak)
         g.DrawImage(Result_image.TLGPictureBox.Image, Ox + 660 * Sc, Oy + (y + dy) * Sc, 160 * Sc, 120 * Sc)
 
         ' ガラス構成: 計算するガラス（Calc_Flag 1）ごとに3段、上2段は品種、下段は厚さ[ミリ]と中間層

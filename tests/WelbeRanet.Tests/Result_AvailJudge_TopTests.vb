@@ -126,7 +126,7 @@ Public Class Result_AvailJudge_TopTests
                 For k = 0 To 1
                     For Wi = 0 To 4
                         For j = 0 To If(Wi = 0, 2, 0)
-                            Assert.Contains(Case_Name(Wi, j) & Format(P.disp_SHG_PP(k, Wi), "0") & Format(P.disp_SHG_PT(k, Wi, 0, j), "0") &
+                            Assert.Contains(Top_Case_Name(Wi, j) & Format(P.disp_SHG_PP(k, Wi), "0") & Format(P.disp_SHG_PT(k, Wi, 0, j), "0") &
                                 Format(P.disp_SHG_K_PT(k, Wi, 0, j), "0") & Format(P.disp_SHG_ST(k, Wi, 0, j), "0.0") & "(" & Format(P.disp_SHG_SYT(k, Wi, 0, j), "0.0") & ")", text)
                         Next
                     Next

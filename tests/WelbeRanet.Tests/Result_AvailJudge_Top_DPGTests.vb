@@ -22,7 +22,7 @@ Public Class Result_AvailJudge_Top_DPGTests
                 For k = 0 To 1
                     For j = 0 To 4
                         For jj = 0 To If(j = 0, 2, 0) Step 2
-                            Assert.Contains(Case_Name(j, jj) & Format(P.disp_SHG_PP(k, j), "0") & Format(P.disp_SHG_PT(k, j, 0, jj), "0") &
+                            Assert.Contains(Top_Case_Name(j, jj) & Format(P.disp_SHG_PP(k, j), "0") & Format(P.disp_SHG_PT(k, j, 0, jj), "0") &
                                 Format(P.disp_SHG_ST(k, j, 0, jj), "0.0") & "(" & Format(P.disp_SHG_SYT(k, j, 0, jj), "0.0") & ")" &
                                 Format(P.disp_SHG_ST(k, j, 1, jj), "0.0") & "(" & Format(P.disp_SHG_SYT(k, j, 1, jj), "0.0") & ")" &
                                 Format(P.disp_SHG_DISPT(k, j, 0, jj), "0.0") & "(" & Format(P.Disp_KY_DPG(0, 0, k, j), "0.0") & ")", text)

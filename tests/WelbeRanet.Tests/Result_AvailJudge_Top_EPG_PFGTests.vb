@@ -17,7 +17,7 @@ Public Class Result_AvailJudge_Top_EPG_PFGTests
                     Assert.Contains(P.disp_EPG_type(0, k), text)
                     For c = 0 To 4
                         For n = 0 To If(c = 0, 2, 0) Step 2
-                            Assert.Contains(Case_Name(c, n) & Format(P.disp_SHG_PP(k, c), "0") & Format(P.disp_SHG_PT(k, c, 0, n), "0") &
+                            Assert.Contains(Top_Case_Name(c, n) & Format(P.disp_SHG_PP(k, c), "0") & Format(P.disp_SHG_PT(k, c, 0, n), "0") &
                                 Format(P.disp_SHG_ST(k, c, 0, n), "0.0") & "(" & Format(P.disp_SHG_SYT(k, c, 0, n), "0.0") & ")" &
                                 Format(P.disp_SHG_DISPT(k, c, 0, n), "0.0") & "(" & Format(P.Disp_KY_EPG_PFG(0, 0, k, 0), "0.0") & ")", text)
                         Next

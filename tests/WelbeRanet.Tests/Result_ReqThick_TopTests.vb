@@ -23,7 +23,7 @@ Public Class Result_ReqThick_TopTests
                     For ii = 0 To 4
                         For j = 0 To If(ii = 0, 2, 0) Step If(k = 1, 2, 1)
                             Dim found As Boolean = P.CalThickTopFlag(0, 0, k, ii, j) = 1
-                            Dim row As String = Case_Name(ii, j) & Format(P.disp_SHG_PP(k, ii), "0") & Format(P.disp_SHG_PT(k, ii, 0, j), "0") &
+                            Dim row As String = Top_Case_Name(ii, j) & Format(P.disp_SHG_PP(k, ii), "0") & Format(P.disp_SHG_PT(k, ii, 0, j), "0") &
                                 If(found, Format(P.disp_SHG_K_PT(k, ii, 0, j), "0"), "××")
                             For m = 0 To k
                                 row = row & If(found Or P.K_G_Thick_No(0, k, m) <> -2, CStr(P.ReqThick_Top(k, ii, j, m)), "××")
