@@ -951,6 +951,7 @@ Module tcalsub
                                         For ig = 0 To 1
                                             WelbeRa.SHG_TT(ii, ig, j) = WelbeRa.Awase_Ita(ig)
                                             WelbeRa.SHG_ST(ii, ig, j) = P_P(ig) * WelbeRa.Str_Beta / WelbeRa.SHG_TT(ii, ig, j) / WelbeRa.SHG_TT(ii, ig, j)
+                                            WelbeRa.SHG_DISPT(ii, ig, j) = P_P(ig) * WelbeRa.Disp_Alpha / WelbeRa.Yng_E / G_T(ig) / G_T(ig) / G_T(ig)
                                         Next
 
                                         WelbeRa.CalThickTopFlag(i, 0, k, ii, j) = 1
