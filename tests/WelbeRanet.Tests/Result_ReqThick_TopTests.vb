@@ -29,6 +29,9 @@ Public Class Result_ReqThick_TopTests
                                 row = row & If(found Or P.K_G_Thick_No(0, k, m) <> -2, CStr(P.ReqThick_Top(k, ii, j, m)), "××")
                             Next
                             Assert.Contains(row & Format(P.G_mass_reqTop(k, ii, 0, j), "0"), text)
+                            ' 複層ガラス（ガラス 2）のたわみは T_ItaAtu_CalT が求めた値
+                            If k = 1 And found Then Assert.Contains(Format(P.disp_SHG_DISPT(k, ii, 0, j), "0.0"), text)
+                            If k = 1 And found Then Assert.NotEqual(0.0F, P.disp_SHG_DISPT(k, ii, 0, j))
                         Next
                     Next
                 Next
