@@ -1,6 +1,10 @@
 Partial Public Class Result_AvailJudge_DPG
     Inherits System.Windows.Forms.Form
 
+    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
         ' Set before the dialog opens, so the print date changes even when the user cancels.
         WelbeRa.PrintDate = Date.Now()
