@@ -420,6 +420,7 @@ Partial Public Class Cal_stress_displace
         '---Title画面に戻る
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
+        WelbeRa.Input_No = 0    ' 入力モードを荷重入力に戻す（耐風圧設計は0を前提とする）
         ' Hide keeps this form alive. ShowDialog blocks until Title closes, then Title is disposed
         ' while this form stays hidden.
         Me.Hide()

@@ -142,6 +142,33 @@ Public Class Cal_stress_displaceTests
     End Sub
 
     ''' <summary>
+    ''' A stress → load calculation, then 戻る (Title is closed), then the curtain wall's EPG 計算:
+    ''' each row's stress follows its own design wind pressure, as the load path gives it.
+    ''' </summary>
+    <Fact>
+    Sub BackAfterStressToLoad_DesignFollowsTheLoad()
+        ShowWallResult(Of Result_AvailJudge_EPG_PFG_wall)(4, 2,
+            Sub(f)
+                ' Pane 1 on the lowest and the highest floor: stress over design wind pressure is the same.
+                Dim P = Program, low = P.dispW_Strs_EPG_PFG(1, 0, 0, 0), high = P.dispW_Strs_EPG_PFG(Rows - 1, 0, 0, 0)
+                Assert.True(low > 0)
+                Assert.Equal(low / P.dispW_Sekkei_Fuuatsu(1, 0), high / P.dispW_Sekkei_Fuuatsu(Rows - 1, 0), 0.001)
+            End Sub,
+            Sub()
+                Program.Lorsanor_Flag = 0
+                Program.Nsg_Flag = 1
+                WriteTables()
+                Using c As New Cal_stress_displace
+                    c.Show()
+                    SetPane(c, 4)
+                    Calc(c, 1, "20")
+                    WhenShown(Of Title)(Sub(t) t.Close())
+                    c.BackButton.PerformClick()
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Under Mono MessageBox.Show opens a modal MessageBox+MessageBoxForm, a Form that is in
     ''' Application.OpenForms but that WhenShown(Of T) cannot name: a timer closes it there and
     ''' reads its text from Mono's msgbox_text field, so nothing blocks.
