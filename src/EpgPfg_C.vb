@@ -428,7 +428,7 @@ Module EpgPfg_C
                             Temp_Value = WelbeRa.SHG_SYT(Nar_Pitch, t_no, 1)
                             SH_Sy_Temp1 = WelbeRa.SHG_ST(Nar_Pitch, t_no, 1)
                         End If
-                        If WelbeRa.KyoYou(2) < WelbeRa.SHG_DISPT(0, t_no, 0) Then
+                        If WelbeRa.KyoYou(2) < WelbeRa.SHG_DISPT(Nar_Pitch, t_no, 0) Then
                             If WelbeRa.K_G_KahiT(Nar_Pitch, 0, m) = 1 Then
                                 WelbeRa.K_G_KahiT(Nar_Pitch, 0, m) = 2
                             End If
@@ -746,7 +746,7 @@ Module EpgPfg_C
                                 Temp_Value = WelbeRa.SHG_SYT_EP(Case_No, t_no, Nar_Pitch, 1)
                                 SH_Sy_Temp1 = WelbeRa.SHG_ST_EP(Case_No, t_no, Nar_Pitch, 1)
                             End If
-                            If WelbeRa.KyoYou(2) < WelbeRa.SHG_DISPT(0, t_no, Nar_Pitch) Then
+                            If WelbeRa.KyoYou(2) < WelbeRa.SHG_DISPT(Case_No, t_no, Nar_Pitch) Then
                                 If WelbeRa.K_G_KahiT(Case_No, 0, Nar_Pitch) = 1 Then
                                     WelbeRa.K_G_KahiT(Case_No, 0, Nar_Pitch) = 2
                                 End If

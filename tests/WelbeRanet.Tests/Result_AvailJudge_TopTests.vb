@@ -12,7 +12,7 @@ Public Class Result_AvailJudge_TopTests
     ''' enters pane 1 (float 6) and pane 2 (float 5 + air 6 + tempered 5), arms inspect for the
     ''' result form T and presses 計算.
     ''' </summary>
-    Friend Shared Sub RunTopLight(Of T As Form)(siji As Func(Of set_calc_condition, RadioButton), cal As Func(Of set_calc_condition, RadioButton), spec As Action(Of set_glass_spec, Integer), inspect As Action(Of T), Optional plus As Boolean = False)
+    Friend Shared Sub RunTopLight(Of T As Form)(siji As Func(Of set_calc_condition, RadioButton), cal As Func(Of set_calc_condition, RadioButton), spec As Action(Of set_glass_spec, Integer), inspect As Action(Of T), Optional plus As Boolean = False, Optional snow As Action(Of set_snow_condition) = Nothing)
         Dim failure As Exception = Nothing
         WithProgram(Sub(intro)
                         If plus Then PlusEdition()
@@ -23,7 +23,10 @@ Public Class Result_AvailJudge_TopTests
                                 Sub(w)
                                     WhenShown(Of set_roof_condition)(Sub(f) f.OKButton.PerformClick())
                                     w.SnowRoofSetButton.PerformClick()
-                                    WhenShown(Of set_snow_condition)(Sub(f) f.OKButton.PerformClick())
+                                    WhenShown(Of set_snow_condition)(Sub(f)
+                                                                         If snow IsNot Nothing Then snow(f)
+                                                                         f.OKButton.PerformClick()
+                                                                     End Sub)
                                     w.SnowCondSetButton.PerformClick()
                                     w.TxtInput0.Text = "12"
                                     w.TxtInput1.Text = "10"

@@ -26,4 +26,28 @@ Public Class Result_AvailJudge_Top_EPG_PFGTests
             End Sub, plus:=True)
     End Sub
 
+    <Fact>
+    Sub AvailJudgeTopEpg_JudgesEachCaseOnItsOwnDeflection()
+        ' No snow and panes 1500 × 3000: the insulated pane bends within its limit under case 0,
+        ' beyond it under the negative pressures of cases 1 to 3.
+        Result_AvailJudge_TopTests.RunTopLight(Of Result_AvailJudge_Top_EPG_PFG)(
+            Function(c) c.SuppMethod4RadioButton, Function(c) c.CalCont2RadioButton,
+            Sub(gs, pane)
+                EpgPanes(gs, pane)
+                gs.GlassHTextBox.Text = "3000"
+            End Sub,
+            Sub(f)
+                Dim P = Program
+                For c = 0 To 4
+                    For n = 0 To If(c = 0, 2, 0) Step 2
+                        Dim over As Boolean = P.disp_SHG_DISPT(1, c, 0, n) > P.Disp_KY_EPG_PFG(0, 0, 1, 0)
+                        Assert.NotEqual(If(over, "○", "△"), P.disp_K_G_KahiT(1, c, 0, n))
+                    Next
+                Next
+            End Sub, plus:=True, snow:=Sub(s)
+                                           s.SetsndInpRadioButton.Checked = True
+                                           s.calcsndTextBox.Text = "0"
+                                       End Sub)
+    End Sub
+
 End Class
