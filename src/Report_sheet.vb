@@ -116,7 +116,7 @@ Module Report_sheet
         vals = {If(WelbeRa.V0_set_Flag, WelbeRa.disp_pref & " " & WelbeRa.disp_city, "-"), WelbeRa.V0 & "  [m/sec]", WelbeRa.Tmono_Name(WelbeRa.Tmono_No), Format(WelbeRa.Hi, WelbeRa.Format2) & "  [m]", Format(WelbeRa.Haba, WelbeRa.Format2) & "  [m]", If(opt = 1, Format(WelbeRa.Haba2, WelbeRa.Format2) & "  [m]", ""), WelbeRa.Sodo_Name(WelbeRa.Sodo_No), If(WelbeRa.RepPer_Flag, WelbeRa.Sai_Name(WelbeRa.Sai_No), WelbeRa.sai_dir)}
         For r = 0 To 7
             TxtL(g, heads(r), 90, 85 + 20 * r)
-            TxtL(g, vals(r), 290, 85 + 20 * r, If(r = 6 And WelbeRa.Sodo_No = 1, 8.5, 10))
+            TxtL(g, vals(r), 300, 85 + 20 * r, If(r = 6 And WelbeRa.Sodo_No = 1, 8.5, 10))
             Rule(g, If(r = 0, 10, 90), 80 + 20 * r, 630, 80 + 20 * r, If(r = 0, 2, 1))
         Next
         Rule(g, 10, 20, 630, 20, 2)

@@ -115,7 +115,7 @@ Module Result_Top_Sheet
         ' ピーク風力係数: 荷重ケースごとの外圧・内圧係数、ピーク風力係数、設計風圧力
         Dim peak As New List(Of String())
         For Wi As Integer = 0 To 4
-            peak.Add({If(Wi = 0, "正圧", "負圧（部位" & Wi & "）"), Format(WelbeRa.SHG_Cpe(Wi), WelbeRa.Format2), Format(WelbeRa.SHG_CGpi(Wi), WelbeRa.Format2), Format(WelbeRa.SHG_Cf(Wi), WelbeRa.Format2), Format(WelbeRa.SHG_PP(Wi), WelbeRa.Format0)})
+            peak.Add({If(Wi = 0, "正圧", "負圧（部位" & Wi & "）"), Format(If(Wi = 0, WelbeRa.SHG_Cpe(0) * WelbeRa.SHG_Gpe(0), WelbeRa.SHG_Cpe(Wi)), WelbeRa.Format2), Format(WelbeRa.SHG_CGpi(Wi), WelbeRa.Format2), Format(WelbeRa.SHG_Cf(Wi), WelbeRa.Format2), Format(WelbeRa.SHG_PP(Wi), WelbeRa.Format0)})
         Next
         Dim y As Single = Top_Table(g, 650, dy, {100, 70, 70, 60, 70}, {{"ピーク風力係数", "Cpe・Gpe", "Cpi・Gpi", "Cf", "風圧力"}, {"", "", "", "", "[N/m2]"}}, peak)
         g.DrawImage(Result_image.TLGPictureBox.Image, Ox + 660 * Sc, Oy + (y + dy) * Sc, 160 * Sc, 120 * Sc)

@@ -21,7 +21,10 @@ Public Class Result_AvailJudge_TopTests
                             part.CalcPart4RadioButton.Checked = True
                             WhenShown(Of set_wind_load)(
                                 Sub(w)
-                                    WhenShown(Of set_roof_condition)(Sub(f) f.OKButton.PerformClick())
+                                    WhenShown(Of set_roof_condition)(Sub(f)
+                                                                         f.thetaTextBox.Text = "20"
+                                                                         f.OKButton.PerformClick()
+                                                                     End Sub)
                                     w.SnowRoofSetButton.PerformClick()
                                     WhenShown(Of set_snow_condition)(Sub(f) f.OKButton.PerformClick())
                                     w.SnowCondSetButton.PerformClick()
@@ -131,6 +134,8 @@ Public Class Result_AvailJudge_TopTests
                         Next
                     Next
                 Next
+                ' ピーク風力係数, 正圧: Cpe・Gpe is the product, so that Cpe・Gpe − Cpi・Gpi reads as Cf
+                Assert.Contains("正圧" & Format(P.SHG_Cpe(0) * P.SHG_Gpe(0), P.Format2) & Format(P.SHG_CGpi(0), P.Format2) & Format(P.SHG_Cf(0), P.Format2), text)
                 ' pane 2 is double glazing: its indoor unit has its own stress and deflection
                 Assert.Contains(Format(P.disp_SHG_ST(1, 1, 1, 0), "0.0") & "(" & Format(P.disp_SHG_SYT(1, 1, 1, 0), "0.0") & ")" &
                                 Format(P.disp_SHG_DISPT(1, 1, 0, 0), "0.0") & Format(P.disp_SHG_DISPT(1, 1, 1, 0), "0.0"), text)
