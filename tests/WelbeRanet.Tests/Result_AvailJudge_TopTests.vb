@@ -8,9 +8,9 @@ Imports System.Drawing.Printing
 Public Class Result_AvailJudge_TopTests
 
     ''' <summary>
-    ''' Runs the top-light path up to set_calc_condition with the given support and calculation,
-    ''' enters pane 1 (float 6) and pane 2 (float 5 + air 6 + tempered 5), arms inspect for the
-    ''' result form T and presses 計算.
+    ''' Runs the top-light path (roof slope 20°, so that Cpe is not 0; snow as snow sets it) up to
+    ''' set_calc_condition with the given support and calculation, enters pane 1 (float 6) and
+    ''' pane 2 (float 5 + air 6 + tempered 5), arms inspect for the result form T and presses 計算.
     ''' </summary>
     Friend Shared Sub RunTopLight(Of T As Form)(siji As Func(Of set_calc_condition, RadioButton), cal As Func(Of set_calc_condition, RadioButton), spec As Action(Of set_glass_spec, Integer), inspect As Action(Of T), Optional plus As Boolean = False, Optional snow As Action(Of set_snow_condition) = Nothing)
         Dim failure As Exception = Nothing
