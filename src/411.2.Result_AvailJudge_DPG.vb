@@ -1490,6 +1490,10 @@ Partial Public Class Result_AvailJudge_DPG
         ' The Graphics is released once drawing is done. The bitmap is kept, because the picture
         ' box displays it from here on.
         g.Dispose()
+        ' The fonts and pens created inline above are no longer referenced, so their native
+        ' objects are released here through their finalizers.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         ClipPictureBox.Image = disp
 
     End Sub
