@@ -1718,7 +1718,7 @@ Partial Public Class Cal_stress_displace
                     EpfPfgValLbl3.Text = "-"
                     EpfPfgValLbl4.Text = "-"
                     EpfPfgValLbl5.Text = "-"
-                    EpfPfgValLbl6.Hide()
+                    EpfPfgValLbl6.Text = "-"
                     EpfPfgValLbl7.Text = "-"
                     EpfPfgValLbl8.Text = "-"
                     EpfPfgValLbl9.Text = "-"
