@@ -66,6 +66,7 @@ Partial Public Class Cal_stress_displace
                 Exit Sub
             Else
                 If Gap3ComboBox.SelectedIndex = -1 Or Gap3ComboBox.SelectedIndex = 0 Then
+                    Gap3ComboBox.Focus()
                     Exit Sub
                 End If
                 If Gap3ComboBox.SelectedIndex = 2 Then
