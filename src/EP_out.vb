@@ -16,6 +16,7 @@ Module EP_out
       ' Binary mode with no record number, so each FileGet continues where the last stopped. Loop
       ' order and bounds below must match the file exactly, or every later value shifts.
       FileOpen(1, WelbeRa.EpgPfg_Data_File, OpenMode.Binary) ' OPEN FILE EPG DATA
+      Try
    
 ' ----------------------------------------------------------------------------------
 ' SECTION- EPG
@@ -93,9 +94,11 @@ Module EP_out
       Next q
 
 
-      ' Reached only if every read succeeds; nothing here closes file 1 after a read error.
-      FileClose(1)   ' CLOSE FILE PFG (1)
+      ' File 1 is closed below whether or not every read succeeds.
 #End Region
+      Finally
+         FileClose(1)   ' CLOSE FILE PFG (1)
+      End Try
 
    End Sub
 End Module
