@@ -10,7 +10,7 @@ Module KokujCal
     Dim i As Short = WelbeRa.Kaidaka_No
     ''' <summary>
     ''' Together with i above, these module-level values are evaluated once, when the module is
-    ''' first initialised, and are not refreshed by later calls. Mitsuke_A reads i and k from here.
+    ''' first initialised, and are not refreshed by later calls. Mitsuke_A reads its own i and k.
     ''' </summary>
     Dim j As Integer = WelbeRa.kaisuu_No
     Dim k As Integer = WelbeRa.K_Shurui(WelbeRa.Kaidaka_No)
@@ -240,7 +240,9 @@ Module KokujCal
             Exit Function
         End If
 
-        ' i and k are the module-level values, not re-read from WelbeRa.
+        ' i and k are re-read from WelbeRa on each call.
+        Dim i As Short = WelbeRa.Kaidaka_No
+        Dim k As Integer = WelbeRa.K_Shurui(WelbeRa.Kaidaka_No)
         If WelbeRa.Num_glass(i, k) < 2 Then
             Get_K1()
         Else
@@ -599,7 +601,7 @@ Module KokujCal
                 WelbeRa.Per_Stress(1, 0) = 73.5
                 WelbeRa.Per_Stress(1, 1) = 68.6
             Case 21  '周辺
-                If ATSUMI = 9.8 Then
+                If ATSUMI = 9.8F Then
                     WelbeRa.Per_Stress(0, 0) = 17.7
                     WelbeRa.Per_Stress(0, 1) = 9.8
                     WelbeRa.Per_Stress(1, 0) = 7.4
