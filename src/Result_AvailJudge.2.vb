@@ -16,6 +16,10 @@ Partial Public Class Result_AvailJudge
         'ポジショニング
         Temp_Format.Alignment = StringAlignment.Center
         Temp_Format.LineAlignment = StringAlignment.Center
+        Dim Step_Brush As New SolidBrush(Color.LightCyan)
+        Dim Result_Brush As New SolidBrush(Color.LightBlue)
+        Dim Line_Pen As New Pen(Color.Black)
+        Dim Label_Font As New Font(Temp_Font, Temp_FontSize)
 
         '長方形の定義(サイズ)
         Dim Temp_Width As Single = 1069
@@ -44,45 +48,50 @@ Partial Public Class Result_AvailJudge
         Dim Rect_y_free As Single = Temp_Height - 1
 
         ' Each step is filled before it is outlined so the black border stays on top.
-        Gra.FillPolygon(New SolidBrush(Color.LightCyan), _
+        Gra.FillPolygon(Step_Brush, _
                         {New Point(0, 0), New Point(Rect_x_3, 0), New Point(Rect_x_4, Temp_Height / 2), New Point(Rect_x_3, Rect_y_free), New Point(0, Rect_y_free)})
 
-        Gra.DrawPolygon(New Pen(Color.Black), _
+        Gra.DrawPolygon(Line_Pen, _
                         {New Point(0, 0), New Point(Rect_x_3, 0), New Point(Rect_x_4, Temp_Height / 2), New Point(Rect_x_3, Rect_y_free), New Point(0, Rect_y_free)})
 
         ' This step's notch at (x_4, middle) matches the previous tip, so the steps tile without
         ' overlap.
-        Gra.FillPolygon(New SolidBrush(Color.LightCyan), _
+        Gra.FillPolygon(Step_Brush, _
                         {New Point(Rect_x_3, 0), New Point(Rect_x_5, 0), New Point(Rect_x_6, Temp_Height / 2), New Point(Rect_x_5, Rect_y_free), New Point(Rect_x_3, Rect_y_free), New Point(Rect_x_4, Temp_Height / 2)})
 
-        Gra.DrawPolygon(New Pen(Color.Black), _
+        Gra.DrawPolygon(Line_Pen, _
                         {New Point(Rect_x_3, 0), New Point(Rect_x_5, 0), New Point(Rect_x_6, Temp_Height / 2), New Point(Rect_x_5, Rect_y_free), New Point(Rect_x_3, Rect_y_free), New Point(Rect_x_4, Temp_Height / 2)})
 
-        Gra.FillPolygon(New SolidBrush(Color.LightCyan), _
+        Gra.FillPolygon(Step_Brush, _
                         {New Point(Rect_x_5, 0), New Point(Rect_x_7, 0), New Point(Rect_x_8, Temp_Height / 2), New Point(Rect_x_7, Rect_y_free), New Point(Rect_x_5, Rect_y_free), New Point(Rect_x_6, Temp_Height / 2)})
 
-        Gra.DrawPolygon(New Pen(Color.Black), _
+        Gra.DrawPolygon(Line_Pen, _
                         {New Point(Rect_x_5, 0), New Point(Rect_x_7, 0), New Point(Rect_x_8, Temp_Height / 2), New Point(Rect_x_7, Rect_y_free), New Point(Rect_x_5, Rect_y_free), New Point(Rect_x_6, Temp_Height / 2)})
 
         ' The result step uses a different colour to show it is current. It has no tip and runs to
         ' the right edge.
-        Gra.FillPolygon(New SolidBrush(Color.LightBlue), _
+        Gra.FillPolygon(Result_Brush, _
                         {New Point(Rect_x_7, 0), New Point(Temp_Width, 0), New Point(Temp_Width, Rect_y_free), New Point(Rect_x_7, Rect_y_free), New Point(Rect_x_8, Temp_Height / 2)})
 
-        Gra.DrawPolygon(New Pen(Color.Black), _
-                        {New Point(Rect_x_7, 0), New Point(Temp_Width, 0), New Point(Temp_Width, Rect_y_free), New Point(Rect_x_7, Rect_y_free), New Point(Rect_x_8, Temp_Height / 2)})
+        Gra.DrawPolygon(Line_Pen, _
+                        {New Point(Rect_x_7, 0), New Point(Temp_Width - 1, 0), New Point(Temp_Width - 1, Rect_y_free), New Point(Rect_x_7, Rect_y_free), New Point(Rect_x_8, Temp_Height / 2)})
 
         '文字の定義
-        Gra.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", New Font(Temp_Font, Temp_FontSize), Brushes.Gray, (Rect_x_2 + Rect_x_4) / 2, (0 + Rect_y_free) / 2, Temp_Format)
+        Gra.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", Label_Font, Brushes.Gray, (Rect_x_2 + Rect_x_4) / 2, (0 + Rect_y_free) / 2, Temp_Format)
         ' Labels centre between a step's notch and its tip. The first label is centred at (9 +
         ' 276.25) / 2 ≈ 142.6.
-        Gra.DrawString("設計風圧力", New Font(Temp_Font, Temp_FontSize), Brushes.Gray, (Rect_x_4 + Rect_x_6) / 2, (0 + Rect_y_free) / 2, Temp_Format)
-        Gra.DrawString("許容風圧力・許容応力", New Font(Temp_Font, Temp_FontSize), Brushes.Gray, (Rect_x_6 + Rect_x_8) / 2, (0 + Rect_y_free) / 2, Temp_Format)
+        Gra.DrawString("設計風圧力", Label_Font, Brushes.Gray, (Rect_x_4 + Rect_x_6) / 2, (0 + Rect_y_free) / 2, Temp_Format)
+        Gra.DrawString("許容風圧力・許容応力", Label_Font, Brushes.Gray, (Rect_x_6 + Rect_x_8) / 2, (0 + Rect_y_free) / 2, Temp_Format)
         ' Only the current step's label is black; the others are gray.
-        Gra.DrawString("結果", New Font(Temp_Font, Temp_FontSize), Brushes.Black, (Rect_x_8 + Temp_Width) / 2, (0 + Rect_y_free) / 2, Temp_Format)
+        Gra.DrawString("結果", Label_Font, Brushes.Black, (Rect_x_8 + Temp_Width) / 2, (0 + Rect_y_free) / 2, Temp_Format)
 
-        ' Only the Graphics is released; the bitmap stays alive as the box's image.
+        ' The Graphics and drawing objects are released; the bitmap stays alive as the box's image.
         Gra.Dispose()
+        Step_Brush.Dispose()
+        Result_Brush.Dispose()
+        Line_Pen.Dispose()
+        Label_Font.Dispose()
+        Temp_Format.Dispose()
 
         FlowPictureBox.Image = Temp
     End Sub
