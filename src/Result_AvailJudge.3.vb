@@ -30,6 +30,8 @@ Partial Public Class Result_AvailJudge
 
             pd.Print()
         End If
+        dlg.Dispose()
+        pd.Dispose()
 
     End Sub
 
