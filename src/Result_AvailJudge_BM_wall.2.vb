@@ -724,7 +724,9 @@ Partial Public Class Result_AvailJudge_BM_wall
         ' undisposed, because the picture box keeps drawing from it.
         g.Dispose()
 
+        Dim oldImg As Image = ClipPictureBox.Image
         ClipPictureBox.Image = Bmp
+        If oldImg IsNot Nothing Then oldImg.Dispose()
     End Sub
 
 End Class
