@@ -125,6 +125,8 @@ NEXT_STEP:
             '印刷の実行
             pd.Print()
         End If
+        PrintDialog1.Dispose()
+        pd.Dispose()
     End Sub
 #End Region
 
