@@ -803,6 +803,10 @@ Partial Public Class Result_AvailJudge_BM_wall
         End If
         Page = Page + 1
 
+        ' Release the fonts and pens created while drawing this page.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+
     End Sub
 
 End Class
