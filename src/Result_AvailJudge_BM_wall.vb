@@ -917,11 +917,21 @@ Partial Public Class Result_AvailJudge_BM_wall
         ' is created from the box's current size.
         AvailJudgePictureBox.Size = New Size(PicBox_W, PicBox_bottom)
 
-        ' Only the Graphics is disposed. The bitmap stays alive because the picture box
-        ' displays it.
+        ' The Graphics is disposed here. The bitmap stays alive because the picture box
+        ' displays it; the bitmap it replaces is disposed.
         g.Dispose()
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
 
+        If Bmp.Width < AvailJudgePictureBox.Width Or Bmp.Height < AvailJudgePictureBox.Height Then
+            Bmp.Dispose()
+            Result_display()
+            Return
+        End If
+
+        Dim oldImage As Image = AvailJudgePictureBox.Image
         AvailJudgePictureBox.Image = Bmp
+        If oldImage IsNot Nothing AndAlso oldImage IsNot Bmp Then oldImage.Dispose()
 
     End Sub
 
