@@ -20,6 +20,10 @@ Partial Public Class Result_AvailJudge_DPG
         Dim Flow_H As Single = 36
         Dim Font_Size As Single = 12
         Dim Font_Name As String = "MS UI Gothic"
+        Dim cyanBrush As New SolidBrush(Color.LightCyan)
+        Dim blueBrush As New SolidBrush(Color.LightBlue)
+        Dim blackPen As New Pen(Color.Black)
+        Dim labelFont As New Font(Font_Name, Font_Size)
 
         'フロー図サイズ設定
         FlowPictureBox.Size = New Size(CInt(Flow_W), CInt(Flow_H))
@@ -43,32 +47,37 @@ Partial Public Class Result_AvailJudge_DPG
 
         '四角形作成
         '検討部位
-        gra.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(0, 0), New Point(CInt(Rect2_x1), 0), New Point(CInt(Rect2_x2), CInt(Flow_H / 2)), New Point(CInt(Rect2_x1), CInt(Rect_Y2)), New Point(0, CInt(Rect_Y2))})
+        gra.FillPolygon(cyanBrush, New Point() {New Point(0, 0), New Point(CInt(Rect2_x1), 0), New Point(CInt(Rect2_x2), CInt(Flow_H / 2)), New Point(CInt(Rect2_x1), CInt(Rect_Y2)), New Point(0, CInt(Rect_Y2))})
         ' The outline is drawn after the fill so the fill does not cover the border.
-        gra.DrawPolygon(New Pen(Color.Black), New Point() {New Point(0, 0), New Point(CInt(Rect2_x1), 0), New Point(CInt(Rect2_x2), CInt(Flow_H / 2)), New Point(CInt(Rect2_x1), CInt(Rect_Y2)), New Point(0, CInt(Rect_Y2))})
+        gra.DrawPolygon(blackPen, New Point() {New Point(0, 0), New Point(CInt(Rect2_x1), 0), New Point(CInt(Rect2_x2), CInt(Flow_H / 2)), New Point(CInt(Rect2_x1), CInt(Rect_Y2)), New Point(0, CInt(Rect_Y2))})
         '設計風圧力
-        gra.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(CInt(Rect2_x1), 0), New Point(CInt(Rect3_x1), 0), New Point(CInt(Rect3_x2), CInt(Flow_H / 2)), New Point(CInt(Rect3_x1), CInt(Rect_Y2)), New Point(CInt(Rect2_x1), CInt(Rect_Y2)), New Point(CInt(Rect2_x2), CInt(Flow_H / 2))})
+        gra.FillPolygon(cyanBrush, New Point() {New Point(CInt(Rect2_x1), 0), New Point(CInt(Rect3_x1), 0), New Point(CInt(Rect3_x2), CInt(Flow_H / 2)), New Point(CInt(Rect3_x1), CInt(Rect_Y2)), New Point(CInt(Rect2_x1), CInt(Rect_Y2)), New Point(CInt(Rect2_x2), CInt(Flow_H / 2))})
         ' The notch at (Rect2_x2, 18) is the previous arrow's tip, so neighbouring shapes meet
         ' without a gap.
-        gra.DrawPolygon(New Pen(Color.Black), New Point() {New Point(CInt(Rect2_x1), 0), New Point(CInt(Rect3_x1), 0), New Point(CInt(Rect3_x2), CInt(Flow_H / 2)), New Point(CInt(Rect3_x1), CInt(Rect_Y2)), New Point(CInt(Rect2_x1), CInt(Rect_Y2)), New Point(CInt(Rect2_x2), CInt(Flow_H / 2))})
+        gra.DrawPolygon(blackPen, New Point() {New Point(CInt(Rect2_x1), 0), New Point(CInt(Rect3_x1), 0), New Point(CInt(Rect3_x2), CInt(Flow_H / 2)), New Point(CInt(Rect3_x1), CInt(Rect_Y2)), New Point(CInt(Rect2_x1), CInt(Rect_Y2)), New Point(CInt(Rect2_x2), CInt(Flow_H / 2))})
         '許容風圧力・許容応力
-        gra.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(CInt(Rect3_x1), 0), New Point(CInt(Rect4_x1), 0), New Point(CInt(Rect4_x2), CInt(Flow_H / 2)), New Point(CInt(Rect4_x1), CInt(Rect_Y2)), New Point(CInt(Rect3_x1), CInt(Rect_Y2)), New Point(CInt(Rect3_x2), CInt(Flow_H / 2))})
-        gra.DrawPolygon(New Pen(Color.Black), New Point() {New Point(CInt(Rect3_x1), 0), New Point(CInt(Rect4_x1), 0), New Point(CInt(Rect4_x2), CInt(Flow_H / 2)), New Point(CInt(Rect4_x1), CInt(Rect_Y2)), New Point(CInt(Rect3_x1), CInt(Rect_Y2)), New Point(CInt(Rect3_x2), CInt(Flow_H / 2))})
+        gra.FillPolygon(cyanBrush, New Point() {New Point(CInt(Rect3_x1), 0), New Point(CInt(Rect4_x1), 0), New Point(CInt(Rect4_x2), CInt(Flow_H / 2)), New Point(CInt(Rect4_x1), CInt(Rect_Y2)), New Point(CInt(Rect3_x1), CInt(Rect_Y2)), New Point(CInt(Rect3_x2), CInt(Flow_H / 2))})
+        gra.DrawPolygon(blackPen, New Point() {New Point(CInt(Rect3_x1), 0), New Point(CInt(Rect4_x1), 0), New Point(CInt(Rect4_x2), CInt(Flow_H / 2)), New Point(CInt(Rect4_x1), CInt(Rect_Y2)), New Point(CInt(Rect3_x1), CInt(Rect_Y2)), New Point(CInt(Rect3_x2), CInt(Flow_H / 2))})
         '結果
-        gra.FillPolygon(New SolidBrush(Color.LightBlue), New Point() {New Point(CInt(Rect4_x1), 0), New Point(CInt(Flow_W), 0), New Point(CInt(Flow_W), CInt(Rect_Y2)), New Point(CInt(Rect4_x1), CInt(Rect_Y2)), New Point(CInt(Rect4_x2), CInt(Flow_H / 2))})
-        gra.DrawPolygon(New Pen(Color.Black), New Point() {New Point(CInt(Rect4_x1), 0), New Point(CInt(Flow_W), 0), New Point(CInt(Flow_W), CInt(Rect_Y2)), New Point(CInt(Rect4_x1), CInt(Rect_Y2)), New Point(CInt(Rect4_x2), CInt(Flow_H / 2))})
+        gra.FillPolygon(blueBrush, New Point() {New Point(CInt(Rect4_x1), 0), New Point(CInt(Flow_W), 0), New Point(CInt(Flow_W), CInt(Rect_Y2)), New Point(CInt(Rect4_x1), CInt(Rect_Y2)), New Point(CInt(Rect4_x2), CInt(Flow_H / 2))})
+        gra.DrawPolygon(blackPen, New Point() {New Point(CInt(Rect4_x1), 0), New Point(CInt(Flow_W - 1), 0), New Point(CInt(Flow_W - 1), CInt(Rect_Y2)), New Point(CInt(Rect4_x1), CInt(Rect_Y2)), New Point(CInt(Rect4_x2), CInt(Flow_H / 2))})
 
         '文字列描画
-        gra.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", New Font(Font_Name, Font_Size), Brushes.Gray, (Rect1_x2 + Rect2_x2) / 2, (0 + Rect_Y2) / 2, sf)
+        gra.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", labelFont, Brushes.Gray, (Rect1_x2 + Rect2_x2) / 2, (0 + Rect_Y2) / 2, sf)
         ' Each label is centered between the two arrow tips around its step. The first is at (9 +
         ' 276.25) / 2 = 142.625.
-        gra.DrawString("設計風圧力", New Font(Font_Name, Font_Size), Brushes.Gray, (Rect2_x2 + Rect3_x2) / 2, (0 + Rect_Y2) / 2, sf)
-        gra.DrawString("許容風圧力・許容応力", New Font(Font_Name, Font_Size), Brushes.Gray, (Rect3_x2 + Rect4_x2) / 2, (0 + Rect_Y2) / 2, sf)
+        gra.DrawString("設計風圧力", labelFont, Brushes.Gray, (Rect2_x2 + Rect3_x2) / 2, (0 + Rect_Y2) / 2, sf)
+        gra.DrawString("許容風圧力・許容応力", labelFont, Brushes.Gray, (Rect3_x2 + Rect4_x2) / 2, (0 + Rect_Y2) / 2, sf)
         ' Only the result label is black, and the earlier steps stay grey.
-        gra.DrawString("結果", New Font(Font_Name, Font_Size), Brushes.Black, (Rect4_x2 + Flow_W) / 2, (0 + Rect_Y2) / 2, sf)
+        gra.DrawString("結果", labelFont, Brushes.Black, (Rect4_x2 + Flow_W) / 2, (0 + Rect_Y2) / 2, sf)
 
         'リソースを解放する
         gra.Dispose()
+        cyanBrush.Dispose()
+        blueBrush.Dispose()
+        blackPen.Dispose()
+        labelFont.Dispose()
+        sf.Dispose()
 
         'FlowPictureBoxに表示する
         FlowPictureBox.Image = canvas_bmp
