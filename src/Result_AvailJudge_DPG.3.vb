@@ -1574,7 +1574,15 @@ Partial Public Class Result_AvailJudge_DPG
         ' The Graphics is disposed before the image is handed over. img3 itself must stay alive,
         ' because the box goes on showing it.
         g3.Dispose()
+        myBrush.Dispose()
+        myRegion.Dispose()
 
+        Dim oldImage As Image = Me.AvailJudgePictureBox.Image
         Me.AvailJudgePictureBox.Image = img3
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+
+        ' The fonts and pens created inline above are released here.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 End Class
