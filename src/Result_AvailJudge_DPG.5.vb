@@ -1509,6 +1509,11 @@ Partial Public Class Result_AvailJudge_DPG
 
         e.Graphics.DrawString(WelbeRa.Notes(19), New System.Drawing.Font(FontName, Newtext_Under), Brushes.Black, Notes_Left + Inc_Text_x, Notes_Top + (text_data_count * Inc_Text_y))
         text_data_count = text_data_count + 1
+
+        ' The fonts and pens made inline above are not kept anywhere, so they are released here
+        ' before the next page or print starts.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 
 End Class
