@@ -644,7 +644,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
         '----------------------------------------------------------------------
         '  図
         '----------------------------------------------------------------------
-        Dim Image_x_start As Single = basyo_x_1st_r
+        Dim Image_x_start As Single = basyo_x_1st_s
         ' This image is drawn only for support method 0, at m + 20 beside the summary. For that
         ' method the composition columns end at m = 690.
         If My.Forms.WelbeRa.Siji_No = 0 Then
@@ -701,6 +701,14 @@ Partial Public Class Result_AvailJudge_DPG_wall
         '----------------------------------------------------------------------
         AvailJudgePictureBox.Size = New Size(PicBox_W, PicBox_bottom)
 
+        ' A report taller than the box it started from is drawn again at the new size.
+        If imageDestination.Width < PicBox_W Or imageDestination.Height < PicBox_bottom Then
+            graphicsDestination.Dispose()
+            imageDestination.Dispose()
+            Result_display()
+            Exit Sub
+        End If
+
         '----------------------------------------------------------------------
         ' grapixをdispose
         '----------------------------------------------------------------------
@@ -709,7 +717,11 @@ Partial Public Class Result_AvailJudge_DPG_wall
         '----------------------------------------------------------------------
         ' 結果set
         '----------------------------------------------------------------------
+        Dim oldImage As Image = AvailJudgePictureBox.Image
         AvailJudgePictureBox.Image = imageDestination
+        If oldImage IsNot Nothing Then
+            oldImage.Dispose()
+        End If
 
     End Sub
 
