@@ -26,6 +26,8 @@ Partial Public Class Result_AvailJudge_DPG_wall
         TableBG_AvailJudge_DPG = New Region(rect_TableBG_AvailJudge_DPG)
         Dim MyBrush_TableBG_AvailJudge_DPG As New SolidBrush(Color.FromArgb(255, 255, 255, 255))
         e.FillRegion(MyBrush_TableBG_AvailJudge_DPG, TableBG_AvailJudge_DPG)
+        Dim pen_Line As New Pen(Color.Black)
+        Dim pen_Bold As New Pen(Color.Black, 2)
 
         '-----------------------------------------------------------
         '   文字列表示用
@@ -318,28 +320,28 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
         '   表の上段：直線
 
-        e.DrawLine(New Pen(Color.Black, 2), top_margin, TL1_base, TL03_base, TL1_base)
+        e.DrawLine(pen_Bold, top_margin, TL1_base, TL03_base, TL1_base)
 
-        e.DrawLine(New Pen(Color.Black), top_margin, TL2_base, TL03_base, TL2_base)
+        e.DrawLine(pen_Line, top_margin, TL2_base, TL03_base, TL2_base)
 
-        e.DrawLine(New Pen(Color.Black), top_margin, TL3_base, TL03_base, TL3_base)
+        e.DrawLine(pen_Line, top_margin, TL3_base, TL03_base, TL3_base)
 
 
         ' The 2-pixel lines under the title row, after the third item and at the bottom separate
         ' the sections of the top table.
-        e.DrawLine(New Pen(Color.Black, 2), top_margin, TL4_base, TL03_base, TL4_base)
+        e.DrawLine(pen_Bold, top_margin, TL4_base, TL03_base, TL4_base)
 
 
         ' Lines for rows 5 to 11 start at TL01_base rather than top_margin. This leaves the "設計荷重"
         ' cell in the first column as one merged cell spanning eight rows.
-        e.DrawLine(New Pen(Color.Black), TL01_base, TL5_base, TL03_base, TL5_base)
-        e.DrawLine(New Pen(Color.Black), TL01_base, TL6_base, TL03_base, TL6_base)
-        e.DrawLine(New Pen(Color.Black), TL01_base, TL7_base, TL03_base, TL7_base)
-        e.DrawLine(New Pen(Color.Black), TL01_base, TL8_base, TL03_base, TL8_base)
-        e.DrawLine(New Pen(Color.Black), TL01_base, TL9_base, TL03_base, TL9_base)
-        e.DrawLine(New Pen(Color.Black), TL01_base, TL10_base, TL03_base, TL10_base)
-        e.DrawLine(New Pen(Color.Black), TL01_base, TL11_base, TL03_base, TL11_base)
-        e.DrawLine(New Pen(Color.Black, 2), top_margin, TL12_base, TL03_base, TL12_base)
+        e.DrawLine(pen_Line, TL01_base, TL5_base, TL03_base, TL5_base)
+        e.DrawLine(pen_Line, TL01_base, TL6_base, TL03_base, TL6_base)
+        e.DrawLine(pen_Line, TL01_base, TL7_base, TL03_base, TL7_base)
+        e.DrawLine(pen_Line, TL01_base, TL8_base, TL03_base, TL8_base)
+        e.DrawLine(pen_Line, TL01_base, TL9_base, TL03_base, TL9_base)
+        e.DrawLine(pen_Line, TL01_base, TL10_base, TL03_base, TL10_base)
+        e.DrawLine(pen_Line, TL01_base, TL11_base, TL03_base, TL11_base)
+        e.DrawLine(pen_Bold, top_margin, TL12_base, TL03_base, TL12_base)
 
         '***************************************************************************************************************
         'タイトルの2段目
@@ -459,13 +461,13 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
         '   タイトル部の横線
 
-        e.DrawLine(New Pen(Color.Black), TG1_base, TGt1_base, TG18_base, TGt1_base)
+        e.DrawLine(pen_Line, TG1_base, TGt1_base, TG18_base, TGt1_base)
         ' The second header line is drawn only under the glass-size group, and the third only
         ' under the glass-makeup group and the columns after it.
-        e.DrawLine(New Pen(Color.Black), TG3_base, TGt2_base, TG6_base, TGt2_base)
-        e.DrawLine(New Pen(Color.Black), TG6_base, TGt3_base, TG17_base, TGt3_base)
+        e.DrawLine(pen_Line, TG3_base, TGt2_base, TG6_base, TGt2_base)
+        e.DrawLine(pen_Line, TG6_base, TGt3_base, TG17_base, TGt3_base)
         ' Header lines start at TG1_base, so the "#" column is left without a box.
-        e.DrawLine(New Pen(Color.Black), TG1_base, TGt4_base, TG18_base, TGt4_base)
+        e.DrawLine(pen_Line, TG1_base, TGt4_base, TG18_base, TGt4_base)
 
         '    検討対象の数だけ繰り返し　行単位
 
@@ -541,7 +543,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
             ' Row lines start at TG1_base, so the row numbers in the "#" column sit outside the
             ' grid.
-            e.DrawLine(New Pen(Color.Black), TG1_base, TGt4_base + j * cond_h, TG18_base, TGt4_base + j * cond_h)
+            e.DrawLine(pen_Line, TG1_base, TGt4_base + j * cond_h, TG18_base, TGt4_base + j * cond_h)
 
             ' After the loop this holds the bottom edge of the last row, which sets where the
             ' second table starts.
@@ -550,20 +552,20 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
         '   縦線
 
-        e.DrawLine(New Pen(Color.Black), TG1_base, TGt1_base, TG1_base, TG_l)
+        e.DrawLine(pen_Line, TG1_base, TGt1_base, TG1_base, TG_l)
         ' Lines at TG4 and TG5 start at TGt2_base, and lines at TG9 and TG10 start at TGt3_base.
         ' This leaves the group headers above them unsplit.
-        e.DrawLine(New Pen(Color.Black), TG2_base, TGt1_base, TG2_base, TG_l)
-        e.DrawLine(New Pen(Color.Black), TG3_base, TGt1_base, TG3_base, TG_l)
-        e.DrawLine(New Pen(Color.Black), TG4_base, TGt2_base, TG4_base, TG_l)
-        e.DrawLine(New Pen(Color.Black), TG5_base, TGt2_base, TG5_base, TG_l)
-        e.DrawLine(New Pen(Color.Black), TG6_base, TGt1_base, TG6_base, TG_l)
-        e.DrawLine(New Pen(Color.Black), TG9_base, TGt3_base, TG9_base, TG_l)
-        e.DrawLine(New Pen(Color.Black), TG10_base, TGt3_base, TG10_base, TG_l)
-        e.DrawLine(New Pen(Color.Black), TG13_base, TGt1_base, TG13_base, TG_l)
-        e.DrawLine(New Pen(Color.Black), TG14_base, TGt1_base, TG14_base, TG_l)
-        e.DrawLine(New Pen(Color.Black), TG17_base, TGt1_base, TG17_base, TG_l)
-        e.DrawLine(New Pen(Color.Black), TG18_base, TGt1_base, TG18_base, TG_l)
+        e.DrawLine(pen_Line, TG2_base, TGt1_base, TG2_base, TG_l)
+        e.DrawLine(pen_Line, TG3_base, TGt1_base, TG3_base, TG_l)
+        e.DrawLine(pen_Line, TG4_base, TGt2_base, TG4_base, TG_l)
+        e.DrawLine(pen_Line, TG5_base, TGt2_base, TG5_base, TG_l)
+        e.DrawLine(pen_Line, TG6_base, TGt1_base, TG6_base, TG_l)
+        e.DrawLine(pen_Line, TG9_base, TGt3_base, TG9_base, TG_l)
+        e.DrawLine(pen_Line, TG10_base, TGt3_base, TG10_base, TG_l)
+        e.DrawLine(pen_Line, TG13_base, TGt1_base, TG13_base, TG_l)
+        e.DrawLine(pen_Line, TG14_base, TGt1_base, TG14_base, TG_l)
+        e.DrawLine(pen_Line, TG17_base, TGt1_base, TG17_base, TG_l)
+        e.DrawLine(pen_Line, TG18_base, TGt1_base, TG18_base, TG_l)
 
         '下段1番目の表が短い場合の、次の表の開始位置指定
         If TG_l < 500 Then
@@ -754,16 +756,16 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
         '   タイトル部の横線
 
-        e.DrawLine(New Pen(Color.Black), G1_base, Gt1_base, G19_base, Gt1_base)
-        e.DrawLine(New Pen(Color.Black), G2_base, Gt2_base, G19_base, Gt2_base)
+        e.DrawLine(pen_Line, G1_base, Gt1_base, G19_base, Gt1_base)
+        e.DrawLine(pen_Line, G2_base, Gt2_base, G19_base, Gt2_base)
         ' Third-band lines run only under each stress header, where the hole and edge sub-columns
         ' split.
-        e.DrawLine(New Pen(Color.Black), G5_base, Gt3_base, G7_base, Gt3_base)
-        e.DrawLine(New Pen(Color.Black), G10_base, Gt3_base, G12_base, Gt3_base)
-        e.DrawLine(New Pen(Color.Black), G15_base, Gt3_base, G17_base, Gt3_base)
+        e.DrawLine(pen_Line, G5_base, Gt3_base, G7_base, Gt3_base)
+        e.DrawLine(pen_Line, G10_base, Gt3_base, G12_base, Gt3_base)
+        e.DrawLine(pen_Line, G15_base, Gt3_base, G17_base, Gt3_base)
         ' Second index of the result arrays: 0 is positive pressure, 1 is general negative
         ' pressure and 2 is corner negative pressure, matching the three header groups.
-        e.DrawLine(New Pen(Color.Black), G1_base, Gt5_base, G19_base, Gt5_base)
+        e.DrawLine(pen_Line, G1_base, Gt5_base, G19_base, Gt5_base)
 
         '   検討対象の数だけ繰り返し　行単位
 
@@ -859,47 +861,47 @@ Partial Public Class Result_AvailJudge_DPG_wall
             End If
 
 
-            e.DrawLine(New Pen(Color.Black), G1_base, Gt5_base + j * cond2_gdo_h_w, G19_base, Gt5_base + j * cond2_gdo_h_w)
+            e.DrawLine(pen_Line, G1_base, Gt5_base + j * cond2_gdo_h_w, G19_base, Gt5_base + j * cond2_gdo_h_w)
 
             ' After the loop this holds the bottom of the second table, where the notes start.
             G_l = Gt5_base + j * cond2_gdo_h_w
         Next j
 
-        e.DrawLine(New Pen(Color.Black), G1_base, Gt1_base, G1_base, G_l)
-        e.DrawLine(New Pen(Color.Black), G2_base, Gt1_base, G2_base, G_l)
-        e.DrawLine(New Pen(Color.Black), G3_base, Gt2_base, G3_base, G_l)
-        e.DrawLine(New Pen(Color.Black), G4_base, Gt1_base, G4_base, G_l)
+        e.DrawLine(pen_Line, G1_base, Gt1_base, G1_base, G_l)
+        e.DrawLine(pen_Line, G2_base, Gt1_base, G2_base, G_l)
+        e.DrawLine(pen_Line, G3_base, Gt2_base, G3_base, G_l)
+        e.DrawLine(pen_Line, G4_base, Gt1_base, G4_base, G_l)
 
-        e.DrawLine(New Pen(Color.Black), G5_base, Gt2_base, G5_base, G_l)
+        e.DrawLine(pen_Line, G5_base, Gt2_base, G5_base, G_l)
         ' Lines at G6, G11 and G16 start at Gt3_base, so each one splits only the stress column
         ' into hole and edge.
-        e.DrawLine(New Pen(Color.Black), G6_base, Gt3_base, G6_base, G_l)
-        e.DrawLine(New Pen(Color.Black), G7_base, Gt2_base, G7_base, G_l)
-        e.DrawLine(New Pen(Color.Black), G8_base, Gt2_base, G8_base, G_l)
-        e.DrawLine(New Pen(Color.Black), G9_base, Gt1_base, G9_base, G_l)
-        e.DrawLine(New Pen(Color.Black), G10_base, Gt2_base, G10_base, G_l)
-        e.DrawLine(New Pen(Color.Black), G11_base, Gt3_base, G11_base, G_l)
-        e.DrawLine(New Pen(Color.Black), G12_base, Gt2_base, G12_base, G_l)
-        e.DrawLine(New Pen(Color.Black), G13_base, Gt2_base, G13_base, G_l)
-        e.DrawLine(New Pen(Color.Black), G14_base, Gt1_base, G14_base, G_l)
-        e.DrawLine(New Pen(Color.Black), G15_base, Gt2_base, G15_base, G_l)
-        e.DrawLine(New Pen(Color.Black), G16_base, Gt3_base, G16_base, G_l)
-        e.DrawLine(New Pen(Color.Black), G17_base, Gt2_base, G17_base, G_l)
-        e.DrawLine(New Pen(Color.Black), G18_base, Gt2_base, G18_base, G_l)
-        e.DrawLine(New Pen(Color.Black), G19_base, Gt1_base, G19_base, G_l)
+        e.DrawLine(pen_Line, G6_base, Gt3_base, G6_base, G_l)
+        e.DrawLine(pen_Line, G7_base, Gt2_base, G7_base, G_l)
+        e.DrawLine(pen_Line, G8_base, Gt2_base, G8_base, G_l)
+        e.DrawLine(pen_Line, G9_base, Gt1_base, G9_base, G_l)
+        e.DrawLine(pen_Line, G10_base, Gt2_base, G10_base, G_l)
+        e.DrawLine(pen_Line, G11_base, Gt3_base, G11_base, G_l)
+        e.DrawLine(pen_Line, G12_base, Gt2_base, G12_base, G_l)
+        e.DrawLine(pen_Line, G13_base, Gt2_base, G13_base, G_l)
+        e.DrawLine(pen_Line, G14_base, Gt1_base, G14_base, G_l)
+        e.DrawLine(pen_Line, G15_base, Gt2_base, G15_base, G_l)
+        e.DrawLine(pen_Line, G16_base, Gt3_base, G16_base, G_l)
+        e.DrawLine(pen_Line, G17_base, Gt2_base, G17_base, G_l)
+        e.DrawLine(pen_Line, G18_base, Gt2_base, G18_base, G_l)
+        e.DrawLine(pen_Line, G19_base, Gt1_base, G19_base, G_l)
 
         '****************************************************************************************************************************************************
 
 
         Dim picTL_v_pos As Single
         ' Despite its name, this is an x position. The main and summary figures start 20 right of
-        ' TG18_base.
-        picTL_v_pos = TG18_base
+        ' TG19_base, past the notes column.
+        picTL_v_pos = TG19_base
 
         '図形の配置コード
         If WelbeRa.Siji_No = 0 Then
             ' With support method 0, this image goes at TG13_base + 20 = 710, left of the main
-            ' figure at TG18_base + 20 = 910. For other methods, TG13_base is 760 and TG18_base is
+            ' figure at TG19_base + 20 = 950. For other methods, TG13_base is 760 and TG18_base is
             ' 760 or 810, so this image (149 wide) would start at 780 and run into the main
             ' figure.
             Dim Bmp_Fig_kt As Image
@@ -969,9 +971,15 @@ Partial Public Class Result_AvailJudge_DPG_wall
         ' This releases only the Graphics. Bmp_Fig stays in use as the picture box image, so it
         ' must not be disposed here.
         e.Dispose()
+        pen_Line.Dispose()
+        pen_Bold.Dispose()
+        MyBrush_TableBG_AvailJudge_DPG.Dispose()
+        TableBG_AvailJudge_DPG.Dispose()
 
         '描画したビットマップを表示
+        Dim old_Image As Image = ClipPictureBox.Image
         ClipPictureBox.Image = Bmp_Fig
+        If old_Image IsNot Nothing Then old_Image.Dispose()
     End Sub
 
 End Class
