@@ -138,17 +138,19 @@ Partial Public Class Result_AvailJudge_DPG_wall
     End Sub
 
     Public Sub PrintForm()
-        Dim pd As New PrintDocument()
-        '印刷イベントPrintPageの追加
-        AddHandler pd.PrintPage, New PrintPageEventHandler(AddressOf pd_PrintPage)
+        Using pd As New PrintDocument()
+            '印刷イベントPrintPageの追加
+            AddHandler pd.PrintPage, New PrintPageEventHandler(AddressOf pd_PrintPage)
 
-        Dim dgr As New PrintDialog()
-        dgr.Document = pd
+            Using dgr As New PrintDialog()
+                dgr.Document = pd
 
-        ' Print raises PrintPage for each page, and pd_PrintPage draws it.
-        If dgr.ShowDialog() = DialogResult.OK Then
-            pd.Print()
-        End If
+                ' Print raises PrintPage for each page, and pd_PrintPage draws it.
+                If dgr.ShowDialog() = DialogResult.OK Then
+                    pd.Print()
+                End If
+            End Using
+        End Using
     End Sub
 
 
