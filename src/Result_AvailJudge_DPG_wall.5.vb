@@ -727,7 +727,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
         '２. 外観図
         If h = 1 Then
-            Dim x_wk As Single = X23
+            Dim x_wk As Single = X24
 
             Dim imw As System.Drawing.Image
             Dim img2 As System.Drawing.Image
@@ -789,6 +789,10 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
             '======================================
         End If
+
+        ' Release the fonts and pens created while drawing this page.
+        System.GC.Collect()
+        System.GC.WaitForPendingFinalizers()
 
         '改ページ
         '======================================
