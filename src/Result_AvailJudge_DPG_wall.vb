@@ -22,12 +22,16 @@ Partial Public Class Result_AvailJudge_DPG_wall
         Dim sf As New StringFormat()
         sf.Alignment = StringAlignment.Center
         sf.LineAlignment = StringAlignment.Center
+        Dim CyanBrush As New SolidBrush(Color.LightCyan)
+        Dim BlueBrush As New SolidBrush(Color.LightBlue)
+        Dim LinePen As New Pen(Color.Black)
 
         ' At 1149 x 36 the quarter width is 287.25 and the quarter height is 9.
         Dim Width_PictureBox As Single = 1100 + 49
         Dim Height_PictureBox As Single = 36
         Dim FontSize As Single = 12
         Dim FontName As String = "MS UI Gothic"
+        Dim LabelFont As New Font(FontName, FontSize)
 
         FlowPictureBox.Size = New Size(Width_PictureBox, Height_PictureBox)
 
@@ -46,34 +50,41 @@ Partial Public Class Result_AvailJudge_DPG_wall
         Dim PolygonButtom As Single = Height_PictureBox - 1
 
         '   現在の選択
-        G.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(0, 0), New Point(Left2_OptionButton, 0), New Point(Center2_OptionButton, Height_PictureBox / 2), New Point(Left2_OptionButton, PolygonButtom), New Point(0, PolygonButtom)})
+        G.FillPolygon(CyanBrush, New Point() {New Point(0, 0), New Point(Left2_OptionButton, 0), New Point(Center2_OptionButton, Height_PictureBox / 2), New Point(Left2_OptionButton, PolygonButtom), New Point(0, PolygonButtom)})
         ' Each step's notch meets the previous step's tip, so neighbouring shapes share an edge
         ' with no gap; the first step has a flat left side.
-        G.DrawPolygon(New Pen(Color.Black), New Point() {New Point(0, 0), New Point(Left2_OptionButton, 0), New Point(Center2_OptionButton, Height_PictureBox / 2), New Point(Left2_OptionButton, PolygonButtom), New Point(0, PolygonButtom)})
+        G.DrawPolygon(LinePen, New Point() {New Point(0, 0), New Point(Left2_OptionButton, 0), New Point(Center2_OptionButton, Height_PictureBox / 2), New Point(Left2_OptionButton, PolygonButtom), New Point(0, PolygonButtom)})
         '   検討項目,検討部位
-        G.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(Left2_OptionButton, 0), New Point(Left3_OptionButton, 0), New Point(Center3_OptionButton, Height_PictureBox / 2), New Point(Left3_OptionButton, PolygonButtom), New Point(Left2_OptionButton, PolygonButtom), New Point(Center2_OptionButton, Height_PictureBox / 2)})
-        G.DrawPolygon(New Pen(Color.Black), New Point() {New Point(Left2_OptionButton, 0), New Point(Left3_OptionButton, 0), New Point(Center3_OptionButton, Height_PictureBox / 2), New Point(Left3_OptionButton, PolygonButtom), New Point(Left2_OptionButton, PolygonButtom), New Point(Center2_OptionButton, Height_PictureBox / 2)})
+        G.FillPolygon(CyanBrush, New Point() {New Point(Left2_OptionButton, 0), New Point(Left3_OptionButton, 0), New Point(Center3_OptionButton, Height_PictureBox / 2), New Point(Left3_OptionButton, PolygonButtom), New Point(Left2_OptionButton, PolygonButtom), New Point(Center2_OptionButton, Height_PictureBox / 2)})
+        G.DrawPolygon(LinePen, New Point() {New Point(Left2_OptionButton, 0), New Point(Left3_OptionButton, 0), New Point(Center3_OptionButton, Height_PictureBox / 2), New Point(Left3_OptionButton, PolygonButtom), New Point(Left2_OptionButton, PolygonButtom), New Point(Center2_OptionButton, Height_PictureBox / 2)})
         '   設計項目,材料
-        G.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(Left3_OptionButton, 0), New Point(Left4_OptionButton, 0), New Point(Center4_OptionButton, Height_PictureBox / 2), New Point(Left4_OptionButton, PolygonButtom), New Point(Left3_OptionButton, PolygonButtom), New Point(Center3_OptionButton, Height_PictureBox / 2)})
+        G.FillPolygon(CyanBrush, New Point() {New Point(Left3_OptionButton, 0), New Point(Left4_OptionButton, 0), New Point(Center4_OptionButton, Height_PictureBox / 2), New Point(Left4_OptionButton, PolygonButtom), New Point(Left3_OptionButton, PolygonButtom), New Point(Center3_OptionButton, Height_PictureBox / 2)})
         ' The outline is drawn after the fill so the border stays visible on top.
-        G.DrawPolygon(New Pen(Color.Black), New Point() {New Point(Left3_OptionButton, 0), New Point(Left4_OptionButton, 0), New Point(Center4_OptionButton, Height_PictureBox / 2), New Point(Left4_OptionButton, PolygonButtom), New Point(Left3_OptionButton, PolygonButtom), New Point(Center3_OptionButton, Height_PictureBox / 2)})
+        G.DrawPolygon(LinePen, New Point() {New Point(Left3_OptionButton, 0), New Point(Left4_OptionButton, 0), New Point(Center4_OptionButton, Height_PictureBox / 2), New Point(Left4_OptionButton, PolygonButtom), New Point(Left3_OptionButton, PolygonButtom), New Point(Center3_OptionButton, Height_PictureBox / 2)})
         '   設計条件,設計・断面条件
-        G.FillPolygon(New SolidBrush(Color.LightBlue), New Point() {New Point(Left4_OptionButton, 0), New Point(Width_PictureBox, 0), New Point(Width_PictureBox, PolygonButtom), New Point(Left4_OptionButton, PolygonButtom), New Point(Center4_OptionButton, Height_PictureBox / 2)})
+        G.FillPolygon(BlueBrush, New Point() {New Point(Left4_OptionButton, 0), New Point(Width_PictureBox, 0), New Point(Width_PictureBox, PolygonButtom), New Point(Left4_OptionButton, PolygonButtom), New Point(Center4_OptionButton, Height_PictureBox / 2)})
         ' The last step has a flat right side and its own fill colour, which marks the result step
         ' as current.
-        G.DrawPolygon(New Pen(Color.Black), New Point() {New Point(Left4_OptionButton, 0), New Point(Width_PictureBox, 0), New Point(Width_PictureBox, PolygonButtom), New Point(Left4_OptionButton, PolygonButtom), New Point(Center4_OptionButton, Height_PictureBox / 2)})
+        G.DrawPolygon(LinePen, New Point() {New Point(Left4_OptionButton, 0), New Point(Width_PictureBox - 1, 0), New Point(Width_PictureBox - 1, PolygonButtom), New Point(Left4_OptionButton, PolygonButtom), New Point(Center4_OptionButton, Height_PictureBox / 2)})
         '   現在の選択
-        G.DrawString("検討部位(" + WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) + ")", New Font(FontName, FontSize), Brushes.Gray, (Center_OptionButton + Center2_OptionButton) / 2, (0 + PolygonButtom) / 2, sf)
+        G.DrawString("検討部位(" + WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) + ")", LabelFont, Brushes.Gray, (Center_OptionButton + Center2_OptionButton) / 2, (0 + PolygonButtom) / 2, sf)
         '   検討項目,検討部位
-        G.DrawString("設計風圧力", New Font(FontName, FontSize), Brushes.Gray, (Center2_OptionButton + Center3_OptionButton) / 2, (0 + PolygonButtom) / 2, sf)
+        G.DrawString("設計風圧力", LabelFont, Brushes.Gray, (Center2_OptionButton + Center3_OptionButton) / 2, (0 + PolygonButtom) / 2, sf)
         '   設計項目,材料
-        G.DrawString("許容風圧力・許容応力", New Font(FontName, FontSize), Brushes.Gray, (Center3_OptionButton + Center4_OptionButton) / 2, (0 + PolygonButtom) / 2, sf)
+        G.DrawString("許容風圧力・許容応力", LabelFont, Brushes.Gray, (Center3_OptionButton + Center4_OptionButton) / 2, (0 + PolygonButtom) / 2, sf)
         '   設計条件,設計・断面条件
-        G.DrawString("結果", New Font(FontName, FontSize), Brushes.Black, (Center4_OptionButton + Width_PictureBox) / 2, (0 + PolygonButtom) / 2, sf)
+        G.DrawString("結果", LabelFont, Brushes.Black, (Center4_OptionButton + Width_PictureBox) / 2, (0 + PolygonButtom) / 2, sf)
 
-        ' Only the Graphics is released here; the bitmap stays in use as the box's image.
+        ' The drawing objects are released here; the bitmap stays in use as the box's image.
         G.Dispose()
+        sf.Dispose()
+        CyanBrush.Dispose()
+        BlueBrush.Dispose()
+        LinePen.Dispose()
+        LabelFont.Dispose()
+        Dim OldImage As Image = FlowPictureBox.Image
         FlowPictureBox.Image = FlowBitMap
+        If OldImage IsNot Nothing Then OldImage.Dispose()
 
     End Sub
 
