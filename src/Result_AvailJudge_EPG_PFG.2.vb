@@ -53,58 +53,67 @@ Partial Public Class Result_AvailJudge_EPG_PFG
         '下端座標Ｙ
         Dim x4_e As Single = Flow_Height - 1
 
+        Dim cyanBrush As New SolidBrush(Color.LightCyan)
+        Dim blueBrush As New SolidBrush(Color.LightBlue)
+        Dim blackPen As New Pen(Color.Black)
+        Dim flowFont As New Font(FontName, FontSize)
+
         'フローチャート１番目図形作成（水色塗つぶし）
-        g.FillPolygon(New SolidBrush(Color.LightCyan), _
+        g.FillPolygon(cyanBrush, _
                          New Point() {New Point(0, 0), New Point(x1_s1t, 0), New Point(x1_e1t, _
                           Flow_Height / 2), New Point(x1_s1t, x4_e), New Point(0, x4_e)})
         '外枠（黒）
-        g.DrawPolygon(New Pen(Color.Black), _
+        g.DrawPolygon(blackPen, _
                          New Point() {New Point(0, 0), New Point(x1_s1t, 0), New Point(x1_e1t, _
                           Flow_Height / 2), New Point(x1_s1t, x4_e), New Point(0, x4_e)})
 
         'フローチャート２番目図形作成（水色塗つぶし）
-        g.FillPolygon(New SolidBrush(Color.LightCyan), _
+        g.FillPolygon(cyanBrush, _
                                             New Point() {New Point(x1_s1t, 0), New Point(x2_s1t, 0), _
                                             New Point(x2_e1t, Flow_Height / 2), New Point(x2_s1t, x4_e), _
                                             New Point(x1_s1t, x4_e), New Point(x1_e1t, Flow_Height / 2)})
         '外枠（黒）
-        g.DrawPolygon(New Pen(Color.Black), _
+        g.DrawPolygon(blackPen, _
                                             New Point() {New Point(x1_s1t, 0), New Point(x2_s1t, 0), _
                                             New Point(x2_e1t, Flow_Height / 2), New Point(x2_s1t, x4_e), _
                                             New Point(x1_s1t, x4_e), New Point(x1_e1t, Flow_Height / 2)})
 
         'フローチャート３番目図形作成（水色塗つぶし）
-        g.FillPolygon(New SolidBrush(Color.LightCyan), _
+        g.FillPolygon(cyanBrush, _
                                            New Point() {New Point(x2_s1t, 0), New Point(x3_s1t, 0), _
                                            New Point(x3_e1t, Flow_Height / 2), New Point(x3_s1t, x4_e), _
                                            New Point(x2_s1t, x4_e), New Point(x2_e1t, Flow_Height / 2)})
         '外枠（黒）
-        g.DrawPolygon(New Pen(Color.Black), _
+        g.DrawPolygon(blackPen, _
                                            New Point() {New Point(x2_s1t, 0), New Point(x3_s1t, 0), _
                                            New Point(x3_e1t, Flow_Height / 2), New Point(x3_s1t, x4_e), _
                                            New Point(x2_s1t, x4_e), New Point(x2_e1t, Flow_Height / 2)})
 
         '４番目
-        g.FillPolygon(New SolidBrush(Color.LightBlue), _
+        g.FillPolygon(blueBrush, _
                     New Point() {New Point(x3_s1t, 0), New Point(Flow_Width, 0), _
                     New Point(Flow_Width, x4_e), New Point(x3_s1t, x4_e), _
                     New Point(x3_e1t, Flow_Height / 2)})
         '外枠（黒）
-        g.DrawPolygon(New Pen(Color.Black), _
-             New Point() {New Point(x3_s1t, 0), New Point(Flow_Width, 0), _
-             New Point(Flow_Width, x4_e), New Point(x3_s1t, x4_e), _
+        g.DrawPolygon(blackPen, _
+             New Point() {New Point(x3_s1t, 0), New Point(Flow_Width - 1, 0), _
+             New Point(Flow_Width - 1, x4_e), New Point(x3_s1t, x4_e), _
              New Point(x3_e1t, Flow_Height / 2)})
 
         'フローチャート文字表記（検討部位）
-        g.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", New Font(FontName, FontSize), Brushes.Gray, (x0_e1t + x1_e1t) / 2, (0 + x4_e) / 2, format)
+        g.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", flowFont, Brushes.Gray, (x0_e1t + x1_e1t) / 2, (0 + x4_e) / 2, format)
         'フローチャート文字表記（設計風圧力）
-        g.DrawString("設計風圧力", New Font(FontName, FontSize), Brushes.Gray, (x1_e1t + x2_e1t) / 2, (0 + x4_e) / 2, format)
+        g.DrawString("設計風圧力", flowFont, Brushes.Gray, (x1_e1t + x2_e1t) / 2, (0 + x4_e) / 2, format)
         'フローチャート文字表記（許容風圧力・許容応力）
-        g.DrawString("許容風圧力・許容応力", New Font(FontName, FontSize), Brushes.Gray, (x2_e1t + x3_e1t) / 2, (0 + x4_e) / 2, format)
+        g.DrawString("許容風圧力・許容応力", flowFont, Brushes.Gray, (x2_e1t + x3_e1t) / 2, (0 + x4_e) / 2, format)
         'フローチャート文字表記（結果）
-        g.DrawString("結果", New Font(FontName, FontSize), Brushes.Black, (x3_e1t + Flow_Width) / 2, (0 + x4_e) / 2, format)
+        g.DrawString("結果", flowFont, Brushes.Black, (x3_e1t + Flow_Width) / 2, (0 + x4_e) / 2, format)
 
         'リソース解放
+        cyanBrush.Dispose()
+        blueBrush.Dispose()
+        blackPen.Dispose()
+        flowFont.Dispose()
         g.Dispose()
         ' The bitmap stays valid after its Graphics is disposed and is shown from here on.
         FlowPictureBox.Image = canvas
