@@ -17,11 +17,17 @@ Partial Public Class Result_AvailJudge_EPG_PFG
         Dim pd As New PrintDocument
         AddHandler pd.PrintPage, AddressOf Me.pd_PrintPage
         Dim pr As New PrintDialog
-        pr.Document = pd
-        ' Any result other than OK, such as Cancel, prints nothing.
-        If pr.ShowDialog() = DialogResult.OK Then
-            pd.Print()
-        End If
+        Try
+            pr.Document = pd
+            ' Any result other than OK, such as Cancel, prints nothing.
+            If pr.ShowDialog() = DialogResult.OK Then
+                pd.Print()
+            End If
+        Finally
+            RemoveHandler pd.PrintPage, AddressOf Me.pd_PrintPage
+            pr.Dispose()
+            pd.Dispose()
+        End Try
     End Sub
 
     '計算書（Report_sheet）を灰色の画面用に描く
