@@ -6,7 +6,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
     ''' <summary>
     ''' Draws the whole result sheet onto a new bitmap and hands it to AvailJudgePictureBox. The
     ''' bitmap takes the box's size as it is on entry. PicBox_W, PicBox_bottom and the box size are
-    ''' only set further down, so each call draws onto a bitmap sized by the state left before it.
+    ''' only set further down, so when the box size changes the sheet is drawn again at the new size.
     ''' </summary>
     Private Sub Result_display()
 
@@ -21,9 +21,9 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
         '###########################################################################################
         ' 背景色で塗りつぶす（範囲を指定する）
         Dim white_region As Region
-        ' PicBox_W and PicBox_bottom here still hold what was stored before this call. PicBox_W is
-        ' set to 1110 below, and PicBox_bottom only at the end, from the last note line.
-        Dim white_rect As New Rectangle(0, 0, PicBox_W, PicBox_bottom)                    ' 四角形を塗りつぶす
+        ' The fill covers the whole canvas. PicBox_W is set to 1110 below, and PicBox_bottom only
+        ' at the end, from the last note line.
+        Dim white_rect As New Rectangle(0, 0, canvas.Width, canvas.Height)                    ' 四角形を塗りつぶす
         white_region = New Region(white_rect)                                        ' ﾘｰｼﾞｮﾝ作成
         myBrush = New SolidBrush(Color.FromArgb(255, 242, 242, 242))                '　背景色（指定
         g.FillRegion(myBrush, white_region)                                            'ﾘｰｼﾞｮﾝを塗りつぶし
@@ -1022,11 +1022,18 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
 
         AvailJudgePictureBox.Size = New Size(PicBox_W, PicBox_bottom)
 
-        ' Only the Graphics is disposed. canvas stays alive because the box displays it after the
-        ' next line.
+        ' Only the Graphics is disposed. canvas stays alive because the box displays it below.
         g.Dispose()
 
+        If canvas.Width <> AvailJudgePictureBox.Width Or canvas.Height <> AvailJudgePictureBox.Height Then
+            canvas.Dispose()
+            Result_display()
+            Exit Sub
+        End If
+
+        Dim old_image As Image = AvailJudgePictureBox.Image
         AvailJudgePictureBox.Image = canvas
+        If old_image IsNot Nothing Then old_image.Dispose()
     End Sub
 
 #End Region
