@@ -971,6 +971,10 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
         End If
 
 
+        ' Releases the native handles of the fonts and pens created while drawing this page.
+        System.GC.Collect()
+        System.GC.WaitForPendingFinalizers()
+
         ' np is the total page count. HasMorePages True makes the printing system call this
         ' handler again for the next page, with p one higher.
         If p < np Then
