@@ -40,30 +40,40 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
         ' height.
         Dim line As Single = ht - 1
 
-        g.FillPolygon(New SolidBrush(Color.LightCyan), {New Point(0, 0), New Point(x2, 0), New Point(x3, ht / 2), New Point(x2, line), New Point(0, line)})
-        g.DrawPolygon(New Pen(Color.Black), {New Point(0, 0), New Point(x2, 0), New Point(x3, ht / 2), New Point(x2, line), New Point(0, line)})
+        Dim cyanBrush As New SolidBrush(Color.LightCyan)
+        Dim blueBrush As New SolidBrush(Color.LightBlue)
+        Dim blackPen As New Pen(Color.Black)
+        Dim flowFont As New Font(flow_fonttype, flow_fontsize)
+
+        g.FillPolygon(cyanBrush, {New Point(0, 0), New Point(x2, 0), New Point(x3, ht / 2), New Point(x2, line), New Point(0, line)})
+        g.DrawPolygon(blackPen, {New Point(0, 0), New Point(x2, 0), New Point(x3, ht / 2), New Point(x2, line), New Point(0, line)})
 
         ' Each middle step starts at the previous tip x and cuts a notch at the previous tip
         ' point, so the arrows nest together.
-        g.FillPolygon(New SolidBrush(Color.LightCyan), {New Point(x2, 0), New Point(x4, 0), New Point(x5, ht / 2), New Point(x4, line), New Point(x2, line), New Point(x3, ht / 2)})
-        g.DrawPolygon(New Pen(Color.Black), {New Point(x2, 0), New Point(x4, 0), New Point(x5, ht / 2), New Point(x4, line), New Point(x2, line), New Point(x3, ht / 2)})
+        g.FillPolygon(cyanBrush, {New Point(x2, 0), New Point(x4, 0), New Point(x5, ht / 2), New Point(x4, line), New Point(x2, line), New Point(x3, ht / 2)})
+        g.DrawPolygon(blackPen, {New Point(x2, 0), New Point(x4, 0), New Point(x5, ht / 2), New Point(x4, line), New Point(x2, line), New Point(x3, ht / 2)})
 
-        g.FillPolygon(New SolidBrush(Color.LightCyan), {New Point(x4, 0), New Point(x6, 0), New Point(x7, ht / 2), New Point(x6, line), New Point(x4, line), New Point(x5, ht / 2)})
-        g.DrawPolygon(New Pen(Color.Black), {New Point(x4, 0), New Point(x6, 0), New Point(x7, ht / 2), New Point(x6, line), New Point(x4, line), New Point(x5, ht / 2)})
+        g.FillPolygon(cyanBrush, {New Point(x4, 0), New Point(x6, 0), New Point(x7, ht / 2), New Point(x6, line), New Point(x4, line), New Point(x5, ht / 2)})
+        g.DrawPolygon(blackPen, {New Point(x4, 0), New Point(x6, 0), New Point(x7, ht / 2), New Point(x6, line), New Point(x4, line), New Point(x5, ht / 2)})
 
         ' The last step is filled LightBlue, not LightCyan, to highlight the result, and it ends
         ' flat at wd.
-        g.FillPolygon(New SolidBrush(Color.LightBlue), {New Point(x6, 0), New Point(wd, 0), New Point(wd, line), New Point(x6, line), New Point(x7, ht / 2)})
-        g.DrawPolygon(New Pen(Color.Black), {New Point(x6, 0), New Point(wd, 0), New Point(wd, line), New Point(x6, line), New Point(x7, ht / 2)})
+        g.FillPolygon(blueBrush, {New Point(x6, 0), New Point(wd, 0), New Point(wd, line), New Point(x6, line), New Point(x7, ht / 2)})
+        g.DrawPolygon(blackPen, {New Point(x6, 0), New Point(wd - 1, 0), New Point(wd - 1, line), New Point(x6, line), New Point(x7, ht / 2)})
 
         ' Each label is centred between its step's notch and its tip, at mid height.
-        g.DrawString("検討部位(" + WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) + ")", New Font(flow_fonttype, flow_fontsize), Brushes.Gray, (x1 + x3) / 2, (0 + line) / 2, sf)
-        g.DrawString("設計風圧力", New Font(flow_fonttype, flow_fontsize), Brushes.Gray, (x3 + x5) / 2, (0 + line) / 2, sf)
-        g.DrawString("許容風圧力・許容応力", New Font(flow_fonttype, flow_fontsize), Brushes.Gray, (x5 + x7) / 2, (0 + line) / 2, sf)
-        g.DrawString("結果", New Font(flow_fonttype, flow_fontsize), Brushes.Black, (x7 + wd) / 2, (0 + line) / 2, sf)
+        g.DrawString("検討部位(" + WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) + ")", flowFont, Brushes.Gray, (x1 + x3) / 2, (0 + line) / 2, sf)
+        g.DrawString("設計風圧力", flowFont, Brushes.Gray, (x3 + x5) / 2, (0 + line) / 2, sf)
+        g.DrawString("許容風圧力・許容応力", flowFont, Brushes.Gray, (x5 + x7) / 2, (0 + line) / 2, sf)
+        g.DrawString("結果", flowFont, Brushes.Black, (x7 + wd) / 2, (0 + line) / 2, sf)
 
-        ' Only the Graphics object is disposed here, because the bitmap is still shown by
+        ' The drawing objects are disposed here, but not the bitmap, because it is still shown by
         ' FlowPictureBox.
+        cyanBrush.Dispose()
+        blueBrush.Dispose()
+        blackPen.Dispose()
+        flowFont.Dispose()
+        sf.Dispose()
         g.Dispose()
         FlowPictureBox.Image = bmp
     End Sub
