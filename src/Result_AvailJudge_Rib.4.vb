@@ -1566,7 +1566,15 @@ Partial Public Class Result_AvailJudge_rib
         ' Disposing the Graphics releases only the drawing surface; the bitmap stays valid. It is
         ' handed to the box on the next line, so it has to stay alive while the box shows it.
         prdGrf.Dispose()
+        prdBrush.Dispose()
+        prdRg.Dispose()
+        Dim oldImage As Image = ClipPictureBox.Image
         ClipPictureBox.Image = prdPictureBox
+        If oldImage IsNot Nothing AndAlso oldImage IsNot prdPictureBox Then oldImage.Dispose()
+        ' The fonts and pens created inline above are no longer referenced; release their native
+        ' objects now instead of letting them pile up across renders.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
 
     End Sub
 
