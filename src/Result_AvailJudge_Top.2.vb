@@ -57,42 +57,47 @@ Partial Public Class Result_AvailJudge_Top
         ' below the image.
         y1 = h_pic - 1
 
+        Dim cyanBrush As New SolidBrush(Color.LightCyan)
+        Dim blueBrush As New SolidBrush(Color.LightBlue)
+        Dim blackPen As New Pen(Color.Black)
+        Dim labelFont As New Font(FontName, fontpoint)
+
         'グラフ描画
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(0, 0), _
+        g.FillPolygon(cyanBrush, New Point() {New Point(0, 0), _
                                                             New Point(x2, 0), _
                                                             New Point(x3, h_pic / 2), _
                                                             New Point(x2, y1), _
                                                             New Point(0, y1)})
         ' Point takes integers, so these Single values are rounded to whole pixels when the points
         ' are built.
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(0, 0), _
+        g.DrawPolygon(blackPen, New Point() {New Point(0, 0), _
                                                    New Point(x2, 0), _
                                                    New Point(x3, h_pic / 2), _
                                                    New Point(x2, y1), _
                                                    New Point(0, y1)})
         ' The middle steps have six points, and their left notch at (x3, h_pic/2) matches the
         ' previous step's tip so the shapes share an edge.
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(x2, 0), _
+        g.FillPolygon(cyanBrush, New Point() {New Point(x2, 0), _
                                                         New Point(x4, 0), _
                                                         New Point(x5, h_pic / 2), _
                                                         New Point(x4, y1), _
                                                         New Point(x2, y1), _
                                                         New Point(x3, h_pic / 2)})
 
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(x2, 0), _
+        g.DrawPolygon(blackPen, New Point() {New Point(x2, 0), _
                                                New Point(x4, 0), _
                                                New Point(x5, h_pic / 2), _
                                                New Point(x4, y1), _
                                                New Point(x2, y1), _
                                                New Point(x3, h_pic / 2)})
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(x4, 0), _
+        g.FillPolygon(cyanBrush, New Point() {New Point(x4, 0), _
                                                         New Point(x6, 0), _
                                                         New Point(x7, h_pic / 2), _
                                                         New Point(x6, y1), _
                                                         New Point(x4, y1), _
                                                         New Point(x5, h_pic / 2)})
 
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(x4, 0), _
+        g.DrawPolygon(blackPen, New Point() {New Point(x4, 0), _
                                                New Point(x6, 0), _
                                                New Point(x7, h_pic / 2), _
                                                New Point(x6, y1), _
@@ -101,27 +106,32 @@ Partial Public Class Result_AvailJudge_Top
 
         ' The last step has a flat right end at w_pic and a different fill, which marks it as the
         ' highlighted result.
-        g.FillPolygon(New SolidBrush(Color.LightBlue), New Point() {New Point(x6, 0), _
+        g.FillPolygon(blueBrush, New Point() {New Point(x6, 0), _
                                                         New Point(w_pic, 0), _
                                                         New Point(w_pic, y1), _
                                                         New Point(x6, y1), _
                                                         New Point(x7, h_pic / 2)})
 
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(x6, 0), _
-                                               New Point(w_pic, 0), _
-                                               New Point(w_pic, y1), _
+        g.DrawPolygon(blackPen, New Point() {New Point(x6, 0), _
+                                               New Point(w_pic - 1, 0), _
+                                               New Point(w_pic - 1, y1), _
                                                New Point(x6, y1), _
                                                New Point(x7, h_pic / 2)})
 
         ' Each label is centred between a step's notch and its tip. For example, (x1 + x3) / 2 =
         ' (9 + 276.25) / 2 ≈ 142.6.
-        g.DrawString("検討部位" & "(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", New Font(FontName, fontpoint), Brushes.Gray, (x1 + x3) / 2, (y0 + y1) / 2, sf)
-        g.DrawString("設計風圧力", New Font(FontName, fontpoint), Brushes.Gray, (x3 + x5) / 2, (y0 + y1) / 2, sf)
-        g.DrawString("許容風圧力・許容応力", New Font(FontName, fontpoint), Brushes.Gray, (x5 + x7) / 2, (y0 + y1) / 2, sf)
+        g.DrawString("検討部位" & "(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", labelFont, Brushes.Gray, (x1 + x3) / 2, (y0 + y1) / 2, sf)
+        g.DrawString("設計風圧力", labelFont, Brushes.Gray, (x3 + x5) / 2, (y0 + y1) / 2, sf)
+        g.DrawString("許容風圧力・許容応力", labelFont, Brushes.Gray, (x5 + x7) / 2, (y0 + y1) / 2, sf)
         ' Only the result label is black; the others are gray.
-        g.DrawString("結果", New Font(FontName, fontpoint), Brushes.Black, (x7 + w_pic) / 2, (y0 + y1) / 2, sf)
+        g.DrawString("結果", labelFont, Brushes.Black, (x7 + w_pic) / 2, (y0 + y1) / 2, sf)
 
         'リソースを解放する
+        labelFont.Dispose()
+        sf.Dispose()
+        blackPen.Dispose()
+        blueBrush.Dispose()
+        cyanBrush.Dispose()
         g.Dispose()
 
         'FlowPictureBoxに表示する
