@@ -14,18 +14,20 @@ Partial Public Class Result_AvailJudge_Top
         Me.PrintForm()
     End Sub
     Public Sub PrintForm()
-        Dim pd = New Drawing.Printing.PrintDocument()
+        Using pd = New Drawing.Printing.PrintDocument()
 
-        ' Attached before Print, which raises PrintPage.
-        AddHandler pd.PrintPage, AddressOf Me.pd_PrintPage
+            ' Attached before Print, which raises PrintPage.
+            AddHandler pd.PrintPage, AddressOf Me.pd_PrintPage
 
-        Dim ppd = New PrintDialog
-        ppd.Document = pd
+            Using ppd = New PrintDialog
+                ppd.Document = pd
 
-        ' Cancelling the dialog prints nothing.
-        If ppd.ShowDialog() = DialogResult.OK Then
-            pd.Print()
-        End If
+                ' Cancelling the dialog prints nothing.
+                If ppd.ShowDialog() = DialogResult.OK Then
+                    pd.Print()
+                End If
+            End Using
+        End Using
 
     End Sub
 End Class
