@@ -23,6 +23,7 @@ Partial Public Class Result_AvailJudge_Top_DPG
 
         Dim FontHeight As Single = 12
         Dim FontSubject As String = "MS UI Gothic" 'フォント
+        Dim fnt As New Font(FontSubject, FontHeight)
 
         FlowPictureBox.Size = New Size(pic_width, pic_height)
 
@@ -42,28 +43,29 @@ Partial Public Class Result_AvailJudge_Top_DPG
         Dim y0 As Single = pic_height - 1
 
         ' Point holds integers, so these Single coordinates are rounded to whole pixels.
-        g.FillPolygon(New SolidBrush(Color.LightCyan), {New Point(0, 0), New Point(x10, 0), New Point(x11, pic_height / 2), New Point(x10, y0), New Point(0, y0)})
-        g.DrawPolygon(New Pen(Color.Black), {New Point(0, 0), New Point(x10, 0), New Point(x11, pic_height / 2), New Point(x10, y0), New Point(0, y0)})
+        g.FillPolygon(Brushes.LightCyan, {New Point(0, 0), New Point(x10, 0), New Point(x11, pic_height / 2), New Point(x10, y0), New Point(0, y0)})
+        g.DrawPolygon(Pens.Black, {New Point(0, 0), New Point(x10, 0), New Point(x11, pic_height / 2), New Point(x10, y0), New Point(0, y0)})
 
         ' The notch at (x11, mid-height) matches the previous box's tip, so the boxes interlock
         ' without gaps.
-        g.FillPolygon(New SolidBrush(Color.LightCyan), {New Point(x10, 0), New Point(x20, 0), New Point(x21, pic_height / 2), New Point(x20, y0), New Point(x10, y0), New Point(x11, pic_height / 2)})
-        g.DrawPolygon(New Pen(Color.Black), {New Point(x10, 0), New Point(x20, 0), New Point(x21, pic_height / 2), New Point(x20, y0), New Point(x10, y0), New Point(x11, pic_height / 2)})
+        g.FillPolygon(Brushes.LightCyan, {New Point(x10, 0), New Point(x20, 0), New Point(x21, pic_height / 2), New Point(x20, y0), New Point(x10, y0), New Point(x11, pic_height / 2)})
+        g.DrawPolygon(Pens.Black, {New Point(x10, 0), New Point(x20, 0), New Point(x21, pic_height / 2), New Point(x20, y0), New Point(x10, y0), New Point(x11, pic_height / 2)})
 
-        g.FillPolygon(New SolidBrush(Color.LightCyan), {New Point(x20, 0), New Point(x30, 0), New Point(x31, pic_height / 2), New Point(x30, y0), New Point(x20, y0), New Point(x21, pic_height / 2)})
-        g.DrawPolygon(New Pen(Color.Black), {New Point(x20, 0), New Point(x30, 0), New Point(x31, pic_height / 2), New Point(x30, y0), New Point(x20, y0), New Point(x21, pic_height / 2)})
+        g.FillPolygon(Brushes.LightCyan, {New Point(x20, 0), New Point(x30, 0), New Point(x31, pic_height / 2), New Point(x30, y0), New Point(x20, y0), New Point(x21, pic_height / 2)})
+        g.DrawPolygon(Pens.Black, {New Point(x20, 0), New Point(x30, 0), New Point(x31, pic_height / 2), New Point(x30, y0), New Point(x20, y0), New Point(x21, pic_height / 2)})
 
-        g.FillPolygon(New SolidBrush(Color.LightBlue), {New Point(x30, 0), New Point(pic_width, 0), New Point(pic_width, y0), New Point(x30, y0), New Point(x31, pic_height / 2)})
-        g.DrawPolygon(New Pen(Color.Black), {New Point(x30, 0), New Point(pic_width, 0), New Point(pic_width, y0), New Point(x30, y0), New Point(x31, pic_height / 2)})
+        g.FillPolygon(Brushes.LightBlue, {New Point(x30, 0), New Point(pic_width, 0), New Point(pic_width, y0), New Point(x30, y0), New Point(x31, pic_height / 2)})
+        g.DrawPolygon(Pens.Black, {New Point(x30, 0), New Point(pic_width - 1, 0), New Point(pic_width - 1, y0), New Point(x30, y0), New Point(x31, pic_height / 2)})
 
         '項目
-        g.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", New Font(FontSubject, FontHeight), Brushes.Gray, (x01 + x11) / 2, (0 + y0) / 2, stb)
-        g.DrawString("設計風圧力", New Font(FontSubject, FontHeight), Brushes.Gray, (x11 + x21) / 2, (0 + y0) / 2, stb)
-        g.DrawString("許容風圧力・許容応力", New Font(FontSubject, FontHeight), Brushes.Gray, (x21 + x31) / 2, (0 + y0) / 2, stb)
-        g.DrawString("結果", New Font(FontSubject, FontHeight), Brushes.Black, (x31 + pic_width) / 2, (0 + y0) / 2, stb)
+        g.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", fnt, Brushes.Gray, (x01 + x11) / 2, (0 + y0) / 2, stb)
+        g.DrawString("設計風圧力", fnt, Brushes.Gray, (x11 + x21) / 2, (0 + y0) / 2, stb)
+        g.DrawString("許容風圧力・許容応力", fnt, Brushes.Gray, (x21 + x31) / 2, (0 + y0) / 2, stb)
+        g.DrawString("結果", fnt, Brushes.Black, (x31 + pic_width) / 2, (0 + y0) / 2, stb)
 
-        ' Only the Graphics is disposed; bmp stays alive as the PictureBox image.
+        ' The Graphics and font are disposed; bmp stays alive as the PictureBox image.
         g.Dispose()
+        fnt.Dispose()
 
         FlowPictureBox.Image = bmp
 
