@@ -39,25 +39,34 @@ Partial Public Class Result_AvailJudge_rib
         ' bitmap.
         Dim Y_END As Single = Grh - 1
 
-        FlowGR.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(0, 0), New Point(Y2, 0), New Point(Y3, Grh / 2), New Point(Y2, Y_END), New Point(0, Y_END)})
-        FlowGR.DrawPolygon(New Pen(Color.Black), New Point() {New Point(0, 0), New Point(Y2, 0), New Point(Y3, Grh / 2), New Point(Y2, Y_END), New Point(0, Y_END)})
-        FlowGR.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(Y2, 0), New Point(Y4, 0), New Point(Y5, Grh / 2), New Point(Y4, Y_END), New Point(Y2, Y_END), New Point(Y3, Grh / 2)})
-        FlowGR.DrawPolygon(New Pen(Color.Black), New Point() {New Point(Y2, 0), New Point(Y4, 0), New Point(Y5, Grh / 2), New Point(Y4, Y_END), New Point(Y2, Y_END), New Point(Y3, Grh / 2)})
-        FlowGR.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(Y4, 0), New Point(Y6, 0), New Point(Y7, Grh / 2), New Point(Y6, Y_END), New Point(Y4, Y_END), New Point(Y5, Grh / 2)})
-        FlowGR.DrawPolygon(New Pen(Color.Black), New Point() {New Point(Y4, 0), New Point(Y6, 0), New Point(Y7, Grh / 2), New Point(Y6, Y_END), New Point(Y4, Y_END), New Point(Y5, Grh / 2)})
+        Dim CyanBrush As New SolidBrush(Color.LightCyan)
+        Dim BlueBrush As New SolidBrush(Color.LightBlue)
+        Dim BlackPen As New Pen(Color.Black)
+        Dim GrFont As New Font(GrFontName, GrFontSize)
+
+        FlowGR.FillPolygon(CyanBrush, New Point() {New Point(0, 0), New Point(Y2, 0), New Point(Y3, Grh / 2), New Point(Y2, Y_END), New Point(0, Y_END)})
+        FlowGR.DrawPolygon(BlackPen, New Point() {New Point(0, 0), New Point(Y2, 0), New Point(Y3, Grh / 2), New Point(Y2, Y_END), New Point(0, Y_END)})
+        FlowGR.FillPolygon(CyanBrush, New Point() {New Point(Y2, 0), New Point(Y4, 0), New Point(Y5, Grh / 2), New Point(Y4, Y_END), New Point(Y2, Y_END), New Point(Y3, Grh / 2)})
+        FlowGR.DrawPolygon(BlackPen, New Point() {New Point(Y2, 0), New Point(Y4, 0), New Point(Y5, Grh / 2), New Point(Y4, Y_END), New Point(Y2, Y_END), New Point(Y3, Grh / 2)})
+        FlowGR.FillPolygon(CyanBrush, New Point() {New Point(Y4, 0), New Point(Y6, 0), New Point(Y7, Grh / 2), New Point(Y6, Y_END), New Point(Y4, Y_END), New Point(Y5, Grh / 2)})
+        FlowGR.DrawPolygon(BlackPen, New Point() {New Point(Y4, 0), New Point(Y6, 0), New Point(Y7, Grh / 2), New Point(Y6, Y_END), New Point(Y4, Y_END), New Point(Y5, Grh / 2)})
         ' The last step gets the darker fill and black text, with the others in gray, to mark it
         ' as the current step.
-        FlowGR.FillPolygon(New SolidBrush(Color.LightBlue), New Point() {New Point(Y6, 0), New Point(Grw, 0), New Point(Grw, Y_END), New Point(Y6, Y_END), New Point(Y7, Grh / 2)})
-        FlowGR.DrawPolygon(New Pen(Color.Black), New Point() {New Point(Y6, 0), New Point(Grw, 0), New Point(Grw, Y_END), New Point(Y6, Y_END), New Point(Y7, Grh / 2)})
+        FlowGR.FillPolygon(BlueBrush, New Point() {New Point(Y6, 0), New Point(Grw, 0), New Point(Grw, Y_END), New Point(Y6, Y_END), New Point(Y7, Grh / 2)})
+        FlowGR.DrawPolygon(BlackPen, New Point() {New Point(Y6, 0), New Point(Grw - 1, 0), New Point(Grw - 1, Y_END), New Point(Y6, Y_END), New Point(Y7, Grh / 2)})
 
         ' Each caption is centred between the arrow tips that bound its step. For the first step
         ' that is (9 + 276.25) / 2 ≈ 142.6.
-        FlowGR.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", New Font(GrFontName, GrFontSize), Brushes.Gray, (Y1 + Y3) / 2, (0 + Y_END) / 2, FlowGR_StrFmt)
-        FlowGR.DrawString("設計風圧力", New Font(GrFontName, GrFontSize), Brushes.Gray, (Y3 + Y5) / 2, (0 + Y_END) / 2, FlowGR_StrFmt)
-        FlowGR.DrawString("許容風圧力・許容応力", New Font(GrFontName, GrFontSize), Brushes.Gray, (Y5 + Y7) / 2, (0 + Y_END) / 2, FlowGR_StrFmt)
-        FlowGR.DrawString("結果", New Font(GrFontName, GrFontSize), Brushes.Black, (Y7 + Grw) / 2, (0 + Y_END) / 2, FlowGR_StrFmt)
+        FlowGR.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", GrFont, Brushes.Gray, (Y1 + Y3) / 2, (0 + Y_END) / 2, FlowGR_StrFmt)
+        FlowGR.DrawString("設計風圧力", GrFont, Brushes.Gray, (Y3 + Y5) / 2, (0 + Y_END) / 2, FlowGR_StrFmt)
+        FlowGR.DrawString("許容風圧力・許容応力", GrFont, Brushes.Gray, (Y5 + Y7) / 2, (0 + Y_END) / 2, FlowGR_StrFmt)
+        FlowGR.DrawString("結果", GrFont, Brushes.Black, (Y7 + Grw) / 2, (0 + Y_END) / 2, FlowGR_StrFmt)
 
-        ' Only the Graphics is released here, because the bitmap stays in use as the box's image.
+        ' Only the Graphics and drawing tools are released here, because the bitmap stays in use as the box's image.
+        CyanBrush.Dispose()
+        BlueBrush.Dispose()
+        BlackPen.Dispose()
+        GrFont.Dispose()
         FlowGR.Dispose()
         FlowPictureBox.Image = FlowBMP
 
