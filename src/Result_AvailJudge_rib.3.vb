@@ -1677,7 +1677,9 @@ Partial Public Class Result_AvailJudge_rib
         ' because the box holds it from the next line on.
         g2.Dispose()
         ' Assigning the bitmap is what makes the box show this sheet.
+        Dim oldImage As Image = AvailJudgePictureBox.Image
         AvailJudgePictureBox.Image = bm2
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
     End Sub
 
