@@ -1749,5 +1749,9 @@ Partial Public Class Result_AvailJudge_rib
         e.Graphics.DrawString(My.Forms.WelbeRa.Notes(28), New Font(MojiFont, KeisuMM3), Brushes.Black, NoteNo_x + NoteNoSpace2_x, NoteNo_y + (NotesIndex * NoteNoSpace2_y))
         NotesIndex = NotesIndex + 1
 
+        ' この頁で一時的に作成したフォントとペンのハンドルを解放する
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+
     End Sub
 End Class
