@@ -752,11 +752,21 @@ Partial Class Result_AvailJudge_rib_wall
         PicBox_bottom = Notes_y + Notes_v * Yntv1
         AvailJudgePictureBox.Size = New Size(PicBox_W, PicBox_bottom)
 
+        ' A report taller than the box it started from is drawn again at the new size.
+        If dispPicture.Width < PicBox_W Or dispPicture.Height < PicBox_bottom Then
+            g.Dispose()
+            dispPicture.Dispose()
+            Result_display()
+            Exit Sub
+        End If
+
         '（13）Graphicsオブジェクトのリソースを解放
         g.Dispose()
         '（14）Graphicsオブジェクトを破棄することを宣言した後、メソッドを抜ける前にかならずGraphicsオブジェクトに対し、Disposeメソッドを呼び出す
         '（15）PictureBox1にBitmapオブジェクトを表示
+        Dim oldPicture As Image = AvailJudgePictureBox.Image
         AvailJudgePictureBox.Image = dispPicture
+        If oldPicture IsNot Nothing Then oldPicture.Dispose()
     End Sub
 
 
