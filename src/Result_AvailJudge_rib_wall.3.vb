@@ -829,7 +829,9 @@ Partial Public Class Result_AvailJudge_rib_wall
         ' it from the next line on.
         g.Dispose()
 
+        Dim old_image As Image = ClipPictureBox.Image
         ClipPictureBox.Image = canvas '貼り付け
+        If old_image IsNot Nothing Then old_image.Dispose()
 
     End Sub
 
