@@ -37,28 +37,32 @@ Partial Public Class Result_AvailJudge_rib_wall
         ' Keeps the bottom outline on row 35 of a 36-pixel-high area.
         Dim ey As Single = PicOrg_y - 1
 
-        ' Each fill comes before its outline, so the black border along a shared edge is drawn
-        ' after the next step's fill.
-        FlowGraphic.FillPolygon(New SolidBrush(Color.LightCyan), {New Point(0, 0), New Point(p_2_1_x, 0), New Point(p_2_2_x, PicOrg_y / 2), New Point(p_2_1_x, ey), New Point(0, ey)})
-        FlowGraphic.DrawPolygon(New Pen(Color.Black), {New Point(0, 0), New Point(p_2_1_x, 0), New Point(p_2_2_x, PicOrg_y / 2), New Point(p_2_1_x, ey), New Point(0, ey)})
-        FlowGraphic.FillPolygon(New SolidBrush(Color.LightCyan), {New Point(p_2_1_x, 0), New Point(p_3_1_x, 0), New Point(p_3_2_x, PicOrg_y / 2), New Point(p_3_1_x, ey), New Point(p_2_1_x, ey), New Point(p_2_2_x, PicOrg_y / 2)})
-        FlowGraphic.DrawPolygon(New Pen(Color.Black), {New Point(p_2_1_x, 0), New Point(p_3_1_x, 0), New Point(p_3_2_x, PicOrg_y / 2), New Point(p_3_1_x, ey), New Point(p_2_1_x, ey), New Point(p_2_2_x, PicOrg_y / 2)})
-        FlowGraphic.FillPolygon(New SolidBrush(Color.LightCyan), {New Point(p_3_1_x, 0), New Point(p_4_1_x, 0), New Point(p_4_2_x, PicOrg_y / 2), New Point(p_4_1_x, ey), New Point(p_3_1_x, ey), New Point(p_3_2_x, PicOrg_y / 2)})
-        FlowGraphic.DrawPolygon(New Pen(Color.Black), {New Point(p_3_1_x, 0), New Point(p_4_1_x, 0), New Point(p_4_2_x, PicOrg_y / 2), New Point(p_4_1_x, ey), New Point(p_3_1_x, ey), New Point(p_3_2_x, PicOrg_y / 2)})
-        ' The final step has a flat right edge and a darker fill to mark the result.
-        FlowGraphic.FillPolygon(New SolidBrush(Color.LightBlue), {New Point(p_4_1_x, 0), New Point(PicOrg_x, 0), New Point(PicOrg_x, ey), New Point(p_4_1_x, ey), New Point(p_4_2_x, PicOrg_y / 2)})
-        FlowGraphic.DrawPolygon(New Pen(Color.Black), {New Point(p_4_1_x, 0), New Point(PicOrg_x, 0), New Point(PicOrg_x, ey), New Point(p_4_1_x, ey), New Point(p_4_2_x, PicOrg_y / 2)})
+        Try
+            Using cyanBrush As New SolidBrush(Color.LightCyan), blueBrush As New SolidBrush(Color.LightBlue), blackPen As New Pen(Color.Black), labelFont As New Font(fontgo, fontsize)
+                ' Each fill comes before its outline, so the black border along a shared edge is drawn
+                ' after the next step's fill.
+                FlowGraphic.FillPolygon(cyanBrush, {New Point(0, 0), New Point(p_2_1_x, 0), New Point(p_2_2_x, PicOrg_y / 2), New Point(p_2_1_x, ey), New Point(0, ey)})
+                FlowGraphic.DrawPolygon(blackPen, {New Point(0, 0), New Point(p_2_1_x, 0), New Point(p_2_2_x, PicOrg_y / 2), New Point(p_2_1_x, ey), New Point(0, ey)})
+                FlowGraphic.FillPolygon(cyanBrush, {New Point(p_2_1_x, 0), New Point(p_3_1_x, 0), New Point(p_3_2_x, PicOrg_y / 2), New Point(p_3_1_x, ey), New Point(p_2_1_x, ey), New Point(p_2_2_x, PicOrg_y / 2)})
+                FlowGraphic.DrawPolygon(blackPen, {New Point(p_2_1_x, 0), New Point(p_3_1_x, 0), New Point(p_3_2_x, PicOrg_y / 2), New Point(p_3_1_x, ey), New Point(p_2_1_x, ey), New Point(p_2_2_x, PicOrg_y / 2)})
+                FlowGraphic.FillPolygon(cyanBrush, {New Point(p_3_1_x, 0), New Point(p_4_1_x, 0), New Point(p_4_2_x, PicOrg_y / 2), New Point(p_4_1_x, ey), New Point(p_3_1_x, ey), New Point(p_3_2_x, PicOrg_y / 2)})
+                FlowGraphic.DrawPolygon(blackPen, {New Point(p_3_1_x, 0), New Point(p_4_1_x, 0), New Point(p_4_2_x, PicOrg_y / 2), New Point(p_4_1_x, ey), New Point(p_3_1_x, ey), New Point(p_3_2_x, PicOrg_y / 2)})
+                ' The final step has a flat right edge and a darker fill to mark the result.
+                FlowGraphic.FillPolygon(blueBrush, {New Point(p_4_1_x, 0), New Point(PicOrg_x, 0), New Point(PicOrg_x, ey), New Point(p_4_1_x, ey), New Point(p_4_2_x, PicOrg_y / 2)})
+                FlowGraphic.DrawPolygon(blackPen, {New Point(p_4_1_x, 0), New Point(PicOrg_x - 1, 0), New Point(PicOrg_x - 1, ey), New Point(p_4_1_x, ey), New Point(p_4_2_x, PicOrg_y / 2)})
 
-        ' Each label is centered between its step's notch and its tip. For example, (9 + 296.25) /
-        ' 2 = 152.625.
-        FlowGraphic.DrawString("検討部位(" + WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) + ")", New Font(fontgo, fontsize), Brushes.Gray, (p_1_2_x + p_2_2_x) / 2, (0 + ey) / 2, sf)
-        FlowGraphic.DrawString("設計風圧力", New Font(fontgo, fontsize), Brushes.Gray, (p_2_2_x + p_3_2_x) / 2, (0 + ey) / 2, sf)
-        FlowGraphic.DrawString("許容風圧力・許容応力", New Font(fontgo, fontsize), Brushes.Gray, (p_3_2_x + p_4_2_x) / 2, (0 + ey) / 2, sf)
-        FlowGraphic.DrawString("結果", New Font(fontgo, fontsize), Brushes.Black, (p_4_2_x + PicOrg_x) / 2, (0 + ey) / 2, sf)
-
-        ' Only the Graphics is disposed. FlowImage stays alive because the picture box keeps
-        ' displaying it.
-        FlowGraphic.Dispose()
+                ' Each label is centered between its step's notch and its tip. For example, (9 + 296.25) /
+                ' 2 = 152.625.
+                FlowGraphic.DrawString("検討部位(" + WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) + ")", labelFont, Brushes.Gray, (p_1_2_x + p_2_2_x) / 2, (0 + ey) / 2, sf)
+                FlowGraphic.DrawString("設計風圧力", labelFont, Brushes.Gray, (p_2_2_x + p_3_2_x) / 2, (0 + ey) / 2, sf)
+                FlowGraphic.DrawString("許容風圧力・許容応力", labelFont, Brushes.Gray, (p_3_2_x + p_4_2_x) / 2, (0 + ey) / 2, sf)
+                FlowGraphic.DrawString("結果", labelFont, Brushes.Black, (p_4_2_x + PicOrg_x) / 2, (0 + ey) / 2, sf)
+            End Using
+        Finally
+            ' The Graphics is disposed here. FlowImage stays alive because the picture box keeps
+            ' displaying it.
+            FlowGraphic.Dispose()
+        End Try
 
         FlowPictureBox.Image = FlowImage
 
