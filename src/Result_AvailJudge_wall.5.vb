@@ -118,13 +118,15 @@ Partial Public Class Result_AvailJudge_wall
         Call PrintForm()
     End Sub
     Public Sub PrintForm()
-        Dim pd As New PrintDocument
-        AddHandler pd.PrintPage, AddressOf pd_PrintPage
-        Dim pdi As New PrintDialog
-        pdi.Document = pd
-        If pdi.ShowDialog = DialogResult.OK Then
-            pd.Print()
-        End If
+        Using pd As New PrintDocument
+            AddHandler pd.PrintPage, AddressOf pd_PrintPage
+            Using pdi As New PrintDialog
+                pdi.Document = pd
+                If pdi.ShowDialog = DialogResult.OK Then
+                    pd.Print()
+                End If
+            End Using
+        End Using
     End Sub
 
 #End Region
