@@ -22,6 +22,10 @@ Partial Public Class Result_AvailJudge_wall
         stringFormat1.LineAlignment = StringAlignment.Center
         stringFormat2.Alignment = StringAlignment.Center
 
+        ' Pens shared by every rule on this page; released at the end of the method.
+        Dim Pen_1 As New Pen(Color.Black, 1)
+        Dim Pen_05 As New Pen(Color.Black, 0.5)
+
         'フォントサイズの倍率
         Dim B_Rate, Rate_m As Single
         ' Every position and size below is a design value times B_Rate, and every font size is a
@@ -304,21 +308,21 @@ Partial Public Class Result_AvailJudge_wall
             End If
 
             '横線
-            e.Graphics.DrawLine(New Pen(Color.Black, 1), XXX, msg1_y1, Head_x3, msg1_y1)
+            e.Graphics.DrawLine(Pen_1, XXX, msg1_y1, Head_x3, msg1_y1)
             ' Rules at rows 1, 4 and 12 are 1 pt and bracket the groups; the rest are 0.5 pt.
             ' Rules for rows 5 to 11 start at Head_x1, so the first column reads as one merged
             ' cell for the whole wind section.
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), XXX, msg1_y2, Head_x3, msg1_y2)
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), XXX, msg1_y3, Head_x3, msg1_y3)
-            e.Graphics.DrawLine(New Pen(Color.Black, 1), XXX, msg1_y4, Head_x3, msg1_y4)
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Head_x1, msg1_y5, Head_x3, msg1_y5)
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Head_x1, msg1_y6, Head_x3, msg1_y6)
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Head_x1, msg1_y7, Head_x3, msg1_y7)
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Head_x1, msg1_y8, Head_x3, msg1_y8)
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Head_x1, msg1_y9, Head_x3, msg1_y9)
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Head_x1, msg1_y10, Head_x3, msg1_y10)
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Head_x1, msg1_y11, Head_x3, msg1_y11)
-            e.Graphics.DrawLine(New Pen(Color.Black, 1), XXX, msg1_y12, Head_x3, msg1_y12)
+            e.Graphics.DrawLine(Pen_05, XXX, msg1_y2, Head_x3, msg1_y2)
+            e.Graphics.DrawLine(Pen_05, XXX, msg1_y3, Head_x3, msg1_y3)
+            e.Graphics.DrawLine(Pen_1, XXX, msg1_y4, Head_x3, msg1_y4)
+            e.Graphics.DrawLine(Pen_05, Head_x1, msg1_y5, Head_x3, msg1_y5)
+            e.Graphics.DrawLine(Pen_05, Head_x1, msg1_y6, Head_x3, msg1_y6)
+            e.Graphics.DrawLine(Pen_05, Head_x1, msg1_y7, Head_x3, msg1_y7)
+            e.Graphics.DrawLine(Pen_05, Head_x1, msg1_y8, Head_x3, msg1_y8)
+            e.Graphics.DrawLine(Pen_05, Head_x1, msg1_y9, Head_x3, msg1_y9)
+            e.Graphics.DrawLine(Pen_05, Head_x1, msg1_y10, Head_x3, msg1_y10)
+            e.Graphics.DrawLine(Pen_05, Head_x1, msg1_y11, Head_x3, msg1_y11)
+            e.Graphics.DrawLine(Pen_1, XXX, msg1_y12, Head_x3, msg1_y12)
         End If
 
         Dim Tbl1_y0, Tbl1_y1, Tbl1_y2, Tbl1_y3 As Single
@@ -399,12 +403,12 @@ Partial Public Class Result_AvailJudge_wall
             e.Graphics.DrawString("-", New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x13 + Tbl1_x14) / 2, (Tbl1_y2 + Tbl1_y3) / 2, stringFormat1)
             e.Graphics.DrawString("層3", New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x14 + Tbl1_x17) / 2, (Tbl1_y2 + Tbl1_y3) / 2, stringFormat1)
             '-----------------------//
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x1, Tbl1_y0, Tbl1_x17, Tbl1_y0)  '横線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x1, Tbl1_y0, Tbl1_x17, Tbl1_y0)  '横線
             ' The y1 rule runs only under the size headings and the y2 rule only under the layer
             ' headings, leaving the spanning cells open.
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x3, Tbl1_y1, Tbl1_x6, Tbl1_y1)  '横線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x6, Tbl1_y2, Tbl1_x17, Tbl1_y2) '横線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x1, Tbl1_y3, Tbl1_x17, Tbl1_y3) '横線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x3, Tbl1_y1, Tbl1_x6, Tbl1_y1)  '横線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x6, Tbl1_y2, Tbl1_x17, Tbl1_y2) '横線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x1, Tbl1_y3, Tbl1_x17, Tbl1_y3) '横線
             ' Page v prints data rows ns to ne. Page 1 ends at row c1, and each later page covers
             ' the next c2 rows, so page v starts at c1 + c2 × (v - 2) + 1. Example with c1 = 5 and
             ' c2 = 8: page 2 prints rows 6 to 13 and page 3 prints rows 14 to 21.
@@ -703,23 +707,23 @@ Partial Public Class Result_AvailJudge_wall
                     e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 5), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x16 + Tbl1_x17) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
                 End If
 
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x1, Tbl1_y3 + nnn * Tbl1_row_h, Tbl1_x17, Tbl1_y3 + nnn * Tbl1_row_h) '横線
+                e.Graphics.DrawLine(Pen_05, Tbl1_x1, Tbl1_y3 + nnn * Tbl1_row_h, Tbl1_x17, Tbl1_y3 + nnn * Tbl1_row_h) '横線
                 ht = Tbl1_y3 + nnn * Tbl1_row_h
             Next
             ' Vertical rules are drawn after the loop because they need ht. x4 and x5 start at y1,
             ' below the size heading. x9, x10, x13 and x14 start at y2 and bound the separators.
             ' x7, x8, x11, x12, x15 and x16 get no rule, so each group reads as one cell.
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x1, Tbl1_y0, Tbl1_x1, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x2, Tbl1_y0, Tbl1_x2, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x3, Tbl1_y0, Tbl1_x3, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x4, Tbl1_y1, Tbl1_x4, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x5, Tbl1_y1, Tbl1_x5, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x6, Tbl1_y0, Tbl1_x6, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x9, Tbl1_y2, Tbl1_x9, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x10, Tbl1_y2, Tbl1_x10, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x13, Tbl1_y2, Tbl1_x13, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x14, Tbl1_y2, Tbl1_x14, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x17, Tbl1_y0, Tbl1_x17, ht)   '縦線一番右
+            e.Graphics.DrawLine(Pen_05, Tbl1_x1, Tbl1_y0, Tbl1_x1, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x2, Tbl1_y0, Tbl1_x2, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x3, Tbl1_y0, Tbl1_x3, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x4, Tbl1_y1, Tbl1_x4, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x5, Tbl1_y1, Tbl1_x5, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x6, Tbl1_y0, Tbl1_x6, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x9, Tbl1_y2, Tbl1_x9, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x10, Tbl1_y2, Tbl1_x10, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x13, Tbl1_y2, Tbl1_x13, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x14, Tbl1_y2, Tbl1_x14, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x17, Tbl1_y0, Tbl1_x17, ht)   '縦線一番右
         Else
 
             ' Layout for Siji_No other than 0: the same size columns, and two layer groups ending
@@ -751,10 +755,10 @@ Partial Public Class Result_AvailJudge_wall
             e.Graphics.DrawString("-", New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x9 + Tbl1_x10) / 2, (Tbl1_y2 + Tbl1_y3) / 2, stringFormat1)
             e.Graphics.DrawString("室内側", New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x13) / 2, (Tbl1_y2 + Tbl1_y3) / 2, stringFormat1)
             '-----------------------//
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x1, Tbl1_y0, Tbl1_x13, Tbl1_y0)  '横線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x3, Tbl1_y1, Tbl1_x6, Tbl1_y1)  '横線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x6, Tbl1_y2, Tbl1_x13, Tbl1_y2) '横線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x1, Tbl1_y3, Tbl1_x13, Tbl1_y3) '横線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x1, Tbl1_y0, Tbl1_x13, Tbl1_y0)  '横線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x3, Tbl1_y1, Tbl1_x6, Tbl1_y1)  '横線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x6, Tbl1_y2, Tbl1_x13, Tbl1_y2) '横線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x1, Tbl1_y3, Tbl1_x13, Tbl1_y3) '横線
             ' This is the same row range as in the three-group layout. Table 2 further down reuses
             ' ns and ne from whichever branch ran.
             ns = c1 + c2 * (v - 2) + 1 : ne = c1 + c2 * (v - 1)
@@ -854,36 +858,36 @@ Partial Public Class Result_AvailJudge_wall
                         e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 0, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x6 + Tbl1_x7) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
                         e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 0, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x6 + Tbl1_x7) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
                         e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x6 + Tbl1_x7) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                        e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gap(i, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x9 + Tbl1_x10) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                        e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gapL(i, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x9 + Tbl1_x10) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                        e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gap(i, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x7 + Tbl1_x8) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                        e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gapL(i, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x7 + Tbl1_x8) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
                         If My.Forms.WelbeRa.dispW_G_G_gap(i, 1) = "A" Then
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 1, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 1, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gap(i, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x13 + Tbl1_x14) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gapL(i, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x13 + Tbl1_x14) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 2, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x14 + Tbl1_x15) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 2, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x14 + Tbl1_x15) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x14 + Tbl1_x15) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gap(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x15 + Tbl1_x16) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gapL(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x15 + Tbl1_x16) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 3, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x16 + Tbl1_x17) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 3, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x16 + Tbl1_x17) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 3), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x16 + Tbl1_x17) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 1, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x8 + Tbl1_x9) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 1, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x8 + Tbl1_x9) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x8 + Tbl1_x9) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gap(i, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x9 + Tbl1_x10) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gapL(i, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x9 + Tbl1_x10) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 2, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 2, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gap(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x11 + Tbl1_x12) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gapL(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x11 + Tbl1_x12) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 3, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x12 + Tbl1_x13) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 3, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x12 + Tbl1_x13) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 3), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x12 + Tbl1_x13) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
                         Else
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 1, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 1, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gap(i, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x11 + Tbl1_x12) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gapL(i, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x11 + Tbl1_x12) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 2, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x12 + Tbl1_x13) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 2, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x12 + Tbl1_x13) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x12 + Tbl1_x13) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gap(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x13 + Tbl1_x14) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gapL(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x13 + Tbl1_x14) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 3, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x14 + Tbl1_x15) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 3, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x14 + Tbl1_x15) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 3), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x14 + Tbl1_x15) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 1, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x8 + Tbl1_x9) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 1, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x8 + Tbl1_x9) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x8 + Tbl1_x9) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gap(i, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x9 + Tbl1_x10) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gapL(i, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x9 + Tbl1_x10) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 2, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 2, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gap(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x11 + Tbl1_x12) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gapL(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x11 + Tbl1_x12) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 3, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x12 + Tbl1_x13) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 3, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x12 + Tbl1_x13) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 3), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x12 + Tbl1_x13) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
                         End If
                     Else
                         e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 0, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x6 + Tbl1_x7) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
@@ -900,11 +904,11 @@ Partial Public Class Result_AvailJudge_wall
                             e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 2, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
                             e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 2, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
                             e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gap(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x13 + Tbl1_x14) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gapL(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x13 + Tbl1_x14) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 3, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x14 + Tbl1_x15) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 3, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x14 + Tbl1_x15) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
-                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 3), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x14 + Tbl1_x15) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gap(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x11 + Tbl1_x12) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_G_gapL(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x11 + Tbl1_x12) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 3, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x12 + Tbl1_x13) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 3, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x12 + Tbl1_x13) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
+                            e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_NomThick(i, 3), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x12 + Tbl1_x13) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h + 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
                         Else
                             e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 2, 0), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 2 / 3 * Tbl1_row_h) / 2, stringFormat1)
                             e.Graphics.DrawString(My.Forms.WelbeRa.dispW_G_name2(i, 2, 1), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl1_x10 + Tbl1_x11) / 2, (Tbl1_y3 + (nnn - 1) * Tbl1_row_h + Tbl1_y3 + nnn * Tbl1_row_h - 0.0 * Tbl1_row_h) / 2, stringFormat1)
@@ -920,20 +924,20 @@ Partial Public Class Result_AvailJudge_wall
 
                 ' This two-group layout handles counts 0 to 3 only. A row with a higher count gets
                 ' its sizes and this rule but no layer text.
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x1, Tbl1_y3 + nnn * Tbl1_row_h, Tbl1_x13, Tbl1_y3 + nnn * Tbl1_row_h) '横線
+                e.Graphics.DrawLine(Pen_05, Tbl1_x1, Tbl1_y3 + nnn * Tbl1_row_h, Tbl1_x13, Tbl1_y3 + nnn * Tbl1_row_h) '横線
                 ht = Tbl1_y3 + nnn * Tbl1_row_h
             Next
             ' As in the other layout, these rules follow the loop and end at ht. Only the
             ' separator edges x9 and x10 start at y2.
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x1, Tbl1_y0, Tbl1_x1, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x2, Tbl1_y0, Tbl1_x2, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x3, Tbl1_y0, Tbl1_x3, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x4, Tbl1_y1, Tbl1_x4, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x5, Tbl1_y1, Tbl1_x5, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x6, Tbl1_y0, Tbl1_x6, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x9, Tbl1_y2, Tbl1_x9, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x10, Tbl1_y2, Tbl1_x10, ht)  '縦線
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl1_x13, Tbl1_y0, Tbl1_x13, ht)  '縦線一番右
+            e.Graphics.DrawLine(Pen_05, Tbl1_x1, Tbl1_y0, Tbl1_x1, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x2, Tbl1_y0, Tbl1_x2, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x3, Tbl1_y0, Tbl1_x3, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x4, Tbl1_y1, Tbl1_x4, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x5, Tbl1_y1, Tbl1_x5, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x6, Tbl1_y0, Tbl1_x6, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x9, Tbl1_y2, Tbl1_x9, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x10, Tbl1_y2, Tbl1_x10, ht)  '縦線
+            e.Graphics.DrawLine(Pen_05, Tbl1_x13, Tbl1_y0, Tbl1_x13, ht)  '縦線一番右
         End If
 
         Dim Tbl2_y0, Tbl2_y1, Tbl2_y2, Tbl2_y3 As Single
@@ -1076,9 +1080,9 @@ Partial Public Class Result_AvailJudge_wall
         End If
 
         ' The y1 rule starts at x2, so "＃" and the floor heading are not split.
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x1, Tbl2_y0, Tbl2_x16, Tbl2_y0)  '横線
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x2, Tbl2_y1, Tbl2_x16, Tbl2_y1) '横線
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x1, Tbl2_y3, Tbl2_x16, Tbl2_y3) '横線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x1, Tbl2_y0, Tbl2_x16, Tbl2_y0)  '横線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x2, Tbl2_y1, Tbl2_x16, Tbl2_y1) '横線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x1, Tbl2_y3, Tbl2_x16, Tbl2_y3) '横線
 
         Dim hb1 As Single
         ' This loop does no range calculation of its own. It depends on ns and ne having already
@@ -1121,30 +1125,30 @@ Partial Public Class Result_AvailJudge_wall
                     e.Graphics.DrawString(My.Forms.WelbeRa.dispW_DISP_max(i, 2), New Font(GaiyouWeb, font1), Brushes.Black, (Tbl2_x15 + Tbl2_x16) / 2, (Tbl2_y3 + (nnn - 1) * Tbl2_row_h + Tbl2_y3 + nnn * Tbl2_row_h) / 2, stringFormat1)
                 End If
             End If
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x1, Tbl2_y3 + nnn * Tbl2_row_h, Tbl2_x16, Tbl2_y3 + nnn * Tbl2_row_h)  '横線
+            e.Graphics.DrawLine(Pen_05, Tbl2_x1, Tbl2_y3 + nnn * Tbl2_row_h, Tbl2_x16, Tbl2_y3 + nnn * Tbl2_row_h)  '横線
             ' hb1 is the bottom of the last table 2 row, and the notes below start from it. Like
             ' ht, it stays 0 when no rows are drawn.
             hb1 = Tbl2_y3 + nnn * Tbl2_row_h
         Next
         '----------------------//
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x1, Tbl2_y0, Tbl2_x1, hb1)  '縦線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x1, Tbl2_y0, Tbl2_x1, hb1)  '縦線
         ' Group boundaries x2, x4, x8, x12 and x16 run from y0. Inner columns start at y1 below
         ' the group heading.
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x2, Tbl2_y0, Tbl2_x2, hb1)  '縦線
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x3, Tbl2_y1, Tbl2_x3, hb1)  '縦線
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x4, Tbl2_y0, Tbl2_x4, hb1)  '縦線
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x5, Tbl2_y1, Tbl2_x5, hb1)  '縦線
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x6, Tbl2_y1, Tbl2_x6, hb1)  '縦線
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x7, Tbl2_y1, Tbl2_x7, hb1)  '縦線
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x8, Tbl2_y0, Tbl2_x8, hb1)  '縦線
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x9, Tbl2_y1, Tbl2_x9, hb1)  '縦線
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x10, Tbl2_y1, Tbl2_x10, hb1) '縦線
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x11, Tbl2_y1, Tbl2_x11, hb1) '縦線
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x12, Tbl2_y0, Tbl2_x12, hb1) '縦線
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x13, Tbl2_y1, Tbl2_x13, hb1) '縦線
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x14, Tbl2_y1, Tbl2_x14, hb1) '縦線
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x15, Tbl2_y1, Tbl2_x15, hb1) '縦線
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), Tbl2_x16, Tbl2_y0, Tbl2_x16, hb1) '縦線一番右
+        e.Graphics.DrawLine(Pen_05, Tbl2_x2, Tbl2_y0, Tbl2_x2, hb1)  '縦線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x3, Tbl2_y1, Tbl2_x3, hb1)  '縦線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x4, Tbl2_y0, Tbl2_x4, hb1)  '縦線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x5, Tbl2_y1, Tbl2_x5, hb1)  '縦線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x6, Tbl2_y1, Tbl2_x6, hb1)  '縦線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x7, Tbl2_y1, Tbl2_x7, hb1)  '縦線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x8, Tbl2_y0, Tbl2_x8, hb1)  '縦線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x9, Tbl2_y1, Tbl2_x9, hb1)  '縦線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x10, Tbl2_y1, Tbl2_x10, hb1) '縦線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x11, Tbl2_y1, Tbl2_x11, hb1) '縦線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x12, Tbl2_y0, Tbl2_x12, hb1) '縦線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x13, Tbl2_y1, Tbl2_x13, hb1) '縦線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x14, Tbl2_y1, Tbl2_x14, hb1) '縦線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x15, Tbl2_y1, Tbl2_x15, hb1) '縦線
+        e.Graphics.DrawLine(Pen_05, Tbl2_x16, Tbl2_y0, Tbl2_x16, hb1) '縦線一番右
 
         ' The three reference drawings are printed on page 1 only.
         If v = 1 Then
@@ -1226,6 +1230,9 @@ Partial Public Class Result_AvailJudge_wall
         ' above back into 1.
         v = v + 1
         '注意事項ここまで----------------------------//
+
+        Pen_1.Dispose()
+        Pen_05.Dispose()
 
     End Sub
 End Class
