@@ -237,6 +237,10 @@ Partial Public Class Result_AvailJudge_wall
         Call Result_display()
         Call Result_display_clip()
 
+    End Sub
+
+    Private Sub Result_AvailJudge_wall_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+
         ' Focus goes to the auto-scrolling panel so the mouse wheel and arrow keys scroll the
         ' 20000-pixel-tall result box straight away.
         Panel1.Focus()
