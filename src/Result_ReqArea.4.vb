@@ -22,6 +22,8 @@ Partial Public Class Result_ReqArea
         ' A new Bitmap starts out fully transparent. This white fill gives the saved or copied
         ' image a white background, so it must run before any other drawing.
         g.FillRegion(brush1, region1)
+        brush1.Dispose()
+        region1.Dispose()
 
         '中央揃えの文字列で使う StringFormat オブジェクトを設定
         stringFormat1.Alignment = StringAlignment.Center
