@@ -1328,6 +1328,11 @@ Partial Public Class Result_ReqArea
         e.Graphics.DrawString(WelbeRa.Notes(19), New Font(flTogether, FontSize_B), Brushes.Black, Note_X + CLM_w, Gragh_Y + t_no * CLM_Yma)
         t_no = t_no + 1
 
+        ' Release the Font and Pen objects created inline above before the handler returns.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        GC.Collect()
+
     End Sub
 
 End Class
