@@ -390,13 +390,13 @@ Partial Public Class Result_ReqArea_wall
                     gr.DrawString(WelbeRa.dispW_G_NomThick(Kaisuu, 1), New Font(Font_type, Font_size_T), Brushes.Black, (pos_g_x7 + pos_g_x8) / 2, (pos_y12b_4 + (Kaisuu - 1) * pos_W0 + pos_y12b_4 + Kaisuu * pos_W0 + 2 / 3 * pos_W0) / 2, stringFormat1)
                     ' pos_Wh and pos_Wi are zero, so pos_g_x10, pos_g_x11 and pos_g_x12 are all
                     ' 610. The second gap and the third pane are therefore centred on the right
-                    ' border of the glass table.
+                    ' border of the glass table, so this case uses the pos_g_x8 to pos_g_x10 columns.
                     If (WelbeRa.dispW_G_G_gap(Kaisuu, 1) = "A") Then
-                        gr.DrawString(WelbeRa.dispW_G_G_gap(Kaisuu, 1), New Font(Font_type, Font_size_T), Brushes.Black, (pos_g_x10 + pos_g_x11) / 2, (pos_y12b_4 + (Kaisuu - 1) * pos_W0 + pos_y12b_4 + Kaisuu * pos_W0 - 2 / 3 * pos_W0) / 2, stringFormat1)
-                        gr.DrawString(WelbeRa.dispW_G_G_gapL(Kaisuu, 1), New Font(Font_type, Font_size_T), Brushes.Black, (pos_g_x10 + pos_g_x11) / 2, (pos_y12b_4 + (Kaisuu - 1) * pos_W0 + pos_y12b_4 + Kaisuu * pos_W0 + 2 / 3 * pos_W0) / 2, stringFormat1)
-                        gr.DrawString(WelbeRa.dispW_G_name2(Kaisuu, 2, 0), New Font(Font_type, Font_size_T), Brushes.Black, (pos_g_x11 + pos_g_x12) / 2, (pos_y12b_4 + (Kaisuu - 1) * pos_W0 + pos_y12b_4 + Kaisuu * pos_W0 - 2 / 3 * pos_W0) / 2, stringFormat1)
-                        gr.DrawString(WelbeRa.dispW_G_name2(Kaisuu, 2, 1), New Font(Font_type, Font_size_T), Brushes.Black, (pos_g_x11 + pos_g_x12) / 2, (pos_y12b_4 + (Kaisuu - 1) * pos_W0 + pos_y12b_4 + Kaisuu * pos_W0 - 0 / 3 * pos_W0) / 2, stringFormat1)
-                        gr.DrawString(WelbeRa.dispW_G_NomThick(Kaisuu, 2), New Font(Font_type, Font_size_T), Brushes.Black, (pos_g_x11 + pos_g_x12) / 2, (pos_y12b_4 + (Kaisuu - 1) * pos_W0 + pos_y12b_4 + Kaisuu * pos_W0 + 2 / 3 * pos_W0) / 2, stringFormat1)
+                        gr.DrawString(WelbeRa.dispW_G_G_gap(Kaisuu, 1), New Font(Font_type, Font_size_T), Brushes.Black, (pos_g_x8 + pos_g_x9) / 2, (pos_y12b_4 + (Kaisuu - 1) * pos_W0 + pos_y12b_4 + Kaisuu * pos_W0 - 2 / 3 * pos_W0) / 2, stringFormat1)
+                        gr.DrawString(WelbeRa.dispW_G_G_gapL(Kaisuu, 1), New Font(Font_type, Font_size_T), Brushes.Black, (pos_g_x8 + pos_g_x9) / 2, (pos_y12b_4 + (Kaisuu - 1) * pos_W0 + pos_y12b_4 + Kaisuu * pos_W0 + 2 / 3 * pos_W0) / 2, stringFormat1)
+                        gr.DrawString(WelbeRa.dispW_G_name2(Kaisuu, 2, 0), New Font(Font_type, Font_size_T), Brushes.Black, (pos_g_x9 + pos_g_x10) / 2, (pos_y12b_4 + (Kaisuu - 1) * pos_W0 + pos_y12b_4 + Kaisuu * pos_W0 - 2 / 3 * pos_W0) / 2, stringFormat1)
+                        gr.DrawString(WelbeRa.dispW_G_name2(Kaisuu, 2, 1), New Font(Font_type, Font_size_T), Brushes.Black, (pos_g_x9 + pos_g_x10) / 2, (pos_y12b_4 + (Kaisuu - 1) * pos_W0 + pos_y12b_4 + Kaisuu * pos_W0 - 0 / 3 * pos_W0) / 2, stringFormat1)
+                        gr.DrawString(WelbeRa.dispW_G_NomThick(Kaisuu, 2), New Font(Font_type, Font_size_T), Brushes.Black, (pos_g_x9 + pos_g_x10) / 2, (pos_y12b_4 + (Kaisuu - 1) * pos_W0 + pos_y12b_4 + Kaisuu * pos_W0 + 2 / 3 * pos_W0) / 2, stringFormat1)
                     Else
                         gr.DrawString(WelbeRa.dispW_G_G_gap(Kaisuu, 1), New Font(Font_type, Font_size_T), Brushes.Black, (pos_g_x8 + pos_g_x9) / 2, (pos_y12b_4 + (Kaisuu - 1) * pos_W0 + pos_y12b_4 + Kaisuu * pos_W0 - 2 / 3 * pos_W0) / 2, stringFormat1)
                         gr.DrawString(WelbeRa.dispW_G_G_gapL(Kaisuu, 1), New Font(Font_type, Font_size_T), Brushes.Black, (pos_g_x8 + pos_g_x9) / 2, (pos_y12b_4 + (Kaisuu - 1) * pos_W0 + pos_y12b_4 + Kaisuu * pos_W0 + 2 / 3 * pos_W0) / 2, stringFormat1)
@@ -684,6 +684,12 @@ Partial Public Class Result_ReqArea_wall
 
         ReqAreaPictureBox.Size = New System.Drawing.Size(PicBox_W, PicBox_bottom)
         gr.Dispose()
+        ' 大きさが変わった場合は、新しい大きさで描き直す
+        If (New_Image.Width <> ReqAreaPictureBox.Width) Or (New_Image.Height <> ReqAreaPictureBox.Height) Then
+            New_Image.Dispose()
+            Result_display()
+            Return
+        End If
         ' PictureBoxに表示する
         ReqAreaPictureBox.Image = New_Image
     End Sub
