@@ -20,6 +20,8 @@ Partial Public Class Result_ReqArea_wall
         region1 = New Region(rect1)
         Dim brush1 As SolidBrush = New SolidBrush(Color.FromArgb(255, 255, 255, 255))
         graph1.FillRegion(brush1, region1)
+        brush1.Dispose()
+        region1.Dispose()
 
         '文字の書き方ー中央ぞろえ
         stringFormat1.Alignment = StringAlignment.Center
@@ -403,14 +405,14 @@ Partial Public Class Result_ReqArea_wall
                     graph1.DrawString(WelbeRa.dispW_G_name2(i, 1, 1), New Font(Font_name_Ko, Font_size_Title), Brushes.Black, (disp_w11 + disp_w12) / 2, (disp_h16 + (i - 1) * shift_kaisou_h + disp_h16 + i * shift_kaisou_h - 0.0 * shift_kaisou_h) / 2, stringFormat1)
                     graph1.DrawString(WelbeRa.dispW_G_NomThick(i, 1), New Font(Font_name_Ko, Font_size_Title), Brushes.Black, (disp_w11 + disp_w12) / 2, (disp_h16 + (i - 1) * shift_kaisou_h + disp_h16 + i * shift_kaisou_h + 0.6666666666666666 * shift_kaisou_h) / 2, stringFormat1)
                     ' Only in this path is gapL printed for a gap labelled "A". Here it is the
-                    ' second gap, drawn in the disp_w14 to disp_w15 column.
+                    ' second gap, drawn in the disp_w12 to disp_w13 column.
                     If WelbeRa.dispW_G_G_gap(i, 1) = "A" Then
-                        graph1.DrawString(WelbeRa.dispW_G_G_gap(i, 1), New Font(Font_name_Ko, Font_size_Title), Brushes.Black, (disp_w14 + disp_w15) / 2, (disp_h16 + (i - 1) * shift_kaisou_h + disp_h16 + i * shift_kaisou_h - 0.6666666666666666 * shift_kaisou_h) / 2, stringFormat1)
-                        graph1.DrawString(WelbeRa.dispW_G_G_gapL(i, 1), New Font(Font_name_Ko, Font_size_Title), Brushes.Black, (disp_w14 + disp_w15) / 2, (disp_h16 + (i - 1) * shift_kaisou_h + disp_h16 + i * shift_kaisou_h + 0.6666666666666666 * shift_kaisou_h) / 2, stringFormat1)
+                        graph1.DrawString(WelbeRa.dispW_G_G_gap(i, 1), New Font(Font_name_Ko, Font_size_Title), Brushes.Black, (disp_w12 + disp_w13) / 2, (disp_h16 + (i - 1) * shift_kaisou_h + disp_h16 + i * shift_kaisou_h - 0.6666666666666666 * shift_kaisou_h) / 2, stringFormat1)
+                        graph1.DrawString(WelbeRa.dispW_G_G_gapL(i, 1), New Font(Font_name_Ko, Font_size_Title), Brushes.Black, (disp_w12 + disp_w13) / 2, (disp_h16 + (i - 1) * shift_kaisou_h + disp_h16 + i * shift_kaisou_h + 0.6666666666666666 * shift_kaisou_h) / 2, stringFormat1)
 
-                        graph1.DrawString(WelbeRa.dispW_G_name2(i, 2, 0), New Font(Font_name_Ko, Font_size_Title), Brushes.Black, (disp_w15 + disp_w16) / 2, (disp_h16 + (i - 1) * shift_kaisou_h + disp_h16 + i * shift_kaisou_h - 0.6666666666666666 * shift_kaisou_h) / 2, stringFormat1)
-                        graph1.DrawString(WelbeRa.dispW_G_name2(i, 2, 1), New Font(Font_name_Ko, Font_size_Title), Brushes.Black, (disp_w15 + disp_w16) / 2, (disp_h16 + (i - 1) * shift_kaisou_h + disp_h16 + i * shift_kaisou_h - 0.0 * shift_kaisou_h) / 2, stringFormat1)
-                        graph1.DrawString(WelbeRa.dispW_G_NomThick(i, 2), New Font(Font_name_Ko, Font_size_Title), Brushes.Black, (disp_w15 + disp_w16) / 2, (disp_h16 + (i - 1) * shift_kaisou_h + disp_h16 + i * shift_kaisou_h + 0.6666666666666666 * shift_kaisou_h) / 2, stringFormat1)
+                        graph1.DrawString(WelbeRa.dispW_G_name2(i, 2, 0), New Font(Font_name_Ko, Font_size_Title), Brushes.Black, (disp_w13 + disp_w14) / 2, (disp_h16 + (i - 1) * shift_kaisou_h + disp_h16 + i * shift_kaisou_h - 0.6666666666666666 * shift_kaisou_h) / 2, stringFormat1)
+                        graph1.DrawString(WelbeRa.dispW_G_name2(i, 2, 1), New Font(Font_name_Ko, Font_size_Title), Brushes.Black, (disp_w13 + disp_w14) / 2, (disp_h16 + (i - 1) * shift_kaisou_h + disp_h16 + i * shift_kaisou_h - 0.0 * shift_kaisou_h) / 2, stringFormat1)
+                        graph1.DrawString(WelbeRa.dispW_G_NomThick(i, 2), New Font(Font_name_Ko, Font_size_Title), Brushes.Black, (disp_w13 + disp_w14) / 2, (disp_h16 + (i - 1) * shift_kaisou_h + disp_h16 + i * shift_kaisou_h + 0.6666666666666666 * shift_kaisou_h) / 2, stringFormat1)
 
                     Else
                         graph1.DrawString(WelbeRa.dispW_G_G_gap(i, 1), New Font(Font_name_Ko, Font_size_Title), Brushes.Black, (disp_w12 + disp_w13) / 2, (disp_h16 + (i - 1) * shift_kaisou_h + disp_h16 + i * shift_kaisou_h - 0.6666666666666666 * shift_kaisou_h) / 2, stringFormat1)
