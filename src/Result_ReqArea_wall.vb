@@ -16,6 +16,7 @@ Partial Public Class Result_ReqArea_wall
         Dim SizeY As Single = 36
         Dim FontSyze As Single = 12
         Dim FontName As String = "MS UI Gothic"
+        Dim FlowFont As New Font(FontName, FontSyze)
 
         'サイズセット
         FlowPictureBox.Size = New Size(SizeX, SizeY)
@@ -34,41 +35,43 @@ Partial Public Class Result_ReqArea_wall
         Dim SizeY2 As Single = SizeY - 1
 
         'ParallelogramsA
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() _
+        g.FillPolygon(Brushes.LightCyan, New Point() _
         {New Point(0, 0), New Point(Pnt3, 0), New Point(Pnt4, SizeY / 2), New Point(Pnt3, SizeY2), New Point(0, SizeY2)})
         ' The outline is drawn after the fill so the fill cannot cover it.
-        g.DrawPolygon(New Pen(Color.Black), New Point() _
+        g.DrawPolygon(Pens.Black, New Point() _
        {New Point(0, 0), New Point(Pnt3, 0), New Point(Pnt4, SizeY / 2), New Point(Pnt3, SizeY2), New Point(0, SizeY2)})
 
         'ParallelogramsB
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() _
+        g.FillPolygon(Brushes.LightCyan, New Point() _
         {New Point(Pnt3, 0), New Point(Pnt5, 0), New Point(Pnt6, SizeY / 2), New Point(Pnt5, SizeY2), New Point(Pnt3, SizeY2), New Point(Pnt4, SizeY / 2)})
         ' The notch at Pnt4 matches A's tip, so B fits around A's arrow.
-        g.DrawPolygon(New Pen(Color.Black), New Point() _
+        g.DrawPolygon(Pens.Black, New Point() _
         {New Point(Pnt3, 0), New Point(Pnt5, 0), New Point(Pnt6, SizeY / 2), New Point(Pnt5, SizeY2), New Point(Pnt3, SizeY2), New Point(Pnt4, SizeY / 2)})
 
         'ParallelogramsC
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() _
+        g.FillPolygon(Brushes.LightCyan, New Point() _
         {New Point(Pnt5, 0), New Point(Pnt7, 0), New Point(Pnt8, SizeY / 2), New Point(Pnt7, SizeY2), New Point(Pnt5, SizeY2), New Point(Pnt6, SizeY / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() _
+        g.DrawPolygon(Pens.Black, New Point() _
         {New Point(Pnt5, 0), New Point(Pnt7, 0), New Point(Pnt8, SizeY / 2), New Point(Pnt7, SizeY2), New Point(Pnt5, SizeY2), New Point(Pnt6, SizeY / 2)})
 
         'ParallelogramsD
-        g.FillPolygon(New SolidBrush(Color.LightBlue), New Point() _
+        g.FillPolygon(Brushes.LightBlue, New Point() _
         {New Point(Pnt7, 0), New Point(SizeX, 0), New Point(SizeX, SizeY2), New Point(Pnt7, SizeY2), New Point(Pnt8, SizeY / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() _
-        {New Point(Pnt7, 0), New Point(SizeX, 0), New Point(SizeX, SizeY2), New Point(Pnt7, SizeY2), New Point(Pnt8, SizeY / 2)})
+        g.DrawPolygon(Pens.Black, New Point() _
+        {New Point(Pnt7, 0), New Point(SizeX - 1, 0), New Point(SizeX - 1, SizeY2), New Point(Pnt7, SizeY2), New Point(Pnt8, SizeY / 2)})
 
         '文字列設定
-        g.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", New Font(FontName, FontSyze), Brushes.Gray, (Pnt2 + Pnt4) / 2, (0 + SizeY2) / 2, sf)
+        g.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", FlowFont, Brushes.Gray, (Pnt2 + Pnt4) / 2, (0 + SizeY2) / 2, sf)
         ' Each label is centred between its step's notch and tip: (296.25 + 583.5) / 2 = 439.875.
-        g.DrawString("設計風圧力", New Font(FontName, FontSyze), Brushes.Gray, (Pnt4 + Pnt6) / 2, (0 + SizeY2) / 2, sf)
-        g.DrawString("許容風圧力・許容応力", New Font(FontName, FontSyze), Brushes.Gray, (Pnt6 + Pnt8) / 2, (0 + SizeY2) / 2, sf)
+        g.DrawString("設計風圧力", FlowFont, Brushes.Gray, (Pnt4 + Pnt6) / 2, (0 + SizeY2) / 2, sf)
+        g.DrawString("許容風圧力・許容応力", FlowFont, Brushes.Gray, (Pnt6 + Pnt8) / 2, (0 + SizeY2) / 2, sf)
         ' Only the result label is black, matching the last step's LightBlue fill.
-        g.DrawString("結果", New Font(FontName, FontSyze), Brushes.Black, (Pnt8 + SizeX) / 2, (0 + SizeY2) / 2, sf)
+        g.DrawString("結果", FlowFont, Brushes.Black, (Pnt8 + SizeX) / 2, (0 + SizeY2) / 2, sf)
 
         'リソースの解放
         g.Dispose()
+        FlowFont.Dispose()
+        sf.Dispose()
 
         '表示モードセット
         FlowPictureBox.Image = bmp
