@@ -23,6 +23,7 @@ Partial Public Class Result_ReqThick
 
         Dim CharSize As Single = 12
         Dim CharFont As String = "MS UI Gothic"
+        Dim FlowFont As New Font(CharFont, CharSize)
 
         '------------------------------------------------------------------------------------
         'フロー図のサイズを直接指定する
@@ -49,14 +50,14 @@ Partial Public Class Result_ReqThick
         Dim MH1 As Single = MasterHeight - 1
 
         '0:(缶部)
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() { _
+        g.FillPolygon(Brushes.LightCyan, New Point() { _
         New Point(0, 0), _
         New Point(MW2, 0), _
         New Point(MW3, MasterHeight / 2), _
         New Point(MW2, MH1), _
         New Point(0, MH1)})
         ' The outline is drawn after the fill so the black border is not painted over.
-        g.DrawPolygon(New Pen(Color.Black), New Point() {
+        g.DrawPolygon(Pens.Black, New Point() {
             New Point(0, 0),
             New Point(MW2, 0),
             New Point(MW3, MasterHeight / 2),
@@ -64,7 +65,7 @@ Partial Public Class Result_ReqThick
             New Point(0, MH1)})
 
         '1:(CriSec01-02)
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() { _
+        g.FillPolygon(Brushes.LightCyan, New Point() { _
         New Point(MW2, 0), _
         New Point(MW4, 0), _
         New Point(MW5, MasterHeight / 2), _
@@ -73,7 +74,7 @@ Partial Public Class Result_ReqThick
         New Point(MW3, MasterHeight / 2)})
         ' Each middle step starts at the previous step's MW2/MW4/MW6 line, and its notch point
         ' equals the previous arrow tip, so neighbouring shapes share edges without gaps.
-        g.DrawPolygon(New Pen(Color.Black), New Point() {
+        g.DrawPolygon(Pens.Black, New Point() {
             New Point(MW2, 0),
             New Point(MW4, 0),
             New Point(MW5, MasterHeight / 2),
@@ -82,14 +83,14 @@ Partial Public Class Result_ReqThick
             New Point(MW3, MasterHeight / 2)})
 
         '2:(CriSec01-03)
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() { _
+        g.FillPolygon(Brushes.LightCyan, New Point() { _
         New Point(MW4, 0), _
         New Point(MW6, 0), _
         New Point(MW7, MasterHeight / 2), _
         New Point(MW6, MH1), _
         New Point(MW4, MH1), _
         New Point(MW5, MasterHeight / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {
+        g.DrawPolygon(Pens.Black, New Point() {
             New Point(MW4, 0),
             New Point(MW6, 0),
             New Point(MW7, MasterHeight / 2),
@@ -98,30 +99,31 @@ Partial Public Class Result_ReqThick
             New Point(MW5, MasterHeight / 2)})
 
         '3:(CriSec01-04)
-        g.FillPolygon(New SolidBrush(Color.LightBlue), New Point() { _
+        g.FillPolygon(Brushes.LightBlue, New Point() { _
         New Point(MW6, 0), _
         New Point(MasterWidth, 0), _
         New Point(MasterWidth, MH1), _
         New Point(MW6, MH1), _
         New Point(MW7, MasterHeight / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {
+        g.DrawPolygon(Pens.Black, New Point() {
             New Point(MW6, 0),
-            New Point(MasterWidth, 0),
-            New Point(MasterWidth, MH1),
+            New Point(MasterWidth - 1, 0),
+            New Point(MasterWidth - 1, MH1),
             New Point(MW6, MH1),
             New Point(MW7, MasterHeight / 2)})
 
         '------------------------------------------------------------------------------------
         ''フロー図に文字を描画する
-        g.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", New Font(CharFont, CharSize), Brushes.Gray, (MW1 + MW3) / 2, (0 + MH1) / 2, sf)
-        g.DrawString("設計風圧力", New Font(CharFont, CharSize), Brushes.Gray, (MW3 + MW5) / 2, (0 + MH1) / 2, sf)
-        g.DrawString("許容風圧力・許容応力", New Font(CharFont, CharSize), Brushes.Gray, (MW5 + MW7) / 2, (0 + MH1) / 2, sf)
+        g.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", FlowFont, Brushes.Gray, (MW1 + MW3) / 2, (0 + MH1) / 2, sf)
+        g.DrawString("設計風圧力", FlowFont, Brushes.Gray, (MW3 + MW5) / 2, (0 + MH1) / 2, sf)
+        g.DrawString("許容風圧力・許容応力", FlowFont, Brushes.Gray, (MW5 + MW7) / 2, (0 + MH1) / 2, sf)
         ' Only the result step gets black text and a LightBlue fill; the earlier steps are gray on
         ' LightCyan, marking this screen's position in the flow.
-        g.DrawString("結果", New Font(CharFont, CharSize), Brushes.Black, (MW7 + MasterWidth) / 2, (0 + MH1) / 2, sf)
+        g.DrawString("結果", FlowFont, Brushes.Black, (MW7 + MasterWidth) / 2, (0 + MH1) / 2, sf)
 
         '------------------------------------------------------------------------------------
         ''描画処理の破棄とPictureBoxへのビルド
+        FlowFont.Dispose()
         g.Dispose()
         ' The bitmap stays alive after g is disposed and is handed to the PictureBox for display.
         FlowPictureBox.Image = bmp
