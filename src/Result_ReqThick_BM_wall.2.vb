@@ -1478,6 +1478,12 @@ Partial Public Class Result_ReqThick_BM_wall
         ' The Graphics object is released before the bitmap is handed over. From then on the
         ' bitmap belongs to ReqThickPictureBox as its Image.
         g.Dispose()
+        ' A sheet taller than the box it was drawn for is drawn again at the size just set.
+        If dest.Width < PicBox_W OrElse dest.Height < PicBox_bottom Then
+            dest.Dispose()
+            Result_display()
+            Return
+        End If
         ReqThickPictureBox.Image = dest
 
     End Sub
