@@ -15,6 +15,9 @@ Partial Public Class Result_ReqThick_BM_wall
         ' Every drawing call below goes through g, which is released only at the end, just before
         ' the bitmap is handed to the picture box.
         Dim g As Graphics = Graphics.FromImage(ClipboardBitmap)
+        ' Shared pens for every line drawn below; released at the end together with g.
+        Dim ThinPen As New Pen(Color.Black)
+        Dim ThickPen As New Pen(Color.Black, 2)
 
         'クリップイメージを背景色に塗る
         Dim Regn As Region
@@ -28,6 +31,8 @@ Partial Public Class Result_ReqThick_BM_wall
         ' A new Bitmap starts fully transparent; filling it with opaque white first gives the
         ' copied image a white background behind the text and lines.
         g.FillRegion(MySolidBrush, Regn)
+        MySolidBrush.Dispose()
+        Regn.Dispose()
 
         '文字列を書画する際の文字列方向
         stringFormat1.Alignment = StringAlignment.Center
@@ -348,20 +353,20 @@ Partial Public Class Result_ReqThick_BM_wall
         End If
 
         '線を書く
-        g.DrawLine(New Pen(Color.Black, 2), LetO_hs, Let1O_ms1, LetO1_h4_ss, Let1O_ms1)
-        g.DrawLine(New Pen(Color.Black), LetO_hs, Let1O_ms2, LetO1_h4_ss, Let1O_ms2)
-        g.DrawLine(New Pen(Color.Black), LetO_hs, Let1O_ms3, LetO1_h4_ss, Let1O_ms3)
-        g.DrawLine(New Pen(Color.Black, 2), LetO_hs, Let1O_ms4, LetO1_h4_ss, Let1O_ms4)
+        g.DrawLine(ThickPen, LetO_hs, Let1O_ms1, LetO1_h4_ss, Let1O_ms1)
+        g.DrawLine(ThinPen, LetO_hs, Let1O_ms2, LetO1_h4_ss, Let1O_ms2)
+        g.DrawLine(ThinPen, LetO_hs, Let1O_ms3, LetO1_h4_ss, Let1O_ms3)
+        g.DrawLine(ThickPen, LetO_hs, Let1O_ms4, LetO1_h4_ss, Let1O_ms4)
         ' The thin lines for rows 5 to 11 start at LetO1_h2_ss (90), leaving the left column open
         ' so that 設計荷重 reads as the heading of all wind rows.
-        g.DrawLine(New Pen(Color.Black), LetO1_h2_ss, Let1O_ms5, LetO1_h4_ss, Let1O_ms5)
-        g.DrawLine(New Pen(Color.Black), LetO1_h2_ss, Let1O_ms6, LetO1_h4_ss, Let1O_ms6)
-        g.DrawLine(New Pen(Color.Black), LetO1_h2_ss, Let1O_ms7, LetO1_h4_ss, Let1O_ms7)
-        g.DrawLine(New Pen(Color.Black), LetO1_h2_ss, Let1O_ms8, LetO1_h4_ss, Let1O_ms8)
-        g.DrawLine(New Pen(Color.Black), LetO1_h2_ss, Let1O_ms9, LetO1_h4_ss, Let1O_ms9)
-        g.DrawLine(New Pen(Color.Black), LetO1_h2_ss, Let1O_ms10, LetO1_h4_ss, Let1O_ms10)
-        g.DrawLine(New Pen(Color.Black), LetO1_h2_ss, Let1O_ms11, LetO1_h4_ss, Let1O_ms11)
-        g.DrawLine(New Pen(Color.Black, 2), LetO_hs, Let1O_ms12, LetO1_h4_ss, Let1O_ms12)
+        g.DrawLine(ThinPen, LetO1_h2_ss, Let1O_ms5, LetO1_h4_ss, Let1O_ms5)
+        g.DrawLine(ThinPen, LetO1_h2_ss, Let1O_ms6, LetO1_h4_ss, Let1O_ms6)
+        g.DrawLine(ThinPen, LetO1_h2_ss, Let1O_ms7, LetO1_h4_ss, Let1O_ms7)
+        g.DrawLine(ThinPen, LetO1_h2_ss, Let1O_ms8, LetO1_h4_ss, Let1O_ms8)
+        g.DrawLine(ThinPen, LetO1_h2_ss, Let1O_ms9, LetO1_h4_ss, Let1O_ms9)
+        g.DrawLine(ThinPen, LetO1_h2_ss, Let1O_ms10, LetO1_h4_ss, Let1O_ms10)
+        g.DrawLine(ThinPen, LetO1_h2_ss, Let1O_ms11, LetO1_h4_ss, Let1O_ms11)
+        g.DrawLine(ThickPen, LetO_hs, Let1O_ms12, LetO1_h4_ss, Let1O_ms12)
 
         '一覧表(ガラス構成)の縦座標
         Dim LetO_ms_box_5 As Single = Let1O_ms12 + HyoO_ms
@@ -443,13 +448,13 @@ Partial Public Class Result_ReqThick_BM_wall
         g.DrawString("室内側", New Font(Font_style_mgothic_B, Font_size1), Brushes.Black, (LetO_ms_box3_11 + LetO_ms_box3_14) / 2, (LetO_ms_box_7 + LetO_ms_box_8) / 2, stringFormat1)
 
         '項目の横線
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box3_2, LetO_ms_box_5, LetO_ms_box3_14, LetO_ms_box_5)
+        g.DrawLine(ThinPen, LetO_ms_box3_2, LetO_ms_box_5, LetO_ms_box3_14, LetO_ms_box_5)
         ' Only under ガラス寸法, whose sub-labels start on the second row.
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box3_4, LetO_ms_box_6, LetO_ms_box3_7, LetO_ms_box_6)
+        g.DrawLine(ThinPen, LetO_ms_box3_4, LetO_ms_box_6, LetO_ms_box3_7, LetO_ms_box_6)
         ' Only under the glass makeup, whose header uses all three rows.
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box3_7, LetO_ms_box_7, LetO_ms_box3_14, LetO_ms_box_7)
+        g.DrawLine(ThinPen, LetO_ms_box3_7, LetO_ms_box_7, LetO_ms_box3_14, LetO_ms_box_7)
         ' Bottom of the header; the data rows start here.
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box3_2, LetO_ms_box_8, LetO_ms_box3_14, LetO_ms_box_8)
+        g.DrawLine(ThinPen, LetO_ms_box3_2, LetO_ms_box_8, LetO_ms_box3_14, LetO_ms_box_8)
 
         '一覧表の表示
         Dim LetO__W As Single
@@ -583,7 +588,7 @@ Partial Public Class Result_ReqThick_BM_wall
             End If
 
             'データ行の下線
-            g.DrawLine(New Pen(Color.Black), LetO_ms_box3_2, LetO_ms_box_8 + i * Hr0_ms, LetO_ms_box3_14, LetO_ms_box_8 + i * Hr0_ms)
+            g.DrawLine(ThinPen, LetO_ms_box3_2, LetO_ms_box_8 + i * Hr0_ms, LetO_ms_box3_14, LetO_ms_box_8 + i * Hr0_ms)
 
             ' After the loop this holds the bottom of the last row, 320 + ct * 50, and the rules
             ' below are drawn down to it.
@@ -591,20 +596,20 @@ Partial Public Class Result_ReqThick_BM_wall
         Next 'i
 
         '表の縦罫線
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box3_2, LetO_ms_box_5, LetO_ms_box3_2, LetO__W)
+        g.DrawLine(ThinPen, LetO_ms_box3_2, LetO_ms_box_5, LetO_ms_box3_2, LetO__W)
         ' Rules at box3_2, box3_3 and box3_4 run from the top of the header. With the height
         ' column hidden, box3_3 and box3_4 coincide and the same line is drawn twice.
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box3_3, LetO_ms_box_5, LetO_ms_box3_3, LetO__W)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box3_4, LetO_ms_box_5, LetO_ms_box3_4, LetO__W)
+        g.DrawLine(ThinPen, LetO_ms_box3_3, LetO_ms_box_5, LetO_ms_box3_3, LetO__W)
+        g.DrawLine(ThinPen, LetO_ms_box3_4, LetO_ms_box_5, LetO_ms_box3_4, LetO__W)
         ' box3_5 and box3_6 start at the second header row, below the ガラス寸法 title that spans them.
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box3_5, LetO_ms_box_6, LetO_ms_box3_5, LetO__W)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box3_6, LetO_ms_box_6, LetO_ms_box3_6, LetO__W)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box3_7, LetO_ms_box_5, LetO_ms_box3_7, LetO__W)
+        g.DrawLine(ThinPen, LetO_ms_box3_5, LetO_ms_box_6, LetO_ms_box3_5, LetO__W)
+        g.DrawLine(ThinPen, LetO_ms_box3_6, LetO_ms_box_6, LetO_ms_box3_6, LetO__W)
+        g.DrawLine(ThinPen, LetO_ms_box3_7, LetO_ms_box_5, LetO_ms_box3_7, LetO__W)
         ' Only the middle symbol column is ruled inside the glass makeup, from the third header
         ' row down; the pane and symbol cells within each side have no rules between them.
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box3_10, LetO_ms_box_7, LetO_ms_box3_10, LetO__W)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box3_11, LetO_ms_box_7, LetO_ms_box3_11, LetO__W)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box3_14, LetO_ms_box_5, LetO_ms_box3_14, LetO__W)
+        g.DrawLine(ThinPen, LetO_ms_box3_10, LetO_ms_box_7, LetO_ms_box3_10, LetO__W)
+        g.DrawLine(ThinPen, LetO_ms_box3_11, LetO_ms_box_7, LetO_ms_box3_11, LetO__W)
+        g.DrawLine(ThinPen, LetO_ms_box3_14, LetO_ms_box_5, LetO_ms_box3_14, LetO__W)
 
         '-高さが短い場合は強制的に拡大する
         If LetO__W < 500 Then
@@ -775,17 +780,17 @@ Partial Public Class Result_ReqThick_BM_wall
         End If
 
         '項目の横線
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_2, LetO_ms_box5_1, LetO_ms_box6_32, LetO_ms_box5_1)
+        g.DrawLine(ThinPen, LetO_ms_box6_2, LetO_ms_box5_1, LetO_ms_box6_32, LetO_ms_box5_1)
         ' Starts at box6_3, because the number and floor headers span rows 1 to 4 and no line
         ' crosses them.
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_3, LetO_ms_box5_2, LetO_ms_box6_32, LetO_ms_box5_2)
+        g.DrawLine(ThinPen, LetO_ms_box6_3, LetO_ms_box5_2, LetO_ms_box6_32, LetO_ms_box5_2)
         ' The side line is drawn only under the three 板厚 titles; with loads entered directly the
         ' two negative ones collapse onto box6_14.
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_7, LetO_ms_box5_3, LetO_ms_box6_13, LetO_ms_box5_3)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_16, LetO_ms_box5_3, LetO_ms_box6_22, LetO_ms_box5_3)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_25, LetO_ms_box5_3, LetO_ms_box6_31, LetO_ms_box5_3)
+        g.DrawLine(ThinPen, LetO_ms_box6_7, LetO_ms_box5_3, LetO_ms_box6_13, LetO_ms_box5_3)
+        g.DrawLine(ThinPen, LetO_ms_box6_16, LetO_ms_box5_3, LetO_ms_box6_22, LetO_ms_box5_3)
+        g.DrawLine(ThinPen, LetO_ms_box6_25, LetO_ms_box5_3, LetO_ms_box6_31, LetO_ms_box5_3)
         ' Bottom of the header, where the data rows start.
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_2, LetO_ms_box5_5, LetO_ms_box6_32, LetO_ms_box5_5)
+        g.DrawLine(ThinPen, LetO_ms_box6_2, LetO_ms_box5_5, LetO_ms_box6_32, LetO_ms_box5_5)
 
         ' Like LetO__W, this holds the bottom of the last row after the loop; it stays 0 when ct
         ' is 0 or less.
@@ -1488,41 +1493,41 @@ Partial Public Class Result_ReqThick_BM_wall
             End If
 
             'データ行の下線
-            g.DrawLine(New Pen(Color.Black), LetO_ms_box6_2, LetO_ms_box5_5 + j * Hr24_ms, LetO_ms_box6_32, LetO_ms_box5_5 + j * Hr24_ms)
+            g.DrawLine(ThinPen, LetO_ms_box6_2, LetO_ms_box5_5 + j * Hr24_ms, LetO_ms_box6_32, LetO_ms_box5_5 + j * Hr24_ms)
             ' Bottom of row j; the value left after the last pass ends the vertical rules and
             ' places the notes.
             LetO__W2 = LetO_ms_box5_5 + j * Hr24_ms
         Next 'j
 
         '表の縦罫線
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_2, LetO_ms_box5_1, LetO_ms_box6_2, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_2, LetO_ms_box5_1, LetO_ms_box6_2, LetO__W2)
         ' Rules at the left edges of the floor and size columns and at each group's outer edges
         ' run from the top of the header. Rules between cells of one group start at the second
         ' row, below the group title.
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_3, LetO_ms_box5_1, LetO_ms_box6_3, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_3, LetO_ms_box5_1, LetO_ms_box6_3, LetO__W2)
         ' Starts at the second row, below ガラス寸法, which spans width and height.
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_4, LetO_ms_box5_2, LetO_ms_box6_4, LetO__W2)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_5, LetO_ms_box5_1, LetO_ms_box6_5, LetO__W2)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_6, LetO_ms_box5_2, LetO_ms_box6_6, LetO__W2)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_7, LetO_ms_box5_2, LetO_ms_box6_7, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_4, LetO_ms_box5_2, LetO_ms_box6_4, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_5, LetO_ms_box5_1, LetO_ms_box6_5, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_6, LetO_ms_box5_2, LetO_ms_box6_6, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_7, LetO_ms_box5_2, LetO_ms_box6_7, LetO__W2)
         ' The side divider in each thickness group starts at the third row, below 板厚; the 10- and
         ' 20-wide cells inside a side are left unruled.
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_10, LetO_ms_box5_3, LetO_ms_box6_10, LetO__W2)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_13, LetO_ms_box5_2, LetO_ms_box6_13, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_10, LetO_ms_box5_3, LetO_ms_box6_10, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_13, LetO_ms_box5_2, LetO_ms_box6_13, LetO__W2)
         ' With loads entered directly, every rule from here to box6_32 falls on the same x,
         ' box6_14.
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_14, LetO_ms_box5_1, LetO_ms_box6_14, LetO__W2)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_15, LetO_ms_box5_2, LetO_ms_box6_15, LetO__W2)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_16, LetO_ms_box5_2, LetO_ms_box6_16, LetO__W2)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_19, LetO_ms_box5_3, LetO_ms_box6_19, LetO__W2)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_22, LetO_ms_box5_2, LetO_ms_box6_22, LetO__W2)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_23, LetO_ms_box5_1, LetO_ms_box6_23, LetO__W2)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_24, LetO_ms_box5_2, LetO_ms_box6_24, LetO__W2)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_25, LetO_ms_box5_2, LetO_ms_box6_25, LetO__W2)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_28, LetO_ms_box5_3, LetO_ms_box6_28, LetO__W2)
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_31, LetO_ms_box5_2, LetO_ms_box6_31, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_14, LetO_ms_box5_1, LetO_ms_box6_14, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_15, LetO_ms_box5_2, LetO_ms_box6_15, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_16, LetO_ms_box5_2, LetO_ms_box6_16, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_19, LetO_ms_box5_3, LetO_ms_box6_19, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_22, LetO_ms_box5_2, LetO_ms_box6_22, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_23, LetO_ms_box5_1, LetO_ms_box6_23, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_24, LetO_ms_box5_2, LetO_ms_box6_24, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_25, LetO_ms_box5_2, LetO_ms_box6_25, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_28, LetO_ms_box5_3, LetO_ms_box6_28, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_31, LetO_ms_box5_2, LetO_ms_box6_31, LetO__W2)
         ' Right edge: 1020, or 870 for Siji_No 7.
-        g.DrawLine(New Pen(Color.Black), LetO_ms_box6_32, LetO_ms_box5_1, LetO_ms_box6_32, LetO__W2)
+        g.DrawLine(ThinPen, LetO_ms_box6_32, LetO_ms_box5_1, LetO_ms_box6_32, LetO__W2)
 
         '画像の表示
         Dim CSFrame_st As Single = LetO_ms_box3_19
@@ -1586,8 +1591,11 @@ Partial Public Class Result_ReqThick_BM_wall
         ' it was created with at the top.
         ClipPictureBox.Size = New System.Drawing.Size(PicBox_W, PicBox_bottom)
 
-        ' Only the Graphics is released here; the bitmap stays in use as the picture box image.
+        ' Only the Graphics and pens are released here; the bitmap stays in use as the picture box
+        ' image.
         g.Dispose()
+        ThinPen.Dispose()
+        ThickPen.Dispose()
         ClipPictureBox.Image = ClipboardBitmap
 
     End Sub
