@@ -754,6 +754,7 @@ Partial Public Class Result_ReqThick_BM_wall
                     e.Graphics.DrawString(WelbeRa.dispW_ReqThick_wall(iji2, 0, 0), New Font(djMincho, font_mj, FontStyle.Bold), Brushes.Black, (TablePosX7 + TablePosX10) / 2, (TablePosY4 + (nnn - 1) * TableW_suuji_Gs_2 + TablePosY4 + nnn * TableW_suuji_Gs_2) / 2, stringFormat1)
                 Else
                     e.Graphics.DrawString("××", New Font(djMincho, Font_mj_MaruH, FontStyle.Bold), Brushes.Black, (TablePosX7 + TablePosX10) / 2, (TablePosY4 + (nnn - 1) * TableW_suuji_Gs_2 + TablePosY4 + nnn * TableW_suuji_Gs_2) / 2, stringFormat1)
+                    dispThickFlag = 0
                 End If
                 e.Graphics.DrawString("-", New Font(djMincho, font_mj), Brushes.Black, (TablePosX10 + TablePosX13) / 2, (TablePosY4 + (nnn - 1) * TableW_suuji_Gs_2 + TablePosY4 + nnn * TableW_suuji_Gs_2) / 2, stringFormat1)
             End If
