@@ -93,15 +93,14 @@ Partial Public Class Result_ReqThick_BM_wall
         fname = fileEx.FileName()
 
 
-        ' Removes any file already at the chosen path; overwriting was confirmed by
-        ' OverwritePrompt, and a missing file raises no error.
-        Call System.IO.File.Delete(fileEx.FileName)
-
         ' The image is saved by way of the clipboard, so saving also replaces the clipboard
         ' contents; True keeps them after the program exits.
         Clipboard.SetDataObject(Me.ClipPictureBox.Image, True)
 
         Dim d As IDataObject = Clipboard.GetDataObject()
+        ' Removes any file already at the chosen path; overwriting was confirmed by
+        ' OverwritePrompt, and a missing file raises no error.
+        Call System.IO.File.Delete(fileEx.FileName)
 
 
         ' When the clipboard holds no bitmap data, the image handed to it is saved instead.
@@ -112,6 +111,7 @@ Partial Public Class Result_ReqThick_BM_wall
                 DirectCast(d.GetData(DataFormats.Bitmap, True), Image)
             'イメージを出力する
             destImg2.Save(fileEx.FileName(), System.Drawing.Imaging.ImageFormat.Bmp)
+            destImg2.Dispose()
         Else
             Me.ClipPictureBox.Image.Save(fileEx.FileName(), System.Drawing.Imaging.ImageFormat.Bmp)
         End If
