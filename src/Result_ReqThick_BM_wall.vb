@@ -26,6 +26,10 @@ Partial Public Class Result_ReqThick_BM_wall
         Dim h_int As Single = 36
         Dim font_Size As Single = 12
         Dim fontName As String = "MS UI Gothic"
+        Dim flowFont As New Font(fontName, font_Size)
+        Dim cyanBrush As New SolidBrush(Color.LightCyan)
+        Dim blueBrush As New SolidBrush(Color.LightBlue)
+        Dim linePen As New Pen(Color.Black)
 
         ' The box is forced to the banner size so the bitmap is shown at 1:1.
         FlowPictureBox.Size = New Size(CInt(w_int), CInt(h_int))
@@ -48,14 +52,14 @@ Partial Public Class Result_ReqThick_BM_wall
 
         ' Each step is filled and then outlined. The outline must come second, or the fill of the
         ' next step could paint over the shared edge.
-        g.FillPolygon(New SolidBrush(Color.LightCyan), {
+        g.FillPolygon(cyanBrush, {
                                                         New Point(0, 0),
                                                         New Point(CInt(Phuuatsu), 0),
                                                         New Point(CInt(Pkansei), CInt(h_int / 2)),
                                                         New Point(CInt(Phuuatsu), CInt(dia_bottom)),
                                                         New Point(0, CInt(dia_bottom))
                                                    })
-        g.DrawPolygon(New Pen(Color.Black), {
+        g.DrawPolygon(linePen, {
                                                         New Point(0, 0),
                                                         New Point(CInt(Phuuatsu), 0),
                                                         New Point(CInt(Pkansei), CInt(h_int / 2)),
@@ -64,7 +68,7 @@ Partial Public Class Result_ReqThick_BM_wall
                                                    })
 
         '風圧力計算四角形
-        g.FillPolygon(New SolidBrush(Color.LightCyan), {
+        g.FillPolygon(cyanBrush, {
                                                         New Point(CInt(Phuuatsu), 0),
                                                         New Point(CInt(Psankou), 0),
                                                         New Point(CInt(Plibrary), CInt(h_int / 2)),
@@ -72,7 +76,7 @@ Partial Public Class Result_ReqThick_BM_wall
                                                         New Point(CInt(Phuuatsu), CInt(dia_bottom)),
                                                         New Point(CInt(Pkansei), CInt(h_int / 2))
                                                    })
-        g.DrawPolygon(New Pen(Color.Black), {
+        g.DrawPolygon(linePen, {
                                                         New Point(CInt(Phuuatsu), 0),
                                                         New Point(CInt(Psankou), 0),
                                                         New Point(CInt(Plibrary), CInt(h_int / 2)),
@@ -81,7 +85,7 @@ Partial Public Class Result_ReqThick_BM_wall
                                                         New Point(CInt(Pkansei), CInt(h_int / 2))
                                                    })
 
-        g.FillPolygon(New SolidBrush(Color.LightCyan), {
+        g.FillPolygon(cyanBrush, {
                                                           New Point(CInt(Psankou), 0),
                                                           New Point(CInt(Popen), 0),
                                                           New Point(CInt(Psekkei), CInt(h_int / 2)),
@@ -89,7 +93,7 @@ Partial Public Class Result_ReqThick_BM_wall
                                                           New Point(CInt(Psankou), CInt(dia_bottom)),
                                                           New Point(CInt(Plibrary), CInt(h_int / 2))
                                                      })
-        g.DrawPolygon(New Pen(Color.Black), {
+        g.DrawPolygon(linePen, {
                                                           New Point(CInt(Psankou), 0),
                                                           New Point(CInt(Popen), 0),
                                                           New Point(CInt(Psekkei), CInt(h_int / 2)),
@@ -100,17 +104,17 @@ Partial Public Class Result_ReqThick_BM_wall
 
         ' The final step has no tip, since it runs to the right edge. Its different color marks it
         ' as the result.
-        g.FillPolygon(New SolidBrush(Color.LightBlue), {
+        g.FillPolygon(blueBrush, {
                                                         New Point(CInt(Popen), 0),
                                                         New Point(CInt(w_int), 0),
                                                         New Point(CInt(w_int), CInt(dia_bottom)),
                                                         New Point(CInt(Popen), CInt(dia_bottom)),
                                                         New Point(CInt(Psekkei), CInt(h_int / 2))
                                                      })
-        g.DrawPolygon(New Pen(Color.Black), {
+        g.DrawPolygon(linePen, {
                                                         New Point(CInt(Popen), 0),
-                                                        New Point(CInt(w_int), 0),
-                                                        New Point(CInt(w_int), CInt(dia_bottom)),
+                                                        New Point(CInt(w_int - 1), 0),
+                                                        New Point(CInt(w_int - 1), CInt(dia_bottom)),
                                                         New Point(CInt(Popen), CInt(dia_bottom)),
                                                         New Point(CInt(Psekkei), CInt(h_int / 2))
                                              })
@@ -118,15 +122,20 @@ Partial Public Class Result_ReqThick_BM_wall
 
         ' Labels are centred on the midpoint between a step's notch and its tip. The first label
         ' takes the name at the selected index.
-        g.DrawString("検討部位(" + WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) + ")", New Font(fontName, font_Size), Brushes.Gray, (Pshurui + Pkansei) / 2.0!, (0 + dia_bottom) / 2.0!, frmt)
-        g.DrawString("設計風圧力", New Font(fontName, font_Size), Brushes.Gray, (Pkansei + Plibrary) / 2.0!, (0 + dia_bottom) / 2.0!, frmt)
-        g.DrawString("許容風圧力・許容応力", New Font(fontName, font_Size), Brushes.Gray, (Plibrary + Psekkei) / 2.0!, (0 + dia_bottom) / 2.0!, frmt)
+        g.DrawString("検討部位(" + WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) + ")", flowFont, Brushes.Gray, (Pshurui + Pkansei) / 2.0!, (0 + dia_bottom) / 2.0!, frmt)
+        g.DrawString("設計風圧力", flowFont, Brushes.Gray, (Pkansei + Plibrary) / 2.0!, (0 + dia_bottom) / 2.0!, frmt)
+        g.DrawString("許容風圧力・許容応力", flowFont, Brushes.Gray, (Plibrary + Psekkei) / 2.0!, (0 + dia_bottom) / 2.0!, frmt)
         ' Only the result label is black, while the earlier steps are gray.
-        g.DrawString("結果", New Font(fontName, font_Size), Brushes.Black, (Psekkei + w_int) / 2.0!, (0 + dia_bottom) / 2.0!, frmt)
+        g.DrawString("結果", flowFont, Brushes.Black, (Psekkei + w_int) / 2.0!, (0 + dia_bottom) / 2.0!, frmt)
 
         ' The Graphics object is released before the bitmap is handed to the picture box, which
         ' then keeps the bitmap.
         g.Dispose()
+        flowFont.Dispose()
+        frmt.Dispose()
+        cyanBrush.Dispose()
+        blueBrush.Dispose()
+        linePen.Dispose()
 
         FlowPictureBox.Image = canvas
 
