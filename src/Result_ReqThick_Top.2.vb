@@ -22,6 +22,10 @@ Partial Public Class Result_ReqThick_Top
         Dim FONT_SIZE As Single = 12
         Dim FONT_NAME As String = "MS UI Gothic"
         FlowPictureBox.Size = New Size(BASE_WIDTH, BASE_HIGHT)
+        Dim cyanBrush As New SolidBrush(Color.LightCyan)
+        Dim blueBrush As New SolidBrush(Color.LightBlue)
+        Dim blackPen As New Pen(Color.Black)
+        Dim fnt As New Font(FONT_NAME, FONT_SIZE)
         '------------------------------------------------------------------------
         '   TOP
         '------------------------------------------------------------------------
@@ -40,32 +44,37 @@ Partial Public Class Result_ReqThick_Top
         ' inside the bitmap.
         Dim Y2 As Single = BASE_HIGHT - 1
         'Draw
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(0, 0), New Point(FLOW_E1_X, 0), New Point(FLOW_E2_X, BASE_HIGHT / 2), New Point(FLOW_E1_X, Y2), New Point(0, Y2)})
+        g.FillPolygon(cyanBrush, New Point() {New Point(0, 0), New Point(FLOW_E1_X, 0), New Point(FLOW_E2_X, BASE_HIGHT / 2), New Point(FLOW_E1_X, Y2), New Point(0, Y2)})
         ' The outline is drawn after the fill so the fill does not cover it.
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(0, 0), New Point(FLOW_E1_X, 0), New Point(FLOW_E2_X, BASE_HIGHT / 2), New Point(FLOW_E1_X, Y2), New Point(0, Y2)})
+        g.DrawPolygon(blackPen, New Point() {New Point(0, 0), New Point(FLOW_E1_X, 0), New Point(FLOW_E2_X, BASE_HIGHT / 2), New Point(FLOW_E1_X, Y2), New Point(0, Y2)})
 
         ' The left side is notched at the previous arrow's tip (E2, H/2), so neighbouring steps
         ' interlock without a gap.
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(FLOW_E1_X, 0), New Point(FLOW_C1_X, 0), New Point(FLOW_C2_X, BASE_HIGHT / 2), New Point(FLOW_C1_X, Y2), New Point(FLOW_E1_X, Y2), New Point(FLOW_E2_X, BASE_HIGHT / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(FLOW_E1_X, 0), New Point(FLOW_C1_X, 0), New Point(FLOW_C2_X, BASE_HIGHT / 2), New Point(FLOW_C1_X, Y2), New Point(FLOW_E1_X, Y2), New Point(FLOW_E2_X, BASE_HIGHT / 2)})
+        g.FillPolygon(cyanBrush, New Point() {New Point(FLOW_E1_X, 0), New Point(FLOW_C1_X, 0), New Point(FLOW_C2_X, BASE_HIGHT / 2), New Point(FLOW_C1_X, Y2), New Point(FLOW_E1_X, Y2), New Point(FLOW_E2_X, BASE_HIGHT / 2)})
+        g.DrawPolygon(blackPen, New Point() {New Point(FLOW_E1_X, 0), New Point(FLOW_C1_X, 0), New Point(FLOW_C2_X, BASE_HIGHT / 2), New Point(FLOW_C1_X, Y2), New Point(FLOW_E1_X, Y2), New Point(FLOW_E2_X, BASE_HIGHT / 2)})
 
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(FLOW_C1_X, 0), New Point(FLOW_J1_X, 0), New Point(FLOW_J2_X, BASE_HIGHT / 2), New Point(FLOW_J1_X, Y2), New Point(FLOW_C1_X, Y2), New Point(FLOW_C2_X, BASE_HIGHT / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(FLOW_C1_X, 0), New Point(FLOW_J1_X, 0), New Point(FLOW_J2_X, BASE_HIGHT / 2), New Point(FLOW_J1_X, Y2), New Point(FLOW_C1_X, Y2), New Point(FLOW_C2_X, BASE_HIGHT / 2)})
+        g.FillPolygon(cyanBrush, New Point() {New Point(FLOW_C1_X, 0), New Point(FLOW_J1_X, 0), New Point(FLOW_J2_X, BASE_HIGHT / 2), New Point(FLOW_J1_X, Y2), New Point(FLOW_C1_X, Y2), New Point(FLOW_C2_X, BASE_HIGHT / 2)})
+        g.DrawPolygon(blackPen, New Point() {New Point(FLOW_C1_X, 0), New Point(FLOW_J1_X, 0), New Point(FLOW_J2_X, BASE_HIGHT / 2), New Point(FLOW_J1_X, Y2), New Point(FLOW_C1_X, Y2), New Point(FLOW_C2_X, BASE_HIGHT / 2)})
 
         ' The last step has a straight right edge and a different fill to mark the result step as
         ' current.
-        g.FillPolygon(New SolidBrush(Color.LightBlue), New Point() {New Point(FLOW_J1_X, 0), New Point(BASE_WIDTH, 0), New Point(BASE_WIDTH, Y2), New Point(FLOW_J1_X, Y2), New Point(FLOW_J2_X, BASE_HIGHT / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(FLOW_J1_X, 0), New Point(BASE_WIDTH, 0), New Point(BASE_WIDTH, Y2), New Point(FLOW_J1_X, Y2), New Point(FLOW_J2_X, BASE_HIGHT / 2)})
+        g.FillPolygon(blueBrush, New Point() {New Point(FLOW_J1_X, 0), New Point(BASE_WIDTH, 0), New Point(BASE_WIDTH, Y2), New Point(FLOW_J1_X, Y2), New Point(FLOW_J2_X, BASE_HIGHT / 2)})
+        g.DrawPolygon(blackPen, New Point() {New Point(FLOW_J1_X, 0), New Point(BASE_WIDTH - 1, 0), New Point(BASE_WIDTH - 1, Y2), New Point(FLOW_J1_X, Y2), New Point(FLOW_J2_X, BASE_HIGHT / 2)})
 
         ' Each label is centred between its step's notch and its tip. For the first, (9 + 276.25)
         ' / 2 ≈ 142.6.
-        g.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", New Font(FONT_NAME, FONT_SIZE), Brushes.Gray, (FLOW_P2_X + FLOW_E2_X) / 2, (0 + Y2) / 2, sf)
-        g.DrawString("設計風圧力", New Font(FONT_NAME, FONT_SIZE), Brushes.Gray, (FLOW_E2_X + FLOW_C2_X) / 2, (0 + Y2) / 2, sf)
-        g.DrawString("許容風圧力・許容応力", New Font(FONT_NAME, FONT_SIZE), Brushes.Gray, (FLOW_C2_X + FLOW_J2_X) / 2, (0 + Y2) / 2, sf)
-        g.DrawString("結果", New Font(FONT_NAME, FONT_SIZE), Brushes.Black, (FLOW_J2_X + BASE_WIDTH) / 2, (0 + Y2) / 2, sf)
+        g.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", fnt, Brushes.Gray, (FLOW_P2_X + FLOW_E2_X) / 2, (0 + Y2) / 2, sf)
+        g.DrawString("設計風圧力", fnt, Brushes.Gray, (FLOW_E2_X + FLOW_C2_X) / 2, (0 + Y2) / 2, sf)
+        g.DrawString("許容風圧力・許容応力", fnt, Brushes.Gray, (FLOW_C2_X + FLOW_J2_X) / 2, (0 + Y2) / 2, sf)
+        g.DrawString("結果", fnt, Brushes.Black, (FLOW_J2_X + BASE_WIDTH) / 2, (0 + Y2) / 2, sf)
 
-        ' Only the Graphics is released. The canvas must stay alive because the PictureBox
+        ' The drawing objects are released. The canvas must stay alive because the PictureBox
         ' displays it.
+        cyanBrush.Dispose()
+        blueBrush.Dispose()
+        blackPen.Dispose()
+        fnt.Dispose()
+        sf.Dispose()
         g.Dispose()
         'PictureBoxに表示する
         FlowPictureBox.Image = canvas
