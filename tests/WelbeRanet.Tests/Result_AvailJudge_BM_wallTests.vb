@@ -14,4 +14,95 @@ Public Class Result_AvailJudge_BM_wallTests
     Sub Print_PutsTwelveRowsOnPageOneAndTheRestOnPageTwo()
         ShowWallResult(Of Result_AvailJudge_BM_wall)(7, 2, Sub(f) Assert.Equal(2, PrintedPages(f, f.PrintToolStripMenuItem)))
     End Sub
+
+    <Fact>
+    Sub Calculate_FiftyFloorsOfFivePanes_ShowsTheWholeReport()
+        ShowTallWallResult(Of Result_AvailJudge_BM_wall)(7, Sub(f) AssertWholeReportShown(f, f.AvailJudgePictureBox))
+    End Sub
 End Class
+
+''' <summary>
+''' The path of WallSummaryRun for a tall building: H 150, floors 1〜50 of 3 m and five panes, so
+''' the report's 250 rows run past the 20000-pixel box the designer gives.
+''' </summary>
+Friend Module TallWallRun
+    Sub ShowTallWallResult(Of T As Form)(suppMethod As Integer, act As Action(Of T))
+        Dim failure As Exception = Nothing
+        Dim shown As Boolean
+        Dim guard = Sub(a As Action)
+                        Try
+                            a()
+                        Catch ex As Exception
+                            If failure Is Nothing Then failure = ex
+                        End Try
+                    End Sub
+        WithProgram(
+            Sub(intro)
+                Using part As New select_calc_part
+                    part.Show()
+                    part.CalcPart1RadioButton.Checked = True
+                    WhenShown(Of set_wind_load)(
+                        Sub(wl) guard(
+                            Sub()
+                                wl.TxtInput0.Text = "150"
+                                wl.TxtInput1.Text = "20"
+                                WhenShown(Of Set_glass_top_height)(Sub(h) guard(Sub()
+                                                                                   h.Flr1tTextBox.Text = "50"
+                                                                                   h.Kaidaka1TextBox.Text = "3"
+                                                                                   h.OKButton.PerformClick()
+                                                                               End Sub))
+                                wl.WallGlassHButton.PerformClick()
+                                WhenShown(Of set_calc_condition)(Sub(scc) guard(
+                                    Sub()
+                                        CType(scc.Controls.Find("SuppMethod" & suppMethod & "RadioButton", True)(0), RadioButton).Checked = True
+                                        scc.CalCont2RadioButton.Checked = True
+                                        For Each pane In {New With {.Button = scc.GlassSpec11Button, .H = "2000"}, New With {.Button = scc.GlassSpec12Button, .H = "1100"},
+                                                          New With {.Button = scc.GlassSpec13Button, .H = "1500"}, New With {.Button = scc.GlassSpec14Button, .H = "1800"},
+                                                          New With {.Button = scc.GlassSpec15Button, .H = "1200"}}
+                                            Dim h = pane.H
+                                            WhenShown(Of set_glass_spec)(Sub(g) guard(Sub()
+                                                                                          g.CalcCheckBox.Checked = True
+                                                                                          g.GlassWTextBox.Text = "1500"
+                                                                                          g.GlassHTextBox.Text = h
+                                                                                          g.RibThickTextBox.Text = "15"
+                                                                                          g.SetGlassOKButton.PerformClick()
+                                                                                          If g.Visible Then g.Close()
+                                                                                      End Sub))
+                                            pane.Button.PerformClick()
+                                        Next
+                                        WhenShown(Of T)(Sub(f)
+                                                            shown = True
+                                                            guard(Sub() act(f))
+                                                            f.Close()
+                                                        End Sub)
+                                        scc.SetCalcCalcButton.PerformClick()
+                                        scc.Close()
+                                    End Sub))
+                                wl.SetWLNextButton.PerformClick()
+                                wl.Close()
+                            End Sub))
+                    part.SelectPartOKButton.PerformClick()
+                End Using
+            End Sub)
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+        Assert.True(shown, GetType(T).Name & " did not open")
+    End Sub
+
+    ''' <summary>
+    ''' The box is sized to the report; its bitmap must cover the box, and the notes drawn at the
+    ''' report's foot must be on it.
+    ''' </summary>
+    Sub AssertWholeReportShown(f As Form, box As PictureBox)
+        Assert.True(box.Height > 20000, "report height " & box.Height)
+        Dim bmp = CType(box.Image, Bitmap)
+        Assert.True(bmp.Height >= box.Height, "bitmap " & bmp.Size.ToString() & " box " & box.Size.ToString())
+        Dim ink As Boolean
+        For y = box.Height - 60 To box.Height - 1
+            For x = 0 To 600
+                Dim c = bmp.GetPixel(x, y)
+                If c.A > 0 AndAlso c.R < 128 Then ink = True
+            Next
+        Next
+        Assert.True(ink, "no note text at the foot of the report")
+    End Sub
+End Module
