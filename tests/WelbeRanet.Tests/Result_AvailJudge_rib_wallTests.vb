@@ -15,4 +15,9 @@ Public Class Result_AvailJudge_rib_wallTests
     Sub Print_PutsTwelveRowsOnPageOneAndTheRestOnPageTwo()
         ShowWallResult(Of Result_AvailJudge_rib_wall)(6, 2, Sub(f) Assert.Equal(2, PrintedPages(f, f.PrintToolStripMenuItem)))
     End Sub
+
+    <Fact>
+    Sub Calculate_FiftyFloorsOfFivePanes_ShowsTheWholeReport()
+        ShowTallWallResult(Of Result_AvailJudge_rib_wall)(6, Sub(f) AssertWholeReportShown(f, f.AvailJudgePictureBox))
+    End Sub
 End Class
