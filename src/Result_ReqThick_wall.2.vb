@@ -1569,6 +1569,14 @@ Partial Public Class Result_ReqThick_wall
 
         ' The width is always the fixed PicBox_W, and the height comes from the notes just drawn.
         ReqThickPictureBox.Size = New Size(PicBox_W, PicBox_bottom)
+
+        ' A report taller than the box it started from is drawn again at the new size.
+        If bmp.Width < PicBox_W Or bmp.Height < PicBox_bottom Then
+            g.Dispose()
+            bmp.Dispose()
+            Result_display()
+            Exit Sub
+        End If
         ' The Graphics is released before the bitmap is handed over. The bitmap then lives on as
         ' the box's image.
         g.Dispose()
