@@ -1662,6 +1662,14 @@ Partial Public Class Result_ReqThick_rib_wall
         ' from this size.
         ReqThickPictureBox.Size = New Size(PicBox_W, PicBox_bottom)
 
+        ' A report taller than the box it started from is drawn again at the new size.
+        If Bmp.Width < PicBox_W Or Bmp.Height < PicBox_bottom Then
+            Gr.Dispose()
+            Bmp.Dispose()
+            Result_display()
+            Exit Sub
+        End If
+
         ' Gr is released before the bitmap is handed over. Bmp stays alive as the picture box's
         ' Image.
         Gr.Dispose()
