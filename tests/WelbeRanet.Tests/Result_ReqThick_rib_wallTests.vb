@@ -14,4 +14,9 @@ Public Class Result_ReqThick_rib_wallTests
     Sub Print_PutsTwelveRowsOnPageOneAndTheRestOnPageTwo()
         ShowWallResult(Of Result_ReqThick_rib_wall)(6, 0, Sub(f) Assert.Equal(2, PrintedPages(f, f.PrintToolStripMenuItem)))
     End Sub
+
+    <Fact>
+    Sub Calculate_SixtyFloorsOfFivePanes_ShowsTheWholeReport()
+        ShowSixtyFloorResult(Of Result_ReqThick_rib_wall)(6, 0, Sub(f) AssertReportNotCut(f.ReqThickPictureBox, f.ClipPictureBox))
+    End Sub
 End Class
