@@ -24,6 +24,12 @@ Public Class Result_AvailJudge_DPG_wallTests
     End Sub
 
     <Fact>
+    Sub PlusEdition_SixtyFloorsOfFivePanes_ShowsTheWholeReport()
+        ShowSixtyFloorResult(Of Result_AvailJudge_DPG_wall)(3, 2, Sub(f) AssertReportNotCut(f.AvailJudgePictureBox, f.ClipPictureBox), AddressOf PlusEdition)
+        IO.File.Delete("DG_file1.dat")
+    End Sub
+
+    <Fact>
     Sub PlusEdition_Print_PutsTwelveRowsOnPageOneAndTheRestOnPageTwo()
         ShowWallResult(Of Result_AvailJudge_DPG_wall)(3, 2, Sub(f) Assert.Equal(2, PrintedPages(f, f.PrintToolStripMenuItem)), AddressOf PlusEdition)
         IO.File.Delete("DG_file1.dat")
