@@ -52,7 +52,7 @@ Partial Public Class Result_ReqThick_rib
 
         ' Only the result step uses LightBlue and a flat right edge at W.
         g.FillPolygon(New SolidBrush(Color.LightBlue), New Point() {New Point(CInt(Flow_X7), 0), New Point(CInt(W), 0), New Point(CInt(W), CInt(Flow_Yst)), New Point(CInt(Flow_X7), CInt(Flow_Yst)), New Point(CInt(Flow_X8), CInt(H / 2))})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(CInt(Flow_X7), 0), New Point(CInt(W), 0), New Point(CInt(W), CInt(Flow_Yst)), New Point(CInt(Flow_X7), CInt(Flow_Yst)), New Point(CInt(Flow_X8), CInt(H / 2))})
+        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(CInt(Flow_X7), 0), New Point(CInt(W - 1), 0), New Point(CInt(W - 1), CInt(Flow_Yst)), New Point(CInt(Flow_X7), CInt(Flow_Yst)), New Point(CInt(Flow_X8), CInt(H / 2))})
 
         ' Labels are centred between the left notch and the right tip, e.g. (9 + 276.25) / 2 =
         ' 142.625 across and 17.5 down.

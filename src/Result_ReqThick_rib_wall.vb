@@ -48,7 +48,7 @@ Partial Public Class Result_ReqThick_rib_wall
         g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(x31, 0), New Point(x41, 0), New Point(x42, DrawHeight / 2), New Point(x41, y1), New Point(x31, y1), New Point(x32, DrawHeight / 2)})
         '*** 4回目 結果
         g.FillPolygon(New SolidBrush(Color.LightBlue), New Point() {New Point(x41, 0), New Point(DrawWidth, 0), New Point(DrawWidth, y1), New Point(x41, y1), New Point(x42, DrawHeight / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(x41, 0), New Point(DrawWidth, 0), New Point(DrawWidth, y1), New Point(x41, y1), New Point(x42, DrawHeight / 2)})
+        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(x41, 0), New Point(DrawWidth - 1, 0), New Point(DrawWidth - 1, y1), New Point(x41, y1), New Point(x42, DrawHeight / 2)})
 
         ' Labels are drawn after every shape so no fill covers them. Each is centered between its
         ' step's notch and tip, e.g. (9 + 296.25) / 2 ≈ 152.6 for the first.

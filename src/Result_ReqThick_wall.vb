@@ -69,7 +69,7 @@ Partial Public Class Result_ReqThick_wall
         g.FillPolygon(New SolidBrush(Color.LightBlue), New Point() {
                       New Point(Y4, 0), New Point(pic_L, 0), New Point(pic_L, Y5), New Point(Y4, Y5), New Point(Y4_X, pic_W / 2)})
         g.DrawPolygon(New Pen(Color.Black), New Point() {
-                      New Point(Y4, 0), New Point(pic_L, 0), New Point(pic_L, Y5), New Point(Y4, Y5), New Point(Y4_X, pic_W / 2)})
+                      New Point(Y4, 0), New Point(pic_L - 1, 0), New Point(pic_L - 1, Y5), New Point(Y4, Y5), New Point(Y4_X, pic_W / 2)})
 
         'フロー文字の描画
         g.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", New System.Drawing.Font(font_name, font_size), Brushes.Gray, (Y1_X + Y2_X) / 2, (0 + Y5) / 2, sf)

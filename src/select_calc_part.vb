@@ -91,7 +91,7 @@ Public Class select_calc_part
         ' 矢印を描く 
         g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(CInt(X(6)), 0), New Point(CInt(IMG_W), 0), New Point(CInt(IMG_W), CInt(Yh)), New Point(CInt(X(6)), CInt(Yh)), New Point(CInt(X(7)), CInt(IMG_H / 2))})
         ' 矢印の輪郭を描く 
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(CInt(X(6)), 0), New Point(CInt(IMG_W), 0), New Point(CInt(IMG_W), CInt(Yh)), New Point(CInt(X(6)), CInt(Yh)), New Point(CInt(X(7)), CInt(IMG_H / 2))})
+        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(CInt(X(6)), 0), New Point(CInt(IMG_W - 1), 0), New Point(CInt(IMG_W - 1), CInt(Yh)), New Point(CInt(X(6)), CInt(Yh)), New Point(CInt(X(7)), CInt(IMG_H / 2))})
 
         ' The first step is black and the later ones are gray, marking this screen as the current
         ' step. Each label is centred between its shape's tip and the previous tip.

@@ -78,7 +78,7 @@ Partial Public Class set_calc_condition
 		 new Point(x7, ht / 2)})
 		' 縁取り状態４
 		g.DrawPolygon(New Pen(Color.Black), New Point() _
-		{new Point(x6, 0), new Point(wd, 0), new Point(wd, y), new Point(x6, y), _
+		{new Point(x6, 0), new Point(wd - 1, 0), new Point(wd - 1, y), new Point(x6, y), _
 		 new Point(x7, ht / 2)})
 
 		'------------------------------

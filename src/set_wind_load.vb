@@ -66,7 +66,7 @@ Public Class set_wind_load
 
         'flow_form 4
         g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(X3, 0), New Point(wide, 0), New Point(wide, Y_G), New Point(X3, Y_G), New Point(X3D, flow_hi / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(X3, 0), New Point(wide, 0), New Point(wide, Y_G), New Point(X3, Y_G), New Point(X3D, flow_hi / 2)})
+        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(X3, 0), New Point(wide - 1, 0), New Point(wide - 1, Y_G), New Point(X3, Y_G), New Point(X3D, flow_hi / 2)})
 
 
         ''文字挿入
