@@ -143,8 +143,6 @@ Partial Public Class Result_AvailJudge_EPG_PFG
 		Dim strFilePath As String
 		
 		strFilePath = SaveFileDialog1.FileName
-		'++++++++++++++++++++++++++++++++++(2A)
-		System.IO.File.Delete(SaveFileDialog1.FileName)
 		
 		'++++++++++++++++++++++++++++++++++(3) 作図領域(タイトル8よりも下)の内容をクリップボードにコピー（地形・配置図)
 		'++++++++++++++++++++++++++++++++++(3A)
@@ -152,6 +150,8 @@ Partial Public Class Result_AvailJudge_EPG_PFG
 		'++++++++++++++++++++++++++++++++++(3B)
 		Dim Data As IDataObject
 		Data = Clipboard.GetDataObject
+		'++++++++++++++++++++++++++++++++++(2A)
+		System.IO.File.Delete(SaveFileDialog1.FileName)
 		
 		' The image goes through the clipboard to come back as a Bitmap, so saving also replaces
 		' whatever the user had on the clipboard. If no bitmap format is found, the image

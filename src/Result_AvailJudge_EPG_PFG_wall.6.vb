@@ -127,13 +127,12 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
         Dim txtFilePath As String
         txtFilePath = sf.FileName
 
-        '削除する
-        System.IO.File.Delete(sf.FileName)
-
         ' The picture goes onto the clipboard and is read back as a Bitmap before saving, so the
         ' clipboard keeps the picture after a save as well.
         Clipboard.SetDataObject(ClipPictureBox.Image, True)
         Data = Clipboard.GetDataObject()
+        '削除する
+        System.IO.File.Delete(sf.FileName)
         ' If the clipboard offers no Bitmap format, the picture handed to it is saved instead.
         If Data.GetDataPresent(DataFormats.Bitmap) Then
             Buff = CType(Data.GetData(DataFormats.Bitmap, True), Image)

@@ -108,15 +108,15 @@ Partial Public Class Result_AvailJudge_Top
 		sfd.Dispose()
 
 		Dim fname As String = sfd.FileName
-		' The user already confirmed any overwrite through OverwritePrompt, and File.Delete does
-		' nothing when the file does not exist.
-		System.IO.File.Delete(sfd.FileName)
 
 		'クリップボードへ貼付
 		Clipboard.SetDataObject(ClipPictureBox.Image, True)
 
 		'PictureBoxの画像をbmpとして保存する
 		Dim data As IDataObject = Clipboard.GetDataObject()
+		' The user already confirmed any overwrite through OverwritePrompt, and File.Delete does
+		' nothing when the file does not exist.
+		System.IO.File.Delete(sfd.FileName)
 
 		' ビットマップ形式かどうか
 		If data.GetDataPresent(DataFormats.Bitmap) Then

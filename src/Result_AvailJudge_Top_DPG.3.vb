@@ -99,16 +99,16 @@ Partial Public Class Result_AvailJudge_Top_DPG
         sfd.Dispose()
 
         Dim file_name0 As String = sfd.FileName
-        ' OverwritePrompt has already confirmed any replacement, so an existing file at the chosen
-        ' path is removed before the new bitmap is written. File.Delete does nothing if the file
-        ' is absent.
-        System.IO.File.Delete(sfd.FileName)
 
         ' The image goes through the clipboard, which replaces what the user had copied. True
         ' keeps it there after the program closes.
         Windows.Forms.Clipboard.SetDataObject(ClipPictureBox.Image, True)
 
         Dim d As IDataObject = Windows.Forms.Clipboard.GetDataObject()
+        ' OverwritePrompt has already confirmed any replacement, so an existing file at the chosen
+        ' path is removed before the new bitmap is written. File.Delete does nothing if the file
+        ' is absent.
+        System.IO.File.Delete(sfd.FileName)
         ' If the clipboard gives no bitmap back, the image handed to it is saved instead.
         If d.GetDataPresent(DataFormats.Bitmap) Then
             Dim ret_img As Image = CType(d.GetData(DataFormats.Bitmap, True), Image)

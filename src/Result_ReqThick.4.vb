@@ -106,14 +106,14 @@ Partial Public Class Result_ReqThick
 
         'ファイル名抽出
         Dim fileName As String = f.FileName
-        'ファイル名抽出後ファイルは削除
-        System.IO.File.Delete(f.FileName)
 
         ''クリップボードコピー
         Clipboard.SetDataObject(ClipPictureBox.Image, True)
 
         'クリップボードに張り付け
         Dim iData As IDataObject = Clipboard.GetDataObject()
+        'ファイル名抽出後ファイルは削除
+        System.IO.File.Delete(f.FileName)
 
         'データが図の場合のみ処理
         If iData.GetDataPresent(DataFormats.Bitmap) Then

@@ -91,9 +91,6 @@ Partial Public Class Result_ReqArea_wall
         'オブジェクトが不要になったときはDisposeメソッドを呼ぶ
         cd.Dispose()
 
-        ' The overwrite was already confirmed in the dialog, so the old file is removed first.
-        ' File.Delete does not throw when no file exists.
-        File.Delete(cd.FileName)                 '元ファイルを削除
         'クリップボードにコピー
         Clipboard.SetDataObject(ClipPictureBox.Image, True)
 
@@ -103,6 +100,9 @@ Partial Public Class Result_ReqArea_wall
         Dim img As Image
         '作り出された新しいオブジェクトを、クリップボードから取得し格納
         data = Clipboard.GetDataObject()
+        ' The overwrite was already confirmed in the dialog, so the old file is removed first.
+        ' File.Delete does not throw when no file exists.
+        File.Delete(cd.FileName)                 '元ファイルを削除
         'IDataObjectがビットマップかどうか調べる
         If data.GetDataPresent(DataFormats.Bitmap) Then
             'Bitmap形式で取得
