@@ -25,7 +25,7 @@ Public Class Result_AvailJudge_DPG_wallTests
 
     <Fact>
     Sub PlusEdition_SixtyFloorsOfFivePanes_ShowsTheWholeReport()
-        ShowSixtyFloorResult(Of Result_AvailJudge_DPG_wall)(3, 2, Sub(f) AssertReportNotCut(f.AvailJudgePictureBox, f.ClipPictureBox), AddressOf PlusEdition)
+        ShowWallResult(Of Result_AvailJudge_DPG_wall)(3, 2, Sub(f) AssertReportNotCut(f.AvailJudgePictureBox, f.ClipPictureBox), AddressOf PlusEdition, 60, 5)
         IO.File.Delete("DG_file1.dat")
     End Sub
 

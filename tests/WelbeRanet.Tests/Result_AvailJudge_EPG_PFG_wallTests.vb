@@ -32,61 +32,8 @@ Public Class Result_AvailJudge_EPG_PFG_wallTests
     End Sub
 
     <Fact>
-    Sub PlusEdition_HundredFloorsThreePanes_DrawsTheWholeReport()
-        ' H 300, floors 1〜100 of 3 m, three panes: 300 rows, a report taller than the box's first
-        ' 20000 pixels; the bitmap must cover all of it, down to the last note line.
-        Dim failure As Exception = Nothing, shown As Boolean
-        WithProgram(Sub(intro)
-                        PlusEdition()
-                        Using part As New select_calc_part
-                            part.Show()
-                            part.CalcPart1RadioButton.Checked = True
-                            WhenShown(Of set_wind_load)(
-                                Sub(wl)
-                                    wl.TxtInput0.Text = "300"
-                                    wl.TxtInput1.Text = "20"
-                                    WhenShown(Of Set_glass_top_height)(Sub(h)
-                                                                           h.Flr1tTextBox.Text = "100"
-                                                                           h.Kaidaka1TextBox.Text = "3"
-                                                                           h.OKButton.PerformClick()
-                                                                       End Sub)
-                                    wl.WallGlassHButton.PerformClick()
-                                    WhenShown(Of set_calc_condition)(
-                                        Sub(scc)
-                                            scc.SuppMethod4RadioButton.Checked = True
-                                            scc.CalCont2RadioButton.Checked = True
-                                            For Each b In {scc.GlassSpec11Button, scc.GlassSpec12Button, scc.GlassSpec13Button}
-                                                WhenShown(Of set_glass_spec)(Sub(g)
-                                                                                 g.CalcCheckBox.Checked = True
-                                                                                 g.GlassWTextBox.Text = "1500"
-                                                                                 g.GlassHTextBox.Text = "2000"
-                                                                                 g.SetGlassOKButton.PerformClick()
-                                                                                 If g.Visible Then g.Close()
-                                                                             End Sub)
-                                                b.PerformClick()
-                                            Next
-                                            WhenShown(Of Result_AvailJudge_EPG_PFG_wall)(Sub(f)
-                                                                                             shown = True
-                                                                                             Try
-                                                                                                 Assert.Equal(300, RowCount(f, "cj"))
-                                                                                                 Assert.True(f.AvailJudgePictureBox.Height > 20000)
-                                                                                                 Assert.Equal(f.AvailJudgePictureBox.Size, f.AvailJudgePictureBox.Image.Size)
-                                                                                             Catch ex As Exception
-                                                                                                 failure = ex
-                                                                                             End Try
-                                                                                             f.Close()
-                                                                                         End Sub)
-                                            scc.SetCalcCalcButton.PerformClick()
-                                            scc.Close()
-                                        End Sub)
-                                    wl.SetWLNextButton.PerformClick()
-                                    wl.Close()
-                                End Sub)
-                            part.SelectPartOKButton.PerformClick()
-                        End Using
-                    End Sub)
+    Sub PlusEdition_SixtyFloorsOfFivePanes_ShowsTheWholeReport()
+        ShowWallResult(Of Result_AvailJudge_EPG_PFG_wall)(4, 2, Sub(f) AssertReportNotCut(f.AvailJudgePictureBox, f.ClipPictureBox), AddressOf PlusEdition, 60, 5)
         IO.File.Delete("Dg_file3.dat")
-        If failure IsNot Nothing Then Throw failure
-        Assert.True(shown)
     End Sub
 End Class

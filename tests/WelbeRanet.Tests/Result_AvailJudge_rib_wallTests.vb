@@ -17,7 +17,7 @@ Public Class Result_AvailJudge_rib_wallTests
     End Sub
 
     <Fact>
-    Sub Calculate_FiftyFloorsOfFivePanes_ShowsTheWholeReport()
-        ShowTallWallResult(Of Result_AvailJudge_rib_wall)(6, Sub(f) AssertWholeReportShown(f, f.AvailJudgePictureBox))
+    Sub Calculate_SixtyFloorsOfFivePanes_ShowsTheWholeReport()
+        ShowWallResult(Of Result_AvailJudge_rib_wall)(6, 2, Sub(f) AssertReportNotCut(f.AvailJudgePictureBox), floors:=60, panes:=5)
     End Sub
 End Class

@@ -23,28 +23,15 @@ Public Class Result_ReqArea_wallTests
     End Sub
 
     <Fact>
-    Sub Calculate_HundredFloorsOfThreePanes_ShowsTheWholeSheet()
-        ' 100 floors x 3 panes give 300 rows, a sheet 540 + 90 x 300 = 27540 px tall: taller than
-        ' the 20000 px box the form opens with.
-        ShowReqArea("100", Sub(scc, spec)
-                               For Each b In {scc.GlassSpec11Button, scc.GlassSpec12Button, scc.GlassSpec13Button}
-                                   spec(Nothing)
-                                   b.PerformClick()
-                               Next
-                           End Sub,
-            Sub(f)
-                Assert.Equal(300, RowCount(f, "ca"))
-                Assert.Equal(27540, f.ReqAreaPictureBox.Height)
-                Assert.Equal(f.ReqAreaPictureBox.Size, f.ReqAreaPictureBox.Image.Size)
-                Assert.Equal(f.ClipPictureBox.Size, f.ClipPictureBox.Image.Size)
-            End Sub)
+    Sub Calculate_SixtyFloorsOfFivePanes_ShowsTheWholeSheet()
+        ShowWallResult(Of Result_ReqArea_wall)(0, 1, Sub(f) AssertReportNotCut(f.ReqAreaPictureBox, f.ClipPictureBox), floors:=60, panes:=5)
     End Sub
 
     <Fact>
     Sub Calculate_ThreePanesWithTwoAirGaps_DrawsNothingRightOfTheGlassTable()
         ' A three-pane glass with air gaps (A) on both sides is set under ガラス使用可否判定, which
         ' allows it, copied, and pasted as glass 2 under 使用可能面積.
-        ShowReqArea("3", Sub(scc, spec)
+        ShowReqArea(Sub(scc, spec)
                              scc.CalCont2RadioButton.Checked = True
                              spec(Sub(g)
                                       g.KindComboBox2.SelectedIndex = g.KindComboBox1.SelectedIndex
@@ -83,11 +70,11 @@ Public Class Result_ReqArea_wallTests
     End Sub
 
     ''' <summary>
-    ''' The user's way to 帳壁's 使用可能面積 (4辺支持): H 30, b 20, floors 1 to the given top floor
-    ''' of 3 m, then setUp picks the glass in set_calc_condition; spec(fill) answers the next
-    ''' set_glass_spec (1500 x 2000, then fill) before 計算 opens the report.
+    ''' The user's way to 帳壁's 使用可能面積 (4辺支持): H 30, b 20, floors 1〜3 of 3 m, then setUp
+    ''' picks the glass in set_calc_condition; spec(fill) answers the next set_glass_spec (1500 x
+    ''' 2000, then fill) before 計算 opens the report.
     ''' </summary>
-    Private Sub ShowReqArea(floors As String, setUp As Action(Of set_calc_condition, Action(Of Action(Of set_glass_spec))),
+    Private Sub ShowReqArea(setUp As Action(Of set_calc_condition, Action(Of Action(Of set_glass_spec))),
                             act As Action(Of Result_ReqArea_wall))
         Dim failure As Exception = Nothing
         Dim shown As Boolean
@@ -122,7 +109,7 @@ Public Class Result_ReqArea_wallTests
                                 wl.TxtInput0.Text = "30"
                                 wl.TxtInput1.Text = "20"
                                 WhenShown(Of Set_glass_top_height)(Sub(h) guard(Sub()
-                                                                                   h.Flr1tTextBox.Text = floors
+                                                                                   h.Flr1tTextBox.Text = "3"
                                                                                    h.Kaidaka1TextBox.Text = "3"
                                                                                    h.OKButton.PerformClick()
                                                                                End Sub))

@@ -16,10 +16,10 @@ Public Class Result_ReqThick_BM_wallTests
     End Sub
 
     ''' <summary>
-    ''' 帳壁 (H 30, b 20, floors 1〜top of 3 m) with バックマリオン and 必要板厚; panes are
+    ''' 帳壁 (H 30, b 20, floor 1 of 3 m) with バックマリオン and 必要板厚; panes are
     ''' "width,height,kind" entered on glass buttons 1.. ; act sees the open result form.
     ''' </summary>
-    Private Shared Sub ShowBackMullion(top As String, panes As String(), act As Action(Of Result_ReqThick_BM_wall))
+    Private Shared Sub ShowBackMullion(panes As String(), act As Action(Of Result_ReqThick_BM_wall))
         Dim failure As Exception = Nothing
         Dim guard = Sub(a As Action)
                         Try
@@ -37,7 +37,7 @@ Public Class Result_ReqThick_BM_wallTests
                                 wl.TxtInput0.Text = "30"
                                 wl.TxtInput1.Text = "20"
                                 WhenShown(Of Set_glass_top_height)(Sub(h) guard(Sub()
-                                    h.Flr1tTextBox.Text = top
+                                    h.Flr1tTextBox.Text = "1"
                                     h.Kaidaka1TextBox.Text = "3"
                                     h.OKButton.PerformClick()
                                 End Sub))
@@ -79,7 +79,7 @@ Public Class Result_ReqThick_BM_wallTests
     Sub Print_ShowsCrossesForTheAllowableLoadsOfASinglePaneWithNoThicknessFound()
         ' Figured glass 1500 x 2000 finds no thickness in any case: every thickness and every
         ' allowable load of the row prints ××, the positive case's as well.
-        ShowBackMullion("1", {"1500,2000,型　板"},
+        ShowBackMullion({"1500,2000,型　板"},
             Sub(f)
                 Assert.Equal(0, Program.CalThickFlag(0, 0, 0, 0))
                 Assert.Equal(1, PrintedPages(f, f.PrintToolStripMenuItem))
@@ -91,17 +91,7 @@ Public Class Result_ReqThick_BM_wallTests
     End Sub
 
     <Fact>
-    Sub Calculate_ShowsTheWholeSheetOfATallReport()
-        ' Floors 1〜100 with three panes give 300 rows, a sheet taller than the 20000-pixel box it
-        ' is first drawn for.
-        ShowBackMullion("100", {"1500,2000,フロート", "1500,1100,フロート", "1000,1000,フロート"},
-            Sub(f)
-                Assert.Equal(300, RowCount(f, "ct"))
-                Dim box = f.ReqThickPictureBox
-                Assert.True(box.Height > 20000, "sheet height " & box.Height)
-                Assert.True(box.Image.Height >= box.Height, "image " & box.Image.Height & " for a sheet of " & box.Height)
-                ' The light grey fill reaches the last note line.
-                Assert.Equal(Color.FromArgb(255, 242, 242, 242), DirectCast(box.Image, Bitmap).GetPixel(box.Width - 2, box.Height - 2))
-            End Sub)
+    Sub Calculate_SixtyFloorsOfFivePanes_ShowsTheWholeSheet()
+        ShowWallResult(Of Result_ReqThick_BM_wall)(7, 0, Sub(f) AssertReportNotCut(f.ReqThickPictureBox, f.ClipPictureBox), floors:=60, panes:=5)
     End Sub
 End Class

@@ -17,6 +17,6 @@ Public Class Result_ReqThick_rib_wallTests
 
     <Fact>
     Sub Calculate_SixtyFloorsOfFivePanes_ShowsTheWholeReport()
-        ShowSixtyFloorResult(Of Result_ReqThick_rib_wall)(6, 0, Sub(f) AssertReportNotCut(f.ReqThickPictureBox, f.ClipPictureBox))
+        ShowWallResult(Of Result_ReqThick_rib_wall)(6, 0, Sub(f) AssertReportNotCut(f.ReqThickPictureBox, f.ClipPictureBox), floors:=60, panes:=5)
     End Sub
 End Class

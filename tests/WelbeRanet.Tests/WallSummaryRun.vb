@@ -13,8 +13,10 @@ Friend Module WallSummaryRun
     ''' <summary>
     ''' Runs the path with the given support and calculation content; act sees the open result form.
     ''' edition, if given, runs first behind the edition check (plus-edition flags and tables).
+    ''' floors and panes, if given, make a taller building (H = 3 m a floor) with up to five panes.
     ''' </summary>
-    Sub ShowWallResult(Of T As Form)(suppMethod As Integer, calcContent As Integer, act As Action(Of T), Optional edition As Action = Nothing)
+    Sub ShowWallResult(Of T As Form)(suppMethod As Integer, calcContent As Integer, act As Action(Of T), Optional edition As Action = Nothing,
+                                     Optional floors As Integer = 10, Optional panes As Integer = 2)
         Dim failure As Exception = Nothing
         Dim shown As Boolean
         ' Exceptions inside the nested dialogs are kept and thrown once every dialog has closed.
@@ -34,15 +36,15 @@ Friend Module WallSummaryRun
                     WhenShown(Of set_wind_load)(
                         Sub(wl) guard(
                             Sub()
-                                wl.TxtInput0.Text = "30"
+                                wl.TxtInput0.Text = CStr(floors * 3)
                                 wl.TxtInput1.Text = "20"
                                 WhenShown(Of Set_glass_top_height)(Sub(h) guard(Sub()
-                                                                                   h.Flr1tTextBox.Text = "10"
+                                                                                   h.Flr1tTextBox.Text = CStr(floors)
                                                                                    h.Kaidaka1TextBox.Text = "3"
                                                                                    h.OKButton.PerformClick()
                                                                                End Sub))
                                 wl.WallGlassHButton.PerformClick()
-                                WhenShown(Of set_calc_condition)(Sub(scc) guard(Sub() SetConditionAndCalculate(scc, suppMethod, calcContent, act, guard, shown)))
+                                WhenShown(Of set_calc_condition)(Sub(scc) guard(Sub() SetConditionAndCalculate(scc, suppMethod, calcContent, panes, act, guard, shown)))
                                 wl.SetWLNextButton.PerformClick()
                                 wl.Close()
                             End Sub))
@@ -53,12 +55,14 @@ Friend Module WallSummaryRun
         Assert.True(shown, GetType(T).Name & " did not open")
     End Sub
 
-    Private Sub SetConditionAndCalculate(Of T As Form)(scc As set_calc_condition, suppMethod As Integer, calcContent As Integer,
+    Private Sub SetConditionAndCalculate(Of T As Form)(scc As set_calc_condition, suppMethod As Integer, calcContent As Integer, panes As Integer,
                                                        act As Action(Of T), guard As Action(Of Action), ByRef shown As Boolean)
         Dim opened As Boolean
         CType(scc.Controls.Find("SuppMethod" & suppMethod & "RadioButton", True)(0), RadioButton).Checked = True
         CType(scc.Controls.Find("CalCont" & calcContent & "RadioButton", True)(0), RadioButton).Checked = True
-        For Each pane In {New With {.Button = scc.GlassSpec11Button, .H = "2000"}, New With {.Button = scc.GlassSpec12Button, .H = "1100"}}
+        For Each pane In {New With {.Button = scc.GlassSpec11Button, .H = "2000"}, New With {.Button = scc.GlassSpec12Button, .H = "1100"},
+                          New With {.Button = scc.GlassSpec13Button, .H = "1500"}, New With {.Button = scc.GlassSpec14Button, .H = "1800"},
+                          New With {.Button = scc.GlassSpec15Button, .H = "1200"}}.Take(panes)
             Dim h = pane.H
             WhenShown(Of set_glass_spec)(Sub(g) guard(Sub()
                                                           g.CalcCheckBox.Checked = True
@@ -131,4 +135,24 @@ Friend Module WallSummaryRun
         End Using
         Return pages
     End Function
+
+    ''' <summary>
+    ''' Each box is sized to its report; its bitmap must cover the box, with the notes drawn at the
+    ''' report's foot on it.
+    ''' </summary>
+    Sub AssertReportNotCut(ParamArray boxes As PictureBox())
+        For Each box In boxes
+            Assert.True(box.Height > 20000, box.Name & " height " & box.Height)
+            Dim bmp = CType(box.Image, Bitmap)
+            Assert.True(bmp.Height >= box.Height, box.Name & " bitmap " & bmp.Size.ToString() & " box " & box.Size.ToString())
+            Dim ink As Boolean
+            For y = box.Height - 60 To box.Height - 1
+                For x = 0 To 600
+                    Dim c = bmp.GetPixel(x, y)
+                    If c.A > 0 AndAlso c.R < 128 Then ink = True
+                Next
+            Next
+            Assert.True(ink, box.Name & ": no note text at the foot of the report")
+        Next
+    End Sub
 End Module
