@@ -1,0 +1,157 @@
+Imports System.Drawing.Printing
+Imports System.Reflection
+
+''' <summary>
+''' 帳壁 (H 30, b 20, floors 1〜floors of 3 m) → set_calc_condition with the given support, 使用可否判定
+''' and the given panes → 計算 opens Result_AvailJudge_wall.
+''' </summary>
+Friend Module AvailJudgeWallRun
+    Sub Show(siji As Integer, floors As String, panes As Action(Of set_glass_spec)(), act As Action(Of Result_AvailJudge_wall))
+        Dim failure As Exception = Nothing
+        Dim ran As Boolean
+        Dim guard = Sub(a As Action)
+                        Try
+                            a()
+                        Catch ex As Exception
+                            If failure Is Nothing Then failure = ex
+                        End Try
+                    End Sub
+        WithProgram(
+            Sub(intro)
+                WhenShown(Of set_calc_condition)(Sub(scc) guard(
+                    Sub()
+                        CType(scc.Controls.Find("SuppMethod" & siji & "RadioButton", True)(0), RadioButton).Checked = True
+                        CType(scc.Controls.Find("CalCont2RadioButton", True)(0), RadioButton).Checked = True
+                        For n = 0 To panes.Length - 1
+                            Dim fill = panes(n)
+                            WhenShown(Of set_glass_spec)(Sub(gs) guard(Sub()
+                                                                            gs.CalcCheckBox.Checked = True
+                                                                            fill(gs)
+                                                                            gs.SetGlassOKButton.PerformClick()
+                                                                            If gs.Visible Then gs.Close()
+                                                                        End Sub))
+                            CType(scc.Controls.Find("GlassSpec1" & (n + 1) & "Button", True)(0), Button).PerformClick()
+                        Next
+                        WhenShown(Of Result_AvailJudge_wall)(Sub(f)
+                                                                 ran = True
+                                                                 guard(Sub() act(f))
+                                                                 f.Close()
+                                                             End Sub)
+                        scc.SetCalcCalcButton.PerformClick()
+                        scc.Close()
+                    End Sub))
+                WhenShown(Of set_wind_load)(Sub(wl) guard(
+                    Sub()
+                        wl.TxtInput0.Text = "30"
+                        wl.TxtInput1.Text = "20"
+                        WhenShown(Of Set_glass_top_height)(Sub(h) guard(Sub()
+                                                                           h.Flr1tTextBox.Text = floors
+                                                                           h.Kaidaka1TextBox.Text = "3"
+                                                                           h.OKButton.PerformClick()
+                                                                       End Sub))
+                        wl.WallGlassHButton.PerformClick()
+                        wl.SetWLNextButton.PerformClick()
+                        wl.Close()
+                    End Sub))
+                Using part As New select_calc_part
+                    part.Show()
+                    part.CalcPart1RadioButton.Checked = True
+                    part.SelectPartOKButton.PerformClick()
+                End Using
+            End Sub)
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+        Assert.True(ran, "Result_AvailJudge_wall did not open")
+    End Sub
+
+    ''' <summary>A pane of 1500 x 2000: layer thickness indexes, then the gap kinds (1 L, 2 A, 3 V) between them.</summary>
+    Function Wall_pane(thick As Integer(), gaps As Integer()) As Action(Of set_glass_spec)
+        Return Sub(gs)
+                   gs.GlassWTextBox.Text = "1500"
+                   gs.GlassHTextBox.Text = "2000"
+                   For n = 0 To thick.Length - 1
+                       CType(gs.Controls.Find("KindComboBox" & (n + 1), True)(0), ComboBox).SelectedIndex = 0
+                       CType(gs.Controls.Find("GlassThickComboBox" & (n + 1), True)(0), ComboBox).SelectedIndex = thick(n)
+                   Next
+                   For n = 1 To thick.Length - 1
+                       CType(gs.Controls.Find("GapKind" & n & "ComboBox", True)(0), ComboBox).SelectedIndex = gaps(n - 1)
+                       gs.Controls.Find("GapThickTextBox" & n, True)(0).Text = "6"
+                   Next
+               End Sub
+    End Function
+
+    ''' <summary>Page 1 as pd_PrintPage draws it (all pages are drawn, as a print job does), on a white A4 bitmap.</summary>
+    Function PrintedPage1(f As Result_AvailJudge_wall) As Bitmap
+        Dim printPage = CType([Delegate].CreateDelegate(GetType(PrintPageEventHandler), f,
+            f.GetType().GetMethod("pd_PrintPage", BindingFlags.NonPublic Or BindingFlags.Instance)), PrintPageEventHandler)
+        Dim bmp As New Bitmap(827, 1169)
+        Dim page1 As Bitmap = Nothing
+        Using g = Graphics.FromImage(bmp)
+            Dim e As PrintPageEventArgs
+            Dim pages As Integer
+            Do
+                g.Clear(Color.White)
+                e = New PrintPageEventArgs(g, New Rectangle(40, 40, 747, 1089), New Rectangle(0, 0, 827, 1169), Nothing)
+                printPage(f, e)
+                pages += 1
+                If pages = 1 Then page1 = CType(bmp.Clone(), Bitmap)
+            Loop While e.HasMorePages AndAlso pages < 10
+        End Using
+        bmp.Dispose()
+        Return page1
+    End Function
+
+    ''' <summary>
+    ''' Columns right of the glass table's right rule in rows top..bottom that hold ink: the rule is the
+    ''' rightmost column that is dark down the whole band.
+    ''' </summary>
+    Function InkRightOfTable(bmp As Bitmap, top As Integer, bottom As Integer) As Integer
+        Dim dark = Function(x As Integer, y As Integer) bmp.GetPixel(x, y).R < 128
+        Dim rule As Integer = -1
+        For x = 0 To bmp.Width - 1
+            Dim n As Integer
+            n = 0
+            For y = top To bottom
+                If dark(x, y) Then n += 1
+            Next
+            If n = bottom - top + 1 Then rule = x
+        Next
+        Assert.True(rule > 0, "no table rule found")
+        Dim ink As Integer
+        For x = rule + 2 To Math.Min(rule + 60, bmp.Width - 1)
+            For y = top To bottom
+                If dark(x, y) Then ink += 1 : Exit For
+            Next
+        Next
+        Return ink
+    End Function
+End Module
+
+Public Class Result_AvailJudge_wallTests
+    <Fact>
+    Sub FourPanesWithAirThirdGap_StayInsideTheGlassTable()
+        ' 3辺支持, two floors, panes float 3 ×4 with gaps L-A-A and A-A-L: rows 1 to 4, each
+        ' laid out pane, gap, pane, gap, pane, gap, pane between the table's rules.
+        Show(1, "2", {Wall_pane({2, 2, 2, 2}, {1, 2, 2}), Wall_pane({2, 2, 2, 2}, {2, 2, 1})},
+            Sub(f)
+                Assert.Equal(4, RowCount(f, "cj"))
+                ' Screen and clipboard copy: rows of 50 from y 320; printed page 1: rows of 32 from y 249.8.
+                Assert.Equal(0, InkRightOfTable(CType(f.AvailJudgePictureBox.Image, Bitmap), 323, 517))
+                Assert.Equal(0, InkRightOfTable(CType(f.ClipPictureBox.Image, Bitmap), 323, 517))
+                Using page = PrintedPage1(f)
+                    Assert.Equal(0, InkRightOfTable(page, 252, 376))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub ThreeHundredRows_ShowTheLastRowsAndNotes()
+        ' 100 floors × 3 panes: the sheet runs past the box's first 20000 px.
+        Show(0, "100", {Wall_pane({2}, {}), Wall_pane({3}, {}), Wall_pane({4}, {})},
+            Sub(f)
+                Assert.Equal(300, RowCount(f, "cj"))
+                Assert.True(f.AvailJudgePictureBox.Height > 20000, "box " & f.AvailJudgePictureBox.Height)
+                Assert.True(f.AvailJudgePictureBox.Image.Height >= f.AvailJudgePictureBox.Height,
+                            "image " & f.AvailJudgePictureBox.Image.Height & " box " & f.AvailJudgePictureBox.Height)
+            End Sub)
+    End Sub
+End Class
