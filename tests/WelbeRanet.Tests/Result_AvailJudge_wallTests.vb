@@ -144,14 +144,7 @@ Public Class Result_AvailJudge_wallTests
     End Sub
 
     <Fact>
-    Sub ThreeHundredRows_ShowTheLastRowsAndNotes()
-        ' 100 floors × 3 panes: the sheet runs past the box's first 20000 px.
-        Show(0, "100", {Wall_pane({2}, {}), Wall_pane({3}, {}), Wall_pane({4}, {})},
-            Sub(f)
-                Assert.Equal(300, RowCount(f, "cj"))
-                Assert.True(f.AvailJudgePictureBox.Height > 20000, "box " & f.AvailJudgePictureBox.Height)
-                Assert.True(f.AvailJudgePictureBox.Image.Height >= f.AvailJudgePictureBox.Height,
-                            "image " & f.AvailJudgePictureBox.Image.Height & " box " & f.AvailJudgePictureBox.Height)
-            End Sub)
+    Sub Calculate_SixtyFloorsOfFivePanes_ShowsTheWholeReport()
+        ShowWallResult(Of Result_AvailJudge_wall)(0, 2, Sub(f) AssertReportNotCut(f.AvailJudgePictureBox, f.ClipPictureBox), floors:=60, panes:=5)
     End Sub
 End Class
