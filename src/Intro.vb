@@ -190,6 +190,10 @@ Public Class Intro
 
         IntroPictureBox.Image = Img
 
+    End Sub
+
+    Private Sub Intro_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+
         Panel1.Focus()
 
     End Sub

@@ -224,6 +224,10 @@ Partial Public Class Result_AvailJudge
         Result_display()
         Result_display_Clip()
 
+    End Sub
+
+    Private Sub Result_AvailJudge_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+
         ' Focusing the panel lets the mouse wheel scroll the 1600-pixel-high result image inside
         ' the 550-pixel-high panel.
         Panel1.Focus()

@@ -219,6 +219,10 @@ Partial Public Class Result_AvailJudge_BM_wall
         Call Result_display()
         Call Result_display_Clip()
 
+    End Sub
+
+    Private Sub Result_AvailJudge_BM_wall_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+
         ' Focus goes to the auto-scrolling panel so the mouse wheel and arrow keys scroll the
         ' 20000-pixel-tall result box straight away.
         Panel1.Focus()

@@ -231,6 +231,10 @@ Partial Public Class Result_AvailJudge_DPG
         Call Result_display_Clip()
 
 
+    End Sub
+
+    Private Sub Result_AvailJudge_DPG_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+
         Panel1.Focus()
     End Sub
 

@@ -230,6 +230,10 @@ Partial Public Class Result_AvailJudge_EPG_PFG
         Call Result_display()
         Call Result_display_Clip()
 
+    End Sub
+
+    Private Sub Result_AvailJudge_EPG_PFG_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+
         '修正2017/02/21
         Panel1.Focus()
 

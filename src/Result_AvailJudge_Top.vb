@@ -27,6 +27,10 @@ Partial Public Class Result_AvailJudge_Top
 
         Call Result_display_Clip()
 
+    End Sub
+
+    Private Sub Result_AvailJudge_Top_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+
         '2017/8/20 ---- 初期フォーカス設定
         Panel1.Focus()
 

@@ -230,6 +230,10 @@ Partial Public Class Result_AvailJudge_Top_DPG
         Call Result_display()           '計算結果表示
         Call Result_display_Clip()           'クリップボード用
 
+    End Sub
+
+    Private Sub Result_AvailJudge_Top_DPG_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+
         Panel1.Focus()  '2014/08/28
 
     End Sub
