@@ -192,4 +192,25 @@ Public Class Cal_stress_displaceTests
                    Assert.Equal("-", f.DpgValLbl1.Text)
                End Sub)
     End Sub
+
+    ''' <summary>
+    ''' PFG with three panes (a laminated pair, air, one pane), load → stress: the row-8 caption
+    ''' 長辺エッジ支持端部 has its stress beside it, as it has with one pane.
+    ''' </summary>
+    <Fact>
+    Sub PfgThreePanes_ShowTheLongEdgeSupportEndStress()
+        OnForm(Sub(f)
+                   SetPane(f, 5)
+                   f.Gap1ComboBox.SelectedIndex = 1
+                   f.Glass2ComboBox.SelectedIndex = 0
+                   f.Gap2ComboBox.SelectedIndex = 2
+                   f.GapT2TextBox.Text = "12"
+                   f.Glass3ComboBox.SelectedIndex = 0
+                   Calc(f, 0, "1000")
+                   Assert.Equal(2S, Program.Num_glass(0, 0))
+                   Assert.Equal("　長辺エッジ支持端部", f.EpfPfgLbl8.Text)
+                   Assert.True(f.EpfPfgValLbl6.Visible)
+                   Assert.Equal(Format(Program.EpgPfg_sd_EdgeL_Fix_End(0), Program.Format1), f.EpfPfgValLbl6.Text)
+               End Sub)
+    End Sub
 End Class
