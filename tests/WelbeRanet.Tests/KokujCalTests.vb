@@ -1,6 +1,6 @@
 ''' <summary>
 ''' KokujCal, the allowable pressure and area of the notification's formula, as set_calc_condition's
-''' 計算 reaches it for the rooftop screen wall's 使用可能面積 (Result_ReqArea).
+''' 計算 reaches it for the balcony railing's 使用可能面積 (Result_ReqArea, 4辺支持).
 ''' </summary>
 Public Class KokujCalTests
     ''' <summary>フロート 3 + フロート 3 laminated, 12 mm air, 型板 6: the figured ply (K1 0.6) governs.</summary>
@@ -17,7 +17,7 @@ Public Class KokujCalTests
                         GetType(Global.WelbeRa.net.KokujCal).TypeInitializer.Invoke(Nothing, Nothing)
                         Dim panes = {Spec_pane("1500", "1100"), Spec_pane("1500", "1100")}
                         panes(pane) = Triple
-                        Run_report(Of Result_ReqArea)(1, 0, 1, panes,
+                        Run_report(Of Result_ReqArea)(2, 0, 1, panes,
                             Sub(r)
                                 Assert.Equal(2S, Program.Num_glass(0, pane))
                                 For m = 0 To 4
