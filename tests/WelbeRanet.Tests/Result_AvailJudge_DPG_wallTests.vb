@@ -42,59 +42,10 @@ Public Class Result_AvailJudge_DPG_wallTests
     ''' </summary>
     <Fact>
     Sub PlusEdition_DoubleGlazing_FiguresLeaveTheRowNotesUncovered()
-        Dim failure As Exception = Nothing
-        WithProgram(
-            Sub(intro)
-                PlusEdition()
-                Dim ri = Global.WelbeRa.net.My.MyProject.Forms.Result_image
-                Dim kept = {ri.GlassAbbrGPictureBox.Image, ri.GlassAbbrWPictureBox.Image}
-                For Each box In {ri.GlassAbbrGPictureBox, ri.GlassAbbrWPictureBox}
-                    box.Image = New Bitmap(20, 20)
-                    Using g = Graphics.FromImage(box.Image)
-                        g.Clear(Color.Magenta)
-                    End Using
-                Next
-                Using part As New select_calc_part
-                    part.Show()
-                    part.CalcPart1RadioButton.Checked = True
-                    WhenShown(Of set_wind_load)(
-                        Sub(wl)
-                            wl.TxtInput0.Text = "30"
-                            wl.TxtInput1.Text = "20"
-                            WhenShown(Of Set_glass_top_height)(Sub(h)
-                                                                   h.Flr1tTextBox.Text = "10"
-                                                                   h.Kaidaka1TextBox.Text = "3"
-                                                                   h.OKButton.PerformClick()
-                                                               End Sub)
-                            wl.WallGlassHButton.PerformClick()
-                            WhenShown(Of set_calc_condition)(Sub(scc) DoubleGlazedReport(scc, failure))
-                            wl.SetWLNextButton.PerformClick()
-                            wl.Close()
-                        End Sub)
-                    part.SelectPartOKButton.PerformClick()
-                End Using
-                ri.GlassAbbrGPictureBox.Image = kept(0)
-                ri.GlassAbbrWPictureBox.Image = kept(1)
-            End Sub)
-        IO.File.Delete("DG_file1.dat")
-        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
-    End Sub
-
-    Private Shared Sub DoubleGlazedReport(scc As set_calc_condition, ByRef failure As Exception)
-        Dim fail As Exception = Nothing
-        Dim shown As Boolean
-        scc.SuppMethod3RadioButton.Checked = True
-        scc.CalCont2RadioButton.Checked = True
-        WhenShown(Of set_glass_spec)(Sub(gs)
-                                         Result_AvailJudge_Top_DPGTests.DpgPanes(gs, 1)
-                                         gs.GapThickTextBox1.Text = "12"
-                                         gs.CalcCheckBox.Checked = True
-                                         gs.SetGlassOKButton.PerformClick()
-                                     End Sub)
-        scc.GlassSpec11Button.PerformClick()
-        WhenShown(Of Result_AvailJudge_DPG_wall)(
+        Dim ri As Result_image = Nothing
+        Dim kept As Image() = Nothing
+        ShowWallResult(Of Result_AvailJudge_DPG_wall)(3, 2,
             Sub(f)
-                shown = True
                 Try
                     For Each img As Bitmap In {f.AvailJudgePictureBox.Image, f.ClipPictureBox.Image}
                         Dim noteInk As Boolean = False
@@ -107,13 +58,26 @@ Public Class Result_AvailJudge_DPG_wallTests
                         Next
                         Assert.True(noteInk, "row 1 shows no note")
                     Next
-                Catch ex As Exception
-                    fail = ex
+                Finally
+                    ri.GlassAbbrGPictureBox.Image = kept(0)
+                    ri.GlassAbbrWPictureBox.Image = kept(1)
                 End Try
-                f.Close()
-            End Sub)
-        scc.SetCalcCalcButton.PerformClick()
-        scc.Close()
-        failure = If(fail, If(shown, Nothing, New Exception("Result_AvailJudge_DPG_wall did not open")))
+            End Sub,
+            Sub()
+                PlusEdition()
+                ri = Global.WelbeRa.net.My.MyProject.Forms.Result_image
+                kept = {ri.GlassAbbrGPictureBox.Image, ri.GlassAbbrWPictureBox.Image}
+                For Each box In {ri.GlassAbbrGPictureBox, ri.GlassAbbrWPictureBox}
+                    box.Image = New Bitmap(20, 20)
+                    Using g = Graphics.FromImage(box.Image)
+                        g.Clear(Color.Magenta)
+                    End Using
+                Next
+            End Sub,
+            glass:={Sub(gs)
+                        Result_AvailJudge_Top_DPGTests.DpgPanes(gs, 1)
+                        gs.GapThickTextBox1.Text = "12"
+                    End Sub})
+        IO.File.Delete("DG_file1.dat")
     End Sub
 End Class

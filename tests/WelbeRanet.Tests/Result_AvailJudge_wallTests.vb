@@ -2,72 +2,12 @@ Imports System.Drawing.Printing
 Imports System.Reflection
 
 ''' <summary>
-''' 帳壁 (H 30, b 20, floors 1〜floors of 3 m) → set_calc_condition with the given support, 使用可否判定
-''' and the given panes → 計算 opens Result_AvailJudge_wall.
+''' Panes, page 1 and the table's right rule for Result_AvailJudge_wall (使用可否判定 of 帳壁).
 ''' </summary>
 Friend Module AvailJudgeWallRun
-    Sub Show(siji As Integer, floors As String, panes As Action(Of set_glass_spec)(), act As Action(Of Result_AvailJudge_wall))
-        Dim failure As Exception = Nothing
-        Dim ran As Boolean
-        Dim guard = Sub(a As Action)
-                        Try
-                            a()
-                        Catch ex As Exception
-                            If failure Is Nothing Then failure = ex
-                        End Try
-                    End Sub
-        WithProgram(
-            Sub(intro)
-                WhenShown(Of set_calc_condition)(Sub(scc) guard(
-                    Sub()
-                        CType(scc.Controls.Find("SuppMethod" & siji & "RadioButton", True)(0), RadioButton).Checked = True
-                        CType(scc.Controls.Find("CalCont2RadioButton", True)(0), RadioButton).Checked = True
-                        For n = 0 To panes.Length - 1
-                            Dim fill = panes(n)
-                            WhenShown(Of set_glass_spec)(Sub(gs) guard(Sub()
-                                                                            gs.CalcCheckBox.Checked = True
-                                                                            fill(gs)
-                                                                            gs.SetGlassOKButton.PerformClick()
-                                                                            If gs.Visible Then gs.Close()
-                                                                        End Sub))
-                            CType(scc.Controls.Find("GlassSpec1" & (n + 1) & "Button", True)(0), Button).PerformClick()
-                        Next
-                        WhenShown(Of Result_AvailJudge_wall)(Sub(f)
-                                                                 ran = True
-                                                                 guard(Sub() act(f))
-                                                                 f.Close()
-                                                             End Sub)
-                        scc.SetCalcCalcButton.PerformClick()
-                        scc.Close()
-                    End Sub))
-                WhenShown(Of set_wind_load)(Sub(wl) guard(
-                    Sub()
-                        wl.TxtInput0.Text = "30"
-                        wl.TxtInput1.Text = "20"
-                        WhenShown(Of Set_glass_top_height)(Sub(h) guard(Sub()
-                                                                           h.Flr1tTextBox.Text = floors
-                                                                           h.Kaidaka1TextBox.Text = "3"
-                                                                           h.OKButton.PerformClick()
-                                                                       End Sub))
-                        wl.WallGlassHButton.PerformClick()
-                        wl.SetWLNextButton.PerformClick()
-                        wl.Close()
-                    End Sub))
-                Using part As New select_calc_part
-                    part.Show()
-                    part.CalcPart1RadioButton.Checked = True
-                    part.SelectPartOKButton.PerformClick()
-                End Using
-            End Sub)
-        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
-        Assert.True(ran, "Result_AvailJudge_wall did not open")
-    End Sub
-
-    ''' <summary>A pane of 1500 x 2000: layer thickness indexes, then the gap kinds (1 L, 2 A, 3 V) between them.</summary>
+    ''' <summary>A pane's layers: their thickness indexes, then the gap kinds (1 L, 2 A, 3 V) between them.</summary>
     Function Wall_pane(thick As Integer(), gaps As Integer()) As Action(Of set_glass_spec)
         Return Sub(gs)
-                   gs.GlassWTextBox.Text = "1500"
-                   gs.GlassHTextBox.Text = "2000"
                    For n = 0 To thick.Length - 1
                        CType(gs.Controls.Find("KindComboBox" & (n + 1), True)(0), ComboBox).SelectedIndex = 0
                        CType(gs.Controls.Find("GlassThickComboBox" & (n + 1), True)(0), ComboBox).SelectedIndex = thick(n)
@@ -131,7 +71,7 @@ Public Class Result_AvailJudge_wallTests
     Sub FourPanesWithAirThirdGap_StayInsideTheGlassTable()
         ' 3辺支持, two floors, panes float 3 ×4 with gaps L-A-A and A-A-L: rows 1 to 4, each
         ' laid out pane, gap, pane, gap, pane, gap, pane between the table's rules.
-        Show(1, "2", {Wall_pane({2, 2, 2, 2}, {1, 2, 2}), Wall_pane({2, 2, 2, 2}, {2, 2, 1})},
+        ShowWallResult(Of Result_AvailJudge_wall)(1, 2,
             Sub(f)
                 Assert.Equal(4, RowCount(f, "cj"))
                 ' Screen and clipboard copy: rows of 50 from y 320; printed page 1: rows of 32 from y 249.8.
@@ -140,7 +80,7 @@ Public Class Result_AvailJudge_wallTests
                 Using page = PrintedPage1(f)
                     Assert.Equal(0, InkRightOfTable(page, 252, 376))
                 End Using
-            End Sub)
+            End Sub, floors:=2, glass:={Wall_pane({2, 2, 2, 2}, {1, 2, 2}), Wall_pane({2, 2, 2, 2}, {2, 2, 1})})
     End Sub
 
     <Fact>

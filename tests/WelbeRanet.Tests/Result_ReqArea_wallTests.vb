@@ -31,25 +31,7 @@ Public Class Result_ReqArea_wallTests
     Sub Calculate_ThreePanesWithTwoAirGaps_DrawsNothingRightOfTheGlassTable()
         ' A three-pane glass with air gaps (A) on both sides is set under ガラス使用可否判定, which
         ' allows it, copied, and pasted as glass 2 under 使用可能面積.
-        ShowReqArea(Sub(scc, spec)
-                             scc.CalCont2RadioButton.Checked = True
-                             spec(Sub(g)
-                                      g.KindComboBox2.SelectedIndex = g.KindComboBox1.SelectedIndex
-                                      g.KindComboBox3.SelectedIndex = g.KindComboBox1.SelectedIndex
-                                      g.GlassThickComboBox2.SelectedIndex = g.GlassThickComboBox1.SelectedIndex
-                                      g.GlassThickComboBox3.SelectedIndex = g.GlassThickComboBox1.SelectedIndex
-                                      g.GapKind1ComboBox.SelectedIndex = 2
-                                      g.GapKind2ComboBox.SelectedIndex = 2
-                                      g.GapThickTextBox1.Text = "12"
-                                      g.GapThickTextBox2.Text = "12"
-                                  End Sub)
-                             scc.GlassSpec11Button.PerformClick()
-                             scc.CopyButton.PerformClick()
-                             scc.GlassSpec11Button.PerformClick()
-                             scc.CalCont1RadioButton.Checked = True
-                             scc.GlassSpec12Button.PerformClick()
-                             scc.CopyOKButton.PerformClick()
-                         End Sub,
+        ShowWallResult(Of Result_ReqArea_wall)(0, 2,
             Sub(f)
                 Assert.Equal(3, RowCount(f, "ca"))
                 For r = 1 To 3
@@ -66,74 +48,23 @@ Public Class Result_ReqArea_wallTests
                         Next
                     Next
                 Next
-            End Sub)
-    End Sub
-
-    ''' <summary>
-    ''' The user's way to 帳壁's 使用可能面積 (4辺支持): H 30, b 20, floors 1〜3 of 3 m, then setUp
-    ''' picks the glass in set_calc_condition; spec(fill) answers the next set_glass_spec (1500 x
-    ''' 2000, then fill) before 計算 opens the report.
-    ''' </summary>
-    Private Sub ShowReqArea(setUp As Action(Of set_calc_condition, Action(Of Action(Of set_glass_spec))),
-                            act As Action(Of Result_ReqArea_wall))
-        Dim failure As Exception = Nothing
-        Dim shown As Boolean
-        Dim guard = Sub(a As Action)
-                        Try
-                            a()
-                        Catch ex As Exception
-                            If failure Is Nothing Then failure = ex
-                        End Try
-                    End Sub
-        Dim spec = Sub(fill As Action(Of set_glass_spec))
-                       WhenShown(Of set_glass_spec)(Sub(g) guard(Sub()
-                                                                     g.CalcCheckBox.Checked = True
-                                                                     g.GlassWTextBox.Text = "1500"
-                                                                     g.GlassHTextBox.Text = "2000"
-                                                                     If fill IsNot Nothing Then fill(g)
-                                                                     g.SetGlassOKButton.PerformClick()
-                                                                     If g.Visible Then
-                                                                         g.Close()
-                                                                         Throw New Exception("set_glass_spec refused the glass")
-                                                                     End If
-                                                                 End Sub))
-                   End Sub
-        WithProgram(
-            Sub(intro)
-                Using part As New select_calc_part
-                    part.Show()
-                    part.CalcPart1RadioButton.Checked = True
-                    WhenShown(Of set_wind_load)(
-                        Sub(wl) guard(
-                            Sub()
-                                wl.TxtInput0.Text = "30"
-                                wl.TxtInput1.Text = "20"
-                                WhenShown(Of Set_glass_top_height)(Sub(h) guard(Sub()
-                                                                                   h.Flr1tTextBox.Text = "3"
-                                                                                   h.Kaidaka1TextBox.Text = "3"
-                                                                                   h.OKButton.PerformClick()
-                                                                               End Sub))
-                                wl.WallGlassHButton.PerformClick()
-                                WhenShown(Of set_calc_condition)(Sub(scc) guard(
-                                    Sub()
-                                        scc.SuppMethod0RadioButton.Checked = True
-                                        scc.CalCont1RadioButton.Checked = True
-                                        setUp(scc, spec)
-                                        WhenShown(Of Result_ReqArea_wall)(Sub(f)
-                                                                              shown = True
-                                                                              guard(Sub() act(f))
-                                                                              f.Close()
-                                                                          End Sub)
-                                        scc.SetCalcCalcButton.PerformClick()
-                                        scc.Close()
-                                    End Sub))
-                                wl.SetWLNextButton.PerformClick()
-                                wl.Close()
-                            End Sub))
-                    part.SelectPartOKButton.PerformClick()
-                End Using
-            End Sub)
-        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
-        Assert.True(shown, "Result_ReqArea_wall did not open")
+            End Sub, floors:=3,
+            glass:={Sub(g)
+                        g.KindComboBox2.SelectedIndex = g.KindComboBox1.SelectedIndex
+                        g.KindComboBox3.SelectedIndex = g.KindComboBox1.SelectedIndex
+                        g.GlassThickComboBox2.SelectedIndex = g.GlassThickComboBox1.SelectedIndex
+                        g.GlassThickComboBox3.SelectedIndex = g.GlassThickComboBox1.SelectedIndex
+                        g.GapKind1ComboBox.SelectedIndex = 2
+                        g.GapKind2ComboBox.SelectedIndex = 2
+                        g.GapThickTextBox1.Text = "12"
+                        g.GapThickTextBox2.Text = "12"
+                    End Sub},
+            setUp:=Sub(scc)
+                       scc.CopyButton.PerformClick()
+                       scc.GlassSpec11Button.PerformClick()
+                       scc.CalCont1RadioButton.Checked = True
+                       scc.GlassSpec12Button.PerformClick()
+                       scc.CopyOKButton.PerformClick()
+                   End Sub)
     End Sub
 End Class

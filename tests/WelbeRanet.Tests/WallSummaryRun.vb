@@ -13,10 +13,13 @@ Friend Module WallSummaryRun
     ''' <summary>
     ''' Runs the path with the given support and calculation content; act sees the open result form.
     ''' edition, if given, runs first behind the edition check (plus-edition flags and tables).
-    ''' floors and panes, if given, make a taller building (H = 3 m a floor) with up to five panes.
+    ''' floors and panes, if given, change the building (H 30 m, or 3 m a floor above 10 floors)
+    ''' and the number of panes (up to five). glass, if given, fills each pane's set_glass_spec
+    ''' after the default size; setUp, if given, acts on set_calc_condition before 計算.
     ''' </summary>
     Sub ShowWallResult(Of T As Form)(suppMethod As Integer, calcContent As Integer, act As Action(Of T), Optional edition As Action = Nothing,
-                                     Optional floors As Integer = 10, Optional panes As Integer = 2)
+                                     Optional floors As Integer = 10, Optional panes As Integer = 2,
+                                     Optional glass As Action(Of set_glass_spec)() = Nothing, Optional setUp As Action(Of set_calc_condition) = Nothing)
         Dim failure As Exception = Nothing
         Dim shown As Boolean
         ' Exceptions inside the nested dialogs are kept and thrown once every dialog has closed.
@@ -36,7 +39,7 @@ Friend Module WallSummaryRun
                     WhenShown(Of set_wind_load)(
                         Sub(wl) guard(
                             Sub()
-                                wl.TxtInput0.Text = CStr(floors * 3)
+                                wl.TxtInput0.Text = CStr(Math.Max(30, floors * 3))
                                 wl.TxtInput1.Text = "20"
                                 WhenShown(Of Set_glass_top_height)(Sub(h) guard(Sub()
                                                                                    h.Flr1tTextBox.Text = CStr(floors)
@@ -44,7 +47,7 @@ Friend Module WallSummaryRun
                                                                                    h.OKButton.PerformClick()
                                                                                End Sub))
                                 wl.WallGlassHButton.PerformClick()
-                                WhenShown(Of set_calc_condition)(Sub(scc) guard(Sub() SetConditionAndCalculate(scc, suppMethod, calcContent, panes, act, guard, shown)))
+                                WhenShown(Of set_calc_condition)(Sub(scc) guard(Sub() SetConditionAndCalculate(scc, suppMethod, calcContent, If(glass, New Action(Of set_glass_spec)(panes - 1) {}), setUp, act, guard, shown)))
                                 wl.SetWLNextButton.PerformClick()
                                 wl.Close()
                             End Sub))
@@ -55,25 +58,26 @@ Friend Module WallSummaryRun
         Assert.True(shown, GetType(T).Name & " did not open")
     End Sub
 
-    Private Sub SetConditionAndCalculate(Of T As Form)(scc As set_calc_condition, suppMethod As Integer, calcContent As Integer, panes As Integer,
+    Private Sub SetConditionAndCalculate(Of T As Form)(scc As set_calc_condition, suppMethod As Integer, calcContent As Integer,
+                                                       glass As Action(Of set_glass_spec)(), setUp As Action(Of set_calc_condition),
                                                        act As Action(Of T), guard As Action(Of Action), ByRef shown As Boolean)
         Dim opened As Boolean
         CType(scc.Controls.Find("SuppMethod" & suppMethod & "RadioButton", True)(0), RadioButton).Checked = True
         CType(scc.Controls.Find("CalCont" & calcContent & "RadioButton", True)(0), RadioButton).Checked = True
-        For Each pane In {New With {.Button = scc.GlassSpec11Button, .H = "2000"}, New With {.Button = scc.GlassSpec12Button, .H = "1100"},
-                          New With {.Button = scc.GlassSpec13Button, .H = "1500"}, New With {.Button = scc.GlassSpec14Button, .H = "1800"},
-                          New With {.Button = scc.GlassSpec15Button, .H = "1200"}}.Take(panes)
-            Dim h = pane.H
+        For n = 0 To glass.Length - 1
+            Dim h = {"2000", "1100", "1500", "1800", "1200"}(n), fill = glass(n)
             WhenShown(Of set_glass_spec)(Sub(g) guard(Sub()
                                                           g.CalcCheckBox.Checked = True
                                                           g.GlassWTextBox.Text = "1500"
                                                           g.GlassHTextBox.Text = h
                                                           g.RibThickTextBox.Text = "15"
+                                                          If fill IsNot Nothing Then fill(g)
                                                           g.SetGlassOKButton.PerformClick()
                                                           If g.Visible Then g.Close()
                                                       End Sub))
-            pane.Button.PerformClick()
+            CType(scc.Controls.Find("GlassSpec1" & (n + 1) & "Button", True)(0), Button).PerformClick()
         Next
+        If setUp IsNot Nothing Then setUp(scc)
         WhenShown(Of T)(Sub(f)
                             opened = True
                             guard(Sub() act(f))
