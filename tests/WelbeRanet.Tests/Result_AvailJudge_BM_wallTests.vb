@@ -20,4 +20,3 @@ Public Class Result_AvailJudge_BM_wallTests
         ShowWallResult(Of Result_AvailJudge_BM_wall)(7, 2, Sub(f) AssertReportNotCut(f.AvailJudgePictureBox), floors:=60, panes:=5)
     End Sub
 End Class
-

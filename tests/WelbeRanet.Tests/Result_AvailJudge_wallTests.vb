@@ -1,8 +1,5 @@
-Imports System.Drawing.Printing
-Imports System.Reflection
-
 ''' <summary>
-''' Panes, page 1 and the table's right rule for Result_AvailJudge_wall (使用可否判定 of 帳壁).
+''' Panes and the table's right rule for Result_AvailJudge_wall (使用可否判定 of 帳壁).
 ''' </summary>
 Friend Module AvailJudgeWallRun
     ''' <summary>A pane's layers: their thickness indexes, then the gap kinds (1 L, 2 A, 3 V) between them.</summary>
@@ -17,27 +14,6 @@ Friend Module AvailJudgeWallRun
                        gs.Controls.Find("GapThickTextBox" & n, True)(0).Text = "6"
                    Next
                End Sub
-    End Function
-
-    ''' <summary>Page 1 as pd_PrintPage draws it (all pages are drawn, as a print job does), on a white A4 bitmap.</summary>
-    Function PrintedPage1(f As Result_AvailJudge_wall) As Bitmap
-        Dim printPage = CType([Delegate].CreateDelegate(GetType(PrintPageEventHandler), f,
-            f.GetType().GetMethod("pd_PrintPage", BindingFlags.NonPublic Or BindingFlags.Instance)), PrintPageEventHandler)
-        Dim bmp As New Bitmap(827, 1169)
-        Dim page1 As Bitmap = Nothing
-        Using g = Graphics.FromImage(bmp)
-            Dim e As PrintPageEventArgs
-            Dim pages As Integer
-            Do
-                g.Clear(Color.White)
-                e = New PrintPageEventArgs(g, New Rectangle(40, 40, 747, 1089), New Rectangle(0, 0, 827, 1169), Nothing)
-                printPage(f, e)
-                pages += 1
-                If pages = 1 Then page1 = CType(bmp.Clone(), Bitmap)
-            Loop While e.HasMorePages AndAlso pages < 10
-        End Using
-        bmp.Dispose()
-        Return page1
     End Function
 
     ''' <summary>
@@ -77,9 +53,9 @@ Public Class Result_AvailJudge_wallTests
                 ' Screen and clipboard copy: rows of 50 from y 320; printed page 1: rows of 32 from y 249.8.
                 Assert.Equal(0, InkRightOfTable(CType(f.AvailJudgePictureBox.Image, Bitmap), 323, 517))
                 Assert.Equal(0, InkRightOfTable(CType(f.ClipPictureBox.Image, Bitmap), 323, 517))
-                Using page = PrintedPage1(f)
-                    Assert.Equal(0, InkRightOfTable(page, 252, 376))
-                End Using
+                Dim printedInk = -1
+                PrintedPages(f, f.PrintToolStripMenuItem, Sub(page) printedInk = InkRightOfTable(page, 252, 376))
+                Assert.Equal(0, printedInk)
             End Sub, floors:=2, glass:={Wall_pane({2, 2, 2, 2}, {1, 2, 2}), Wall_pane({2, 2, 2, 2}, {2, 2, 1})})
     End Sub
 

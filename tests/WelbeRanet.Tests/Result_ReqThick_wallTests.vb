@@ -27,4 +27,3 @@ Public Class Result_ReqThick_wallTests
         ShowWallResult(Of Result_ReqThick_wall)(0, 0, Sub(f) AssertReportNotCut(f.ReqThickPictureBox, f.ClipPictureBox), floors:=60, panes:=5)
     End Sub
 End Class
-

@@ -111,9 +111,10 @@ Friend Module WallSummaryRun
 
     ''' <summary>
     ''' 印刷 as the user clicks it (its print dialog is cancelled once it opens), then the form's
-    ''' pd_PrintPage page by page on a bitmap until HasMorePages ends; returns the page count.
+    ''' pd_PrintPage page by page on a bitmap until HasMorePages ends (page1, if given, sees the first
+    ''' page); returns the page count.
     ''' </summary>
-    Function PrintedPages(f As Form, print As ToolStripMenuItem) As Integer
+    Function PrintedPages(f As Form, print As ToolStripMenuItem, Optional page1 As Action(Of Bitmap) = Nothing) As Integer
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(
@@ -135,6 +136,7 @@ Friend Module WallSummaryRun
                 e = New PrintPageEventArgs(g, New Rectangle(40, 40, 747, 1089), New Rectangle(0, 0, 827, 1169), Nothing)
                 printPage(f, e)
                 pages += 1
+                If pages = 1 AndAlso page1 IsNot Nothing Then page1(bmp)
             Loop While e.HasMorePages AndAlso pages < 10
         End Using
         Return pages
