@@ -16,16 +16,19 @@ Partial Public Class Result_ReqThick_rib
     End Sub
 
     Public Sub PrintForm()
-        Dim pd As New Drawing.Printing.PrintDocument()
+        Using pd As New Drawing.Printing.PrintDocument()
         AddHandler pd.PrintPage, AddressOf pd_PrintPage
 
 
-        Dim ppd As New Windows.Forms.PrintDialog()
+        Using ppd As New Windows.Forms.PrintDialog()
         ppd.Document = pd
         ' Printing starts only after the user confirms the dialog.
         If ppd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             pd.Print()
         End If
+        End Using
+        RemoveHandler pd.PrintPage, AddressOf pd_PrintPage
+        End Using
     End Sub
 
     '計算書（Report_sheet）を灰色の画面用に描く
