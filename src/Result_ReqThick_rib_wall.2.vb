@@ -1673,7 +1673,9 @@ Partial Public Class Result_ReqThick_rib_wall
         ' Gr is released before the bitmap is handed over. Bmp stays alive as the picture box's
         ' Image.
         Gr.Dispose()
+        Dim oldImage As System.Drawing.Image = ReqThickPictureBox.Image
         ReqThickPictureBox.Image = Bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
     End Sub
 
