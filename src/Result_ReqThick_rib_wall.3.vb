@@ -25,6 +25,10 @@ Partial Public Class Result_ReqThick_rib_wall
         ' gives the sheet a white background wherever nothing else is drawn.
         Dim brs As Brush = New SolidBrush(Color.FromArgb(255, 255, 255, 255))
         g.FillRegion(brs, RC)       '表示デバイスを指定色で塗りつぶす
+        brs.Dispose()
+        RC.Dispose()
+        Dim BlackPen As New Pen(Color.Black)
+        Dim BoldPen As New Pen(Color.Black, 2.0F)
 
         ' stringFormat1 is a member, not a local, so these settings stay on it after this method.
         ' With both alignments Center, every DrawString that passes it treats the given x, y as
@@ -298,20 +302,20 @@ Partial Public Class Result_ReqThick_rib_wall
         End If
 
         '水平の線を引く
-        g.DrawLine(New Pen(Color.Black, 2.0F), Position_x0, Line_y1, Col_x3, Line_y1)
-        g.DrawLine(New Pen(Color.Black), Position_x0, Line_y2, Col_x3, Line_y2)
-        g.DrawLine(New Pen(Color.Black), Position_x0, Line_y3, Col_x3, Line_y3)
-        g.DrawLine(New Pen(Color.Black, 2.0F), Position_x0, Line_y4, Col_x3, Line_y4)
+        g.DrawLine(BoldPen, Position_x0, Line_y1, Col_x3, Line_y1)
+        g.DrawLine(BlackPen, Position_x0, Line_y2, Col_x3, Line_y2)
+        g.DrawLine(BlackPen, Position_x0, Line_y3, Col_x3, Line_y3)
+        g.DrawLine(BoldPen, Position_x0, Line_y4, Col_x3, Line_y4)
         ' From row 5 down the rules start at Col_x1 (90), not at Position_x0, so the "設計荷重" label
         ' in the first column reads as one cell spanning rows 4 to 11.
-        g.DrawLine(New Pen(Color.Black), Col_x1, Line_y5, Col_x3, Line_y5)
-        g.DrawLine(New Pen(Color.Black), Col_x1, Line_y6, Col_x3, Line_y6)
-        g.DrawLine(New Pen(Color.Black), Col_x1, Line_y7, Col_x3, Line_y7)
-        g.DrawLine(New Pen(Color.Black), Col_x1, Line_y8, Col_x3, Line_y8)
-        g.DrawLine(New Pen(Color.Black), Col_x1, Line_y9, Col_x3, Line_y9)
-        g.DrawLine(New Pen(Color.Black), Col_x1, Line_y10, Col_x3, Line_y10)
-        g.DrawLine(New Pen(Color.Black), Col_x1, Line_y11, Col_x3, Line_y11)
-        g.DrawLine(New Pen(Color.Black, 2.0F), Position_x0, Line_y12, Col_x3, Line_y12)
+        g.DrawLine(BlackPen, Col_x1, Line_y5, Col_x3, Line_y5)
+        g.DrawLine(BlackPen, Col_x1, Line_y6, Col_x3, Line_y6)
+        g.DrawLine(BlackPen, Col_x1, Line_y7, Col_x3, Line_y7)
+        g.DrawLine(BlackPen, Col_x1, Line_y8, Col_x3, Line_y8)
+        g.DrawLine(BlackPen, Col_x1, Line_y9, Col_x3, Line_y9)
+        g.DrawLine(BlackPen, Col_x1, Line_y10, Col_x3, Line_y10)
+        g.DrawLine(BlackPen, Col_x1, Line_y11, Col_x3, Line_y11)
+        g.DrawLine(BoldPen, Position_x0, Line_y12, Col_x3, Line_y12)
 
         'ガラス構成の表
         Dim POS1_y0 As Single = Line_y12 + Position1_y0
@@ -395,12 +399,12 @@ Partial Public Class Result_ReqThick_rib_wall
         g.DrawString("[ミリ]", New Font(Moji_st, MojiHi1), Brushes.Black, (POS1_x_17 + POS1_x_18) / 2, (POS1_y2 + POS1_y3) / 2, stringFormat1)
 
         '水平線を引く
-        g.DrawLine(New Pen(Color.Black), POS1_x_1, POS1_y0, POS1_x_18, POS1_y0)
+        g.DrawLine(BlackPen, POS1_x_1, POS1_y0, POS1_x_18, POS1_y0)
         ' This mid rule runs only under the glass-size group, and the next one only under the
         ' configuration group, because only those groups split their header into sub-rows.
-        g.DrawLine(New Pen(Color.Black), POS1_x_3, POS1_y1, POS1_x_6, POS1_y1)
-        g.DrawLine(New Pen(Color.Black), POS1_x_6, POS1_y2, POS1_x_17, POS1_y2)
-        g.DrawLine(New Pen(Color.Black), POS1_x_1, POS1_y3, POS1_x_18, POS1_y3)
+        g.DrawLine(BlackPen, POS1_x_3, POS1_y1, POS1_x_6, POS1_y1)
+        g.DrawLine(BlackPen, POS1_x_6, POS1_y2, POS1_x_17, POS1_y2)
+        g.DrawLine(BlackPen, POS1_x_1, POS1_y3, POS1_x_18, POS1_y3)
 
         ' These are declared outside the loops because the loops leave the last row's bottom in
         ' Fuuatsu_height and Fuuatsu_bottom, and the later rules and notes are placed from those
@@ -568,7 +572,7 @@ Partial Public Class Result_ReqThick_rib_wall
             g.DrawString(CStr(WelbeRa.dispR_STFN_Thick(i)), New Font(Moji_st, MojiHi1), Brushes.Black, (POS1_x_17 + POS1_x_18) / 2, (POS1_y3 + (i - 1) * Seigenkaikei_H1 + POS1_y3 + i * Seigenkaikei_H1 + Seigenkaikei_H1 * (2 / 3)) / 2, stringFormat1)
 
             '水平線を書く
-            g.DrawLine(New Pen(Color.Black), POS1_x_1, POS1_y3 + i * Seigenkaikei_H1, POS1_x_18, POS1_y3 + i * Seigenkaikei_H1)
+            g.DrawLine(BlackPen, POS1_x_1, POS1_y3 + i * Seigenkaikei_H1, POS1_x_18, POS1_y3 + i * Seigenkaikei_H1)
 
             ' Each pass overwrites this with the bottom of the current row, so after the loop it
             ' is the bottom of the last row: 320 + ct × 50.
@@ -577,25 +581,25 @@ Partial Public Class Result_ReqThick_rib_wall
         Next i
 
         '縦線を書く
-        g.DrawLine(New Pen(Color.Black), POS1_x_1, POS1_y0, POS1_x_1, Fuuatsu_height)
-        g.DrawLine(New Pen(Color.Black), POS1_x_2, POS1_y0, POS1_x_2, Fuuatsu_height)
-        g.DrawLine(New Pen(Color.Black), POS1_x_3, POS1_y0, POS1_x_3, Fuuatsu_height)
+        g.DrawLine(BlackPen, POS1_x_1, POS1_y0, POS1_x_1, Fuuatsu_height)
+        g.DrawLine(BlackPen, POS1_x_2, POS1_y0, POS1_x_2, Fuuatsu_height)
+        g.DrawLine(BlackPen, POS1_x_3, POS1_y0, POS1_x_3, Fuuatsu_height)
         ' These two start at POS1_y1 because "ガラス寸法" spans all three size columns in the top
         ' header row.
-        g.DrawLine(New Pen(Color.Black), POS1_x_4, POS1_y1, POS1_x_4, Fuuatsu_height)
-        g.DrawLine(New Pen(Color.Black), POS1_x_5, POS1_y1, POS1_x_5, Fuuatsu_height)
-        g.DrawLine(New Pen(Color.Black), POS1_x_6, POS1_y0, POS1_x_6, Fuuatsu_height)
+        g.DrawLine(BlackPen, POS1_x_4, POS1_y1, POS1_x_4, Fuuatsu_height)
+        g.DrawLine(BlackPen, POS1_x_5, POS1_y1, POS1_x_5, Fuuatsu_height)
+        g.DrawLine(BlackPen, POS1_x_6, POS1_y0, POS1_x_6, Fuuatsu_height)
         ' These start at POS1_y2 so that the configuration title and subtitle span the whole
         ' group. POS1_x_7, x_8, x_11 and x_12 get no rule, so each pane/gap/pane triple reads as
         ' one cell per side.
-        g.DrawLine(New Pen(Color.Black), POS1_x_9, POS1_y2, POS1_x_9, Fuuatsu_height)
-        g.DrawLine(New Pen(Color.Black), POS1_x_10, POS1_y2, POS1_x_10, Fuuatsu_height)
+        g.DrawLine(BlackPen, POS1_x_9, POS1_y2, POS1_x_9, Fuuatsu_height)
+        g.DrawLine(BlackPen, POS1_x_10, POS1_y2, POS1_x_10, Fuuatsu_height)
         ' POS1_x_13 and POS1_x_14 are equal under the current widths, so these two rules coincide.
-        g.DrawLine(New Pen(Color.Black), POS1_x_13, POS1_y0, POS1_x_13, Fuuatsu_height)
-        g.DrawLine(New Pen(Color.Black), POS1_x_14, POS1_y0, POS1_x_14, Fuuatsu_height)
+        g.DrawLine(BlackPen, POS1_x_13, POS1_y0, POS1_x_13, Fuuatsu_height)
+        g.DrawLine(BlackPen, POS1_x_14, POS1_y0, POS1_x_14, Fuuatsu_height)
         ' With the rib column hidden this rule lies on POS1_x_13, closing the table at the indoor
         ' side.
-        g.DrawLine(New Pen(Color.Black), POS1_x_18, POS1_y0, POS1_x_18, Fuuatsu_height)
+        g.DrawLine(BlackPen, POS1_x_18, POS1_y0, POS1_x_18, Fuuatsu_height)
 
         '論理的選択
         If Fuuatsu_height < 500 Then
@@ -769,12 +773,12 @@ Partial Public Class Result_ReqThick_rib_wall
         End If
 
         '水平線を引く
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x1, Fuuatsu_y0, Fuuatsu_x31, Fuuatsu_y0)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x2, Fuuatsu_y1, Fuuatsu_x31, Fuuatsu_y1)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x6, Fuuatsu_y2, Fuuatsu_x12, Fuuatsu_y2)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x15, Fuuatsu_y2, Fuuatsu_x21, Fuuatsu_y2)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x24, Fuuatsu_y2, Fuuatsu_x30, Fuuatsu_y2)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x1, Fuuatsu_y4, Fuuatsu_x31, Fuuatsu_y4)
+        g.DrawLine(BlackPen, Fuuatsu_x1, Fuuatsu_y0, Fuuatsu_x31, Fuuatsu_y0)
+        g.DrawLine(BlackPen, Fuuatsu_x2, Fuuatsu_y1, Fuuatsu_x31, Fuuatsu_y1)
+        g.DrawLine(BlackPen, Fuuatsu_x6, Fuuatsu_y2, Fuuatsu_x12, Fuuatsu_y2)
+        g.DrawLine(BlackPen, Fuuatsu_x15, Fuuatsu_y2, Fuuatsu_x21, Fuuatsu_y2)
+        g.DrawLine(BlackPen, Fuuatsu_x24, Fuuatsu_y2, Fuuatsu_x30, Fuuatsu_y2)
+        g.DrawLine(BlackPen, Fuuatsu_x1, Fuuatsu_y4, Fuuatsu_x31, Fuuatsu_y4)
 
         ' Each storey takes one 20 px row here, against 50 px in the configuration table, so the
         ' two tables do not line up row for row.
@@ -1546,7 +1550,7 @@ Partial Public Class Result_ReqThick_rib_wall
 
             ' Each row's bottom rule is drawn whatever the glass count, so a row with an
             ' unexpected count still gets its grid line, just with empty thickness cells.
-            g.DrawLine(New Pen(Color.Black), Fuuatsu_x1, Fuuatsu_y4 + k * Seigenkaikei_H2, Fuuatsu_x31, Fuuatsu_y4 + k * Seigenkaikei_H2)
+            g.DrawLine(BlackPen, Fuuatsu_x1, Fuuatsu_y4 + k * Seigenkaikei_H2, Fuuatsu_x31, Fuuatsu_y4 + k * Seigenkaikei_H2)
 
             ' After the loop this holds the bottom of the last row, 600 + ct × 20 when the table
             ' starts at 520; the vertical rules and the notes are placed from it.
@@ -1555,29 +1559,29 @@ Partial Public Class Result_ReqThick_rib_wall
         Next k
 
         '縦線を書く
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x1, Fuuatsu_y0, Fuuatsu_x1, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x1, Fuuatsu_y0, Fuuatsu_x1, Fuuatsu_bottom)
         ' Top ends follow the header grouping: columns under a two-row title start at y1, and the
         ' outdoor/indoor splits (x9, x18, x27) start at y2.
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x2, Fuuatsu_y0, Fuuatsu_x2, Fuuatsu_bottom)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x3, Fuuatsu_y1, Fuuatsu_x3, Fuuatsu_bottom)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x4, Fuuatsu_y0, Fuuatsu_x4, Fuuatsu_bottom)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x5, Fuuatsu_y1, Fuuatsu_x5, Fuuatsu_bottom)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x6, Fuuatsu_y1, Fuuatsu_x6, Fuuatsu_bottom)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x9, Fuuatsu_y2, Fuuatsu_x9, Fuuatsu_bottom)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x12, Fuuatsu_y1, Fuuatsu_x12, Fuuatsu_bottom)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x13, Fuuatsu_y0, Fuuatsu_x13, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x2, Fuuatsu_y0, Fuuatsu_x2, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x3, Fuuatsu_y1, Fuuatsu_x3, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x4, Fuuatsu_y0, Fuuatsu_x4, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x5, Fuuatsu_y1, Fuuatsu_x5, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x6, Fuuatsu_y1, Fuuatsu_x6, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x9, Fuuatsu_y2, Fuuatsu_x9, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x12, Fuuatsu_y1, Fuuatsu_x12, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x13, Fuuatsu_y0, Fuuatsu_x13, Fuuatsu_bottom)
         ' With a direct load, x14 to x31 all equal x13, so these rules are drawn on top of one
         ' another at 480.
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x14, Fuuatsu_y1, Fuuatsu_x14, Fuuatsu_bottom)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x15, Fuuatsu_y1, Fuuatsu_x15, Fuuatsu_bottom)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x18, Fuuatsu_y2, Fuuatsu_x18, Fuuatsu_bottom)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x21, Fuuatsu_y1, Fuuatsu_x21, Fuuatsu_bottom)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x22, Fuuatsu_y0, Fuuatsu_x22, Fuuatsu_bottom)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x23, Fuuatsu_y1, Fuuatsu_x23, Fuuatsu_bottom)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x24, Fuuatsu_y1, Fuuatsu_x24, Fuuatsu_bottom)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x27, Fuuatsu_y2, Fuuatsu_x27, Fuuatsu_bottom)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x30, Fuuatsu_y1, Fuuatsu_x30, Fuuatsu_bottom)
-        g.DrawLine(New Pen(Color.Black), Fuuatsu_x31, Fuuatsu_y0, Fuuatsu_x31, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x14, Fuuatsu_y1, Fuuatsu_x14, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x15, Fuuatsu_y1, Fuuatsu_x15, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x18, Fuuatsu_y2, Fuuatsu_x18, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x21, Fuuatsu_y1, Fuuatsu_x21, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x22, Fuuatsu_y0, Fuuatsu_x22, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x23, Fuuatsu_y1, Fuuatsu_x23, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x24, Fuuatsu_y1, Fuuatsu_x24, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x27, Fuuatsu_y2, Fuuatsu_x27, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x30, Fuuatsu_y1, Fuuatsu_x30, Fuuatsu_bottom)
+        g.DrawLine(BlackPen, Fuuatsu_x31, Fuuatsu_y0, Fuuatsu_x31, Fuuatsu_bottom)
 
         '画像を描画する
         Image_x = POS1_x_18
@@ -1654,10 +1658,14 @@ Partial Public Class Result_ReqThick_rib_wall
 
         '描画イメージを指定
         g.Dispose()
+        BlackPen.Dispose()
+        BoldPen.Dispose()
 
         ' The Graphics is disposed first because it is only needed for drawing. Disposing it
         ' leaves the bitmap intact, and the bitmap then becomes the displayed image.
+        Dim OldImage As Image = ClipPictureBox.Image
         ClipPictureBox.Image = bmp
+        If OldImage IsNot Nothing Then OldImage.Dispose()
 
     End Sub
 
