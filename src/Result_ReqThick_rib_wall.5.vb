@@ -3,12 +3,26 @@ Imports System.Drawing.Printing
 Partial Public Class Result_ReqThick_rib_wall
     Inherits Form
 
+    Private pd_JobEnded As Boolean = False
+
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         ' A Static local in an instance method keeps its value between calls for this form
         ' instance. That is how the page number carries over from one PrintPage event to the
         ' next. The end of the method resets it, so the next print or preview starts again at
         ' page 1.
         Static ページ数 As Integer = 1 '  1ページ目を始点として設定
+
+        ' EndPrint is raised however a job ends, also when it stops before its last page, so
+        ' the first page of the next job always starts again at page 1.
+        Dim pdoc As PrintDocument = TryCast(sender, PrintDocument)
+        If pdoc IsNot Nothing Then
+            RemoveHandler pdoc.EndPrint, AddressOf pd_EndPrint
+            AddHandler pdoc.EndPrint, AddressOf pd_EndPrint
+        End If
+        If pd_JobEnded Then
+            ページ数 = 1
+            pd_JobEnded = False
+        End If
 
         ' stringFormat1 centres text on the given point in both directions. That is why every
         ' call that passes it gives a cell midpoint, written as (left + right) / 2 and (top +
@@ -1642,6 +1656,10 @@ Partial Public Class Result_ReqThick_rib_wall
         End If
         ページ数 += 1
 
+    End Sub
+
+    Private Sub pd_EndPrint(ByVal sender As Object, ByVal e As PrintEventArgs)
+        pd_JobEnded = True
     End Sub
 
 End Class
