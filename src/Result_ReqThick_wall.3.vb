@@ -1734,6 +1734,10 @@ Partial Public Class Result_ReqThick_wall
 
         ' ClipImage is not disposed here because the PictureBox keeps painting from it after
         ' this method returns.
+        Dim oldClipImage As System.Drawing.Image = ClipPictureBox.Image
         ClipPictureBox.Image = ClipImage
+        If oldClipImage IsNot Nothing AndAlso oldClipImage IsNot ClipImage Then
+            oldClipImage.Dispose()
+        End If
     End Sub
 End Class
