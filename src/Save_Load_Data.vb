@@ -372,7 +372,7 @@ Module Save_Load_Data
 
     ''' <summary>
     ''' Loads a record written by OutputData. It sets LoadData_NG_Flag to 1 when the dialog is
-    ''' cancelled or the tag is wrong. It sets the flag to 0 once a file is opened, before any field
+    ''' cancelled, the tag is wrong or the record is short. It sets the flag to 0 once a file is opened, before any field
     ''' is read.
     ''' </summary>
     Public Sub InputData()
@@ -422,13 +422,13 @@ Module Save_Load_Data
 
         myStream = openFileDialog1.OpenFile()
 
-        ' The flag is cleared before any field is read. Fields are assigned one at a time, so if
-        ' the index runs past the end of a short record, the members already assigned keep their
-        ' new values and the flag stays 0.
+        ' The flag is cleared before any field is read. A record with fewer fields than the
+        ' reader takes (top_flr is at index 2,578) is rejected with the tag check, before any
+        ' member is assigned.
         My.Forms.WelbeRa.LoadData_NG_Flag = 0
         If myStream IsNot Nothing Then
 
-            Dim r As New System.IO.StreamReader(myStream)
+            Dim r As New System.IO.StreamReader(myStream, System.Text.Encoding.Default)
 
             ' Only the first line is read, so the whole record has to sit on one line. Split does
             ' not handle quoting, so a value that contains a comma shifts every later field by
@@ -443,9 +443,11 @@ Module Save_Load_Data
             ' because index 0 holds the tag.
             Count = Count + 1
             ' The comparison is case-sensitive and exact, so "DG" or " dg" is rejected.
-            If Data <> "dg" Then
+            If Data <> "dg" OrElse str.Length < 2579 Then
                 MessageBox.Show("welbeRa データではありません。")
                 My.Forms.WelbeRa.LoadData_NG_Flag = 1
+                r.Close()
+                myStream.Close()
                 Exit Sub
             End If
 
