@@ -357,6 +357,9 @@ Public Class Set_glass_top_height
                     Exit Sub
                 End If
 
+                If NotNumber(Kaidaka1TextBox) OrElse NotNumber(GHfromFlr1TextBox) Then
+                    Exit Sub
+                End If
                 WelbeRa.Kaidaka(0) = Single.Parse(Kaidaka1TextBox.Text)
                 ' When GTopHCheckBox is checked, this box mirrors the Kaidaka text, so this stores
                 ' the floor height itself.
@@ -379,6 +382,9 @@ Public Class Set_glass_top_height
                     Exit Sub
                 End If
 
+                If NotNumber(Kaidaka2TextBox) OrElse NotNumber(GHfromFlr2TextBox) Then
+                    Exit Sub
+                End If
                 WelbeRa.Kaidaka(1) = Single.Parse(Kaidaka2TextBox.Text)
                 WelbeRa.Flr_GlsTop_h(1) = Single.Parse(GHfromFlr2TextBox.Text)
 
@@ -399,6 +405,9 @@ Public Class Set_glass_top_height
                     Exit Sub
                 End If
 
+                If NotNumber(Kaidaka3TextBox) OrElse NotNumber(GHfromFlr3TextBox) Then
+                    Exit Sub
+                End If
                 WelbeRa.Kaidaka(2) = Single.Parse(Kaidaka3TextBox.Text)
                 WelbeRa.Flr_GlsTop_h(2) = Single.Parse(GHfromFlr3TextBox.Text)
 
@@ -419,6 +428,9 @@ Public Class Set_glass_top_height
                     Exit Sub
                 End If
 
+                If NotNumber(Kaidaka4TextBox) OrElse NotNumber(GHfromFlr4TextBox) Then
+                    Exit Sub
+                End If
                 WelbeRa.Kaidaka(3) = Single.Parse(Kaidaka4TextBox.Text)
                 WelbeRa.Flr_GlsTop_h(3) = Single.Parse(GHfromFlr4TextBox.Text)
 
@@ -439,6 +451,9 @@ Public Class Set_glass_top_height
                     Exit Sub
                 End If
 
+                If NotNumber(Kaidaka5TextBox) OrElse NotNumber(GHfromFlr5TextBox) Then
+                    Exit Sub
+                End If
                 WelbeRa.Kaidaka(4) = Single.Parse(Kaidaka5TextBox.Text)
                 WelbeRa.Flr_GlsTop_h(4) = Single.Parse(GHfromFlr5TextBox.Text)
 
@@ -463,6 +478,10 @@ Public Class Set_glass_top_height
         ElseIf DirRadioButton.Checked Then
 
             '各階高さが0以上の設定（0以上は最上階まで連続している）
+            If NotNumber(FlrDir1TextBox) OrElse NotNumber(FlrDir2TextBox) OrElse NotNumber(FlrDir3TextBox) OrElse _
+                NotNumber(FlrDir4TextBox) OrElse NotNumber(FlrDir5TextBox) Then
+                Exit Sub
+            End If
             If FlrDir1TextBox.Text <> "" Then
                 ' Empty boxes leave the matching Grnd_GlsTop_h entry as it was.
                 WelbeRa.Grnd_GlsTop_h(0, 0) = Single.Parse(FlrDir1TextBox.Text)
@@ -731,6 +750,19 @@ Public Class Set_glass_top_height
 
     End Sub
 
+    ''' <summary>
+    ''' The key filters let "." through, so a height box can hold "." or "1.2.3", which is no
+    ''' number. Such a box gets the focus and True is returned; an empty box is checked elsewhere.
+    ''' </summary>
+    Private Function NotNumber(ByVal box As TextBox) As Boolean
+        Dim value As Single
+        If box.Text = "" OrElse Single.TryParse(box.Text, value) Then
+            Return False
+        End If
+        box.Focus()
+        Return True
+    End Function
+
     '初期化
     Public Sub set_glass_top_height_default()
 
@@ -851,9 +883,9 @@ Public Class Set_glass_top_height
 
     '位置合わせチェックボックスの有効無効化
     Private Sub G_Top_H_CheckBox()
-        ' Reads the stored WelbeRa.gls_height_Flag, not the radio button. That flag changes only
-        ' on OK, so while the stored mode is direct entry, this does nothing.
-        If WelbeRa.gls_height_Flag = True Then
+        ' Reads the floor-height radio button, so while direct entry is selected, this does
+        ' nothing.
+        If FlrHRadioButton.Checked = True Then
             If GTopHCheckBox.Checked = True Then
                 GHfromFlr1TextBox.Enabled = False
                 GHfromFlr2TextBox.Enabled = False
@@ -936,6 +968,9 @@ Public Class Set_glass_top_height
         FlrDir3TextBox.Enabled = False
         FlrDir4TextBox.Enabled = False
         FlrDir5TextBox.Enabled = False
+
+        ' The checkbox may have been ticked while direct entry was selected: fill the glass tops.
+        G_Top_H_CheckBox()
 
     End Sub
 
