@@ -57,7 +57,7 @@ Module Wcal_sub
         ' one.
         If (WelbeRa.OptSelected_No = 0) Then
             Z_flag = 2
-        ElseIf (WelbeRa.OptSelected_No = 1 Or 2) Then
+        ElseIf (WelbeRa.OptSelected_No = 1 Or WelbeRa.OptSelected_No = 2) Then
             Z_flag = 5
         ElseIf (WelbeRa.OptSelected_No = 3) Then
         End If
@@ -314,6 +314,7 @@ Module Wcal_sub
                                 G_T(j) = WelbeRa.G_Itaatsu(j) / 1000
                                 G_T(j) = WelbeRa.Awase_Ita(j) / 1000
                             Next j
+                            tmc = WelbeRa.Lami_Thick(G_T(0) + G_T(1), 2)
 
 
                             Ps_Sel = Cal_Select(m, i, n)
@@ -554,6 +555,11 @@ Module Wcal_sub
                                 End If
                             Next j
                         End If
+
+                        Call Multi_Buntan_P(i, n, P_B(0), P_B(1))
+                        For j = 0 To 1
+                            P_P(j) = WelbeRa.KaJyu(m, 0) / WelbeRa.Hosei1 * P_B(j)
+                        Next j
 
                         WelbeRa.SHG_DISP(n, m, 0) = P_P(0) * WelbeRa.Disp_Alpha / WelbeRa.Yng_E / G_T(0) / G_T(0) / G_T(0) * 1000
 
