@@ -83,6 +83,9 @@ Partial Public Class set_calc_condition
         Dim siz2 As Single = 7
         Dim Mojiaotuke As Single = 4
         Dim Mojijouge As Single = -3
+        Dim drawFont As New Font(face, siz)
+        Dim drawFont2 As New Font(face, siz2)
+        Dim drawPen As New Pen(Color.Black)
 
         ' Every DrawString below passes the centre of a cell, and this centring makes the text sit
         ' in the middle of it.
@@ -184,20 +187,20 @@ Partial Public Class set_calc_condition
         If WelbeRa.OptSelected_No = 0 Then
 
             '  ガラス構成指定
-            g.DrawString("層", New Font(face, siz), Brushes.Black, (x2Sp + x22Siz) / 2, (y2Sp + y24Siz) / 2, stringFormat1)
-            g.DrawString("1", New Font(face, siz), Brushes.Black, (x2Sp + x22Siz) / 2, (y24Siz + y25Siz) / 2, stringFormat1)
-            g.DrawString("2", New Font(face, siz), Brushes.Black, (x2Sp + x22Siz) / 2, (y25Siz + y26Siz) / 2, stringFormat1)
-            g.DrawString("3", New Font(face, siz), Brushes.Black, (x2Sp + x22Siz) / 2, (y26Siz + y27Siz) / 2, stringFormat1)
-            g.DrawString("4", New Font(face, siz), Brushes.Black, (x2Sp + x22Siz) / 2, (y27Siz + y28Siz) / 2, stringFormat1)
-            g.DrawString("5", New Font(face, siz), Brushes.Black, (x2Sp + x22Siz) / 2, (y28Siz + y29Siz) / 2, stringFormat1)
+            g.DrawString("層", drawFont, Brushes.Black, (x2Sp + x22Siz) / 2, (y2Sp + y24Siz) / 2, stringFormat1)
+            g.DrawString("1", drawFont, Brushes.Black, (x2Sp + x22Siz) / 2, (y24Siz + y25Siz) / 2, stringFormat1)
+            g.DrawString("2", drawFont, Brushes.Black, (x2Sp + x22Siz) / 2, (y25Siz + y26Siz) / 2, stringFormat1)
+            g.DrawString("3", drawFont, Brushes.Black, (x2Sp + x22Siz) / 2, (y26Siz + y27Siz) / 2, stringFormat1)
+            g.DrawString("4", drawFont, Brushes.Black, (x2Sp + x22Siz) / 2, (y27Siz + y28Siz) / 2, stringFormat1)
+            g.DrawString("5", drawFont, Brushes.Black, (x2Sp + x22Siz) / 2, (y28Siz + y29Siz) / 2, stringFormat1)
 
-            g.DrawLine(New Pen(Color.Black), x2Sp, y2Sp, x32Siz, y2Sp)
-            g.DrawLine(New Pen(Color.Black), x2Sp, y24Siz, x32Siz, y24Siz)
-            g.DrawLine(New Pen(Color.Black), x2Sp, y25Siz, x32Siz, y25Siz)
-            g.DrawLine(New Pen(Color.Black), x2Sp, y26Siz, x32Siz, y26Siz)
-            g.DrawLine(New Pen(Color.Black), x2Sp, y27Siz, x32Siz, y27Siz)
-            g.DrawLine(New Pen(Color.Black), x2Sp, y28Siz, x32Siz, y28Siz)
-            g.DrawLine(New Pen(Color.Black), x2Sp, y29Siz, x32Siz, y29Siz)
+            g.DrawLine(drawPen, x2Sp, y2Sp, x32Siz, y2Sp)
+            g.DrawLine(drawPen, x2Sp, y24Siz, x32Siz, y24Siz)
+            g.DrawLine(drawPen, x2Sp, y25Siz, x32Siz, y25Siz)
+            g.DrawLine(drawPen, x2Sp, y26Siz, x32Siz, y26Siz)
+            g.DrawLine(drawPen, x2Sp, y27Siz, x32Siz, y27Siz)
+            g.DrawLine(drawPen, x2Sp, y28Siz, x32Siz, y28Siz)
+            g.DrawLine(drawPen, x2Sp, y29Siz, x32Siz, y29Siz)
 
             ' The middle columns show either building heights or, when Wind_load_set_Flag is True,
             ' design loads entered in text boxes.
@@ -206,51 +209,51 @@ Partial Public Class set_calc_condition
                 ' gls_height_Flag True shows floor range, floor height and floor-to-glass-top
                 ' height. False shows a single ground-to-glass-top height.
                 If WelbeRa.gls_height_Flag = True Then
-                    g.DrawString("階数", New Font(face, siz), Brushes.Black, (x22Siz + x25Siz) / 2, (y2Sp + y24Siz) / 2, stringFormat1)
+                    g.DrawString("階数", drawFont, Brushes.Black, (x22Siz + x25Siz) / 2, (y2Sp + y24Siz) / 2, stringFormat1)
                     ' K_Hanni(i, 0) and K_Hanni(i, 1) go either side of the tilde in row i + 1.
                     ' CStr formats them with the current culture.
-                    g.DrawString(CStr(WelbeRa.K_Hanni(0, 0)), New Font(face, siz), Brushes.Black, (x22Siz + x23Siz) / 2, (y24Siz + y25Siz) / 2, stringFormat1)
-                    g.DrawString("～", New Font(face, siz), Brushes.Black, (x23Siz + x24Siz) / 2, (y24Siz + y25Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.K_Hanni(0, 1)), New Font(face, siz), Brushes.Black, (x24Siz + x25Siz) / 2, (y24Siz + y25Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.K_Hanni(1, 0)), New Font(face, siz), Brushes.Black, (x22Siz + x23Siz) / 2, (y25Siz + y26Siz) / 2, stringFormat1)
-                    g.DrawString("～", New Font(face, siz), Brushes.Black, (x23Siz + x24Siz) / 2, (y25Siz + y26Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.K_Hanni(1, 1)), New Font(face, siz), Brushes.Black, (x24Siz + x25Siz) / 2, (y25Siz + y26Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.K_Hanni(2, 0)), New Font(face, siz), Brushes.Black, (x22Siz + x23Siz) / 2, (y26Siz + y27Siz) / 2, stringFormat1)
-                    g.DrawString("～", New Font(face, siz), Brushes.Black, (x23Siz + x24Siz) / 2, (y26Siz + y27Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.K_Hanni(2, 1)), New Font(face, siz), Brushes.Black, (x24Siz + x25Siz) / 2, (y26Siz + y27Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.K_Hanni(3, 0)), New Font(face, siz), Brushes.Black, (x22Siz + x23Siz) / 2, (y27Siz + y28Siz) / 2, stringFormat1)
-                    g.DrawString("～", New Font(face, siz), Brushes.Black, (x23Siz + x24Siz) / 2, (y27Siz + y28Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.K_Hanni(3, 1)), New Font(face, siz), Brushes.Black, (x24Siz + x25Siz) / 2, (y27Siz + y28Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.K_Hanni(4, 0)), New Font(face, siz), Brushes.Black, (x22Siz + x23Siz) / 2, (y28Siz + y29Siz) / 2, stringFormat1)
-                    g.DrawString("～", New Font(face, siz), Brushes.Black, (x23Siz + x24Siz) / 2, (y28Siz + y29Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.K_Hanni(4, 1)), New Font(face, siz), Brushes.Black, (x24Siz + x25Siz) / 2, (y28Siz + y29Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.K_Hanni(0, 0)), drawFont, Brushes.Black, (x22Siz + x23Siz) / 2, (y24Siz + y25Siz) / 2, stringFormat1)
+                    g.DrawString("～", drawFont, Brushes.Black, (x23Siz + x24Siz) / 2, (y24Siz + y25Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.K_Hanni(0, 1)), drawFont, Brushes.Black, (x24Siz + x25Siz) / 2, (y24Siz + y25Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.K_Hanni(1, 0)), drawFont, Brushes.Black, (x22Siz + x23Siz) / 2, (y25Siz + y26Siz) / 2, stringFormat1)
+                    g.DrawString("～", drawFont, Brushes.Black, (x23Siz + x24Siz) / 2, (y25Siz + y26Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.K_Hanni(1, 1)), drawFont, Brushes.Black, (x24Siz + x25Siz) / 2, (y25Siz + y26Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.K_Hanni(2, 0)), drawFont, Brushes.Black, (x22Siz + x23Siz) / 2, (y26Siz + y27Siz) / 2, stringFormat1)
+                    g.DrawString("～", drawFont, Brushes.Black, (x23Siz + x24Siz) / 2, (y26Siz + y27Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.K_Hanni(2, 1)), drawFont, Brushes.Black, (x24Siz + x25Siz) / 2, (y26Siz + y27Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.K_Hanni(3, 0)), drawFont, Brushes.Black, (x22Siz + x23Siz) / 2, (y27Siz + y28Siz) / 2, stringFormat1)
+                    g.DrawString("～", drawFont, Brushes.Black, (x23Siz + x24Siz) / 2, (y27Siz + y28Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.K_Hanni(3, 1)), drawFont, Brushes.Black, (x24Siz + x25Siz) / 2, (y27Siz + y28Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.K_Hanni(4, 0)), drawFont, Brushes.Black, (x22Siz + x23Siz) / 2, (y28Siz + y29Siz) / 2, stringFormat1)
+                    g.DrawString("～", drawFont, Brushes.Black, (x23Siz + x24Siz) / 2, (y28Siz + y29Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.K_Hanni(4, 1)), drawFont, Brushes.Black, (x24Siz + x25Siz) / 2, (y28Siz + y29Siz) / 2, stringFormat1)
 
-                    g.DrawString("階高", New Font(face, siz), Brushes.Black, (x25Siz + x26Siz) / 2, (y2Sp + y23Siz) / 2, stringFormat1)
-                    g.DrawString("[m]", New Font(face, siz), Brushes.Black, (x25Siz + x26Siz) / 2, (y23Siz + y24Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.Kaidaka(0)), New Font(face, siz), Brushes.Black, (x25Siz + x26Siz) / 2, (y24Siz + y25Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.Kaidaka(1)), New Font(face, siz), Brushes.Black, (x25Siz + x26Siz) / 2, (y25Siz + y26Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.Kaidaka(2)), New Font(face, siz), Brushes.Black, (x25Siz + x26Siz) / 2, (y26Siz + y27Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.Kaidaka(3)), New Font(face, siz), Brushes.Black, (x25Siz + x26Siz) / 2, (y27Siz + y28Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.Kaidaka(4)), New Font(face, siz), Brushes.Black, (x25Siz + x26Siz) / 2, (y28Siz + y29Siz) / 2, stringFormat1)
+                    g.DrawString("階高", drawFont, Brushes.Black, (x25Siz + x26Siz) / 2, (y2Sp + y23Siz) / 2, stringFormat1)
+                    g.DrawString("[m]", drawFont, Brushes.Black, (x25Siz + x26Siz) / 2, (y23Siz + y24Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.Kaidaka(0)), drawFont, Brushes.Black, (x25Siz + x26Siz) / 2, (y24Siz + y25Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.Kaidaka(1)), drawFont, Brushes.Black, (x25Siz + x26Siz) / 2, (y25Siz + y26Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.Kaidaka(2)), drawFont, Brushes.Black, (x25Siz + x26Siz) / 2, (y26Siz + y27Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.Kaidaka(3)), drawFont, Brushes.Black, (x25Siz + x26Siz) / 2, (y27Siz + y28Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.Kaidaka(4)), drawFont, Brushes.Black, (x25Siz + x26Siz) / 2, (y28Siz + y29Siz) / 2, stringFormat1)
 
                     ' 床は例として、１段目の左下と考えた
-                    g.DrawString("床からガラス上端", New Font(face, siz), Brushes.Black, (x26Siz + x27Siz) / 2, (y2Sp + y23Siz) / 2, stringFormat1)
-                    g.DrawString("までの高さ [m]", New Font(face, siz), Brushes.Black, (x26Siz + x27Siz) / 2, (y23Siz + y24Siz) / 2, stringFormat1)
+                    g.DrawString("床からガラス上端", drawFont, Brushes.Black, (x26Siz + x27Siz) / 2, (y2Sp + y23Siz) / 2, stringFormat1)
+                    g.DrawString("までの高さ [m]", drawFont, Brushes.Black, (x26Siz + x27Siz) / 2, (y23Siz + y24Siz) / 2, stringFormat1)
 
-                    g.DrawString(CStr(WelbeRa.Flr_GlsTop_h(0)), New Font(face, siz), Brushes.Black, (x26Siz + x27Siz) / 2, (y24Siz + y25Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.Flr_GlsTop_h(1)), New Font(face, siz), Brushes.Black, (x26Siz + x27Siz) / 2, (y25Siz + y26Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.Flr_GlsTop_h(2)), New Font(face, siz), Brushes.Black, (x26Siz + x27Siz) / 2, (y26Siz + y27Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.Flr_GlsTop_h(3)), New Font(face, siz), Brushes.Black, (x26Siz + x27Siz) / 2, (y27Siz + y28Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.Flr_GlsTop_h(4)), New Font(face, siz), Brushes.Black, (x26Siz + x27Siz) / 2, (y28Siz + y29Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.Flr_GlsTop_h(0)), drawFont, Brushes.Black, (x26Siz + x27Siz) / 2, (y24Siz + y25Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.Flr_GlsTop_h(1)), drawFont, Brushes.Black, (x26Siz + x27Siz) / 2, (y25Siz + y26Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.Flr_GlsTop_h(2)), drawFont, Brushes.Black, (x26Siz + x27Siz) / 2, (y26Siz + y27Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.Flr_GlsTop_h(3)), drawFont, Brushes.Black, (x26Siz + x27Siz) / 2, (y27Siz + y28Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.Flr_GlsTop_h(4)), drawFont, Brushes.Black, (x26Siz + x27Siz) / 2, (y28Siz + y29Siz) / 2, stringFormat1)
 
                     ' No vertical lines are drawn at x23 and x24, so the three floor-range pieces
                     ' share one cell.
-                    g.DrawLine(New Pen(Color.Black), x2Sp, y2Sp, x2Sp, y29Siz)
-                    g.DrawLine(New Pen(Color.Black), x22Siz, y2Sp, x22Siz, y29Siz)
-                    g.DrawLine(New Pen(Color.Black), x25Siz, y2Sp, x25Siz, y29Siz)
-                    g.DrawLine(New Pen(Color.Black), x26Siz, y2Sp, x26Siz, y29Siz)
-                    g.DrawLine(New Pen(Color.Black), x27Siz, y2Sp, x27Siz, y29Siz)
-                    g.DrawLine(New Pen(Color.Black), x32Siz, y2Sp, x32Siz, y29Siz)
+                    g.DrawLine(drawPen, x2Sp, y2Sp, x2Sp, y29Siz)
+                    g.DrawLine(drawPen, x22Siz, y2Sp, x22Siz, y29Siz)
+                    g.DrawLine(drawPen, x25Siz, y2Sp, x25Siz, y29Siz)
+                    g.DrawLine(drawPen, x26Siz, y2Sp, x26Siz, y29Siz)
+                    g.DrawLine(drawPen, x27Siz, y2Sp, x27Siz, y29Siz)
+                    g.DrawLine(drawPen, x32Siz, y2Sp, x32Siz, y29Siz)
 
                     ' 風荷重、実荷重への表示設定
                     WindLDir1TextBox.Hide()
@@ -262,18 +265,18 @@ Partial Public Class set_calc_condition
                 ElseIf WelbeRa.gls_height_Flag = False Then
 
                     ' 地上からガラス上端までの高さについての表示
-                    g.DrawString("地上からガラス上端までの高さ [m]", New Font(face, siz), Brushes.Black, (x22Siz + x27Siz) / 2, (y2Sp + y23Siz) / 2, stringFormat1)
+                    g.DrawString("地上からガラス上端までの高さ [m]", drawFont, Brushes.Black, (x22Siz + x27Siz) / 2, (y2Sp + y23Siz) / 2, stringFormat1)
                     ' With no lines inside x22 to x27, the merged height column stays one cell.
-                    g.DrawLine(New Pen(Color.Black), x2Sp, y2Sp, x2Sp, y29Siz)
-                    g.DrawLine(New Pen(Color.Black), x22Siz, y2Sp, x22Siz, y29Siz)
-                    g.DrawLine(New Pen(Color.Black), x27Siz, y2Sp, x27Siz, y29Siz)
-                    g.DrawLine(New Pen(Color.Black), x32Siz, y2Sp, x32Siz, y29Siz)
+                    g.DrawLine(drawPen, x2Sp, y2Sp, x2Sp, y29Siz)
+                    g.DrawLine(drawPen, x22Siz, y2Sp, x22Siz, y29Siz)
+                    g.DrawLine(drawPen, x27Siz, y2Sp, x27Siz, y29Siz)
+                    g.DrawLine(drawPen, x32Siz, y2Sp, x32Siz, y29Siz)
 
-                    g.DrawString(CStr(WelbeRa.Grnd_GlsTop_h(0, 0)), New Font(face, siz), Brushes.Black, (x22Siz + x27Siz) / 2, (y24Siz + y25Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.Grnd_GlsTop_h(1, 0)), New Font(face, siz), Brushes.Black, (x22Siz + x27Siz) / 2, (y25Siz + y26Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.Grnd_GlsTop_h(2, 0)), New Font(face, siz), Brushes.Black, (x22Siz + x27Siz) / 2, (y26Siz + y27Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.Grnd_GlsTop_h(3, 0)), New Font(face, siz), Brushes.Black, (x22Siz + x27Siz) / 2, (y27Siz + y28Siz) / 2, stringFormat1)
-                    g.DrawString(CStr(WelbeRa.Grnd_GlsTop_h(4, 0)), New Font(face, siz), Brushes.Black, (x22Siz + x27Siz) / 2, (y28Siz + y29Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.Grnd_GlsTop_h(0, 0)), drawFont, Brushes.Black, (x22Siz + x27Siz) / 2, (y24Siz + y25Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.Grnd_GlsTop_h(1, 0)), drawFont, Brushes.Black, (x22Siz + x27Siz) / 2, (y25Siz + y26Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.Grnd_GlsTop_h(2, 0)), drawFont, Brushes.Black, (x22Siz + x27Siz) / 2, (y26Siz + y27Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.Grnd_GlsTop_h(3, 0)), drawFont, Brushes.Black, (x22Siz + x27Siz) / 2, (y27Siz + y28Siz) / 2, stringFormat1)
+                    g.DrawString(CStr(WelbeRa.Grnd_GlsTop_h(4, 0)), drawFont, Brushes.Black, (x22Siz + x27Siz) / 2, (y28Siz + y29Siz) / 2, stringFormat1)
 
                     ' 風荷重、実荷重への表示設定
                     WindLDir1TextBox.Hide()
@@ -286,17 +289,17 @@ Partial Public Class set_calc_condition
             Else
 
                 ' 風荷重の表示
-                g.DrawString("設計荷重", New Font(face, siz), Brushes.Black, (x22Siz + x27Siz) / 2, (y2Sp + y23Siz) / 2, stringFormat1)
+                g.DrawString("設計荷重", drawFont, Brushes.Black, (x22Siz + x27Siz) / 2, (y2Sp + y23Siz) / 2, stringFormat1)
                 ' The blanks inside the brackets leave room for the superscript 2, which is drawn
                 ' in the next call.
-                g.DrawString("[N/m  ]", New Font(face, siz), Brushes.Black, (x22Siz + x27Siz) / 2, (y23Siz + y24Siz) / 2, stringFormat1)
+                g.DrawString("[N/m  ]", drawFont, Brushes.Black, (x22Siz + x27Siz) / 2, (y23Siz + y24Siz) / 2, stringFormat1)
                 ' The superscript is drawn in the 7 point font. It is shifted 3 * 4 = 12 pixels
                 ' right and 3 pixels up from the unit text's centre.
-                g.DrawString("2", New Font(face, siz2), Brushes.Black, (x22Siz + x27Siz) / 2 + 3 * Mojiaotuke, (y23Siz + y24Siz) / 2 + Mojijouge, stringFormat1)
-                g.DrawLine(New Pen(Color.Black), x2Sp, y2Sp, x2Sp, y29Siz)
-                g.DrawLine(New Pen(Color.Black), x22Siz, y2Sp, x22Siz, y29Siz)
-                g.DrawLine(New Pen(Color.Black), x27Siz, y2Sp, x27Siz, y29Siz)
-                g.DrawLine(New Pen(Color.Black), x32Siz, y2Sp, x32Siz, y29Siz)
+                g.DrawString("2", drawFont2, Brushes.Black, (x22Siz + x27Siz) / 2 + 3 * Mojiaotuke, (y23Siz + y24Siz) / 2 + Mojijouge, stringFormat1)
+                g.DrawLine(drawPen, x2Sp, y2Sp, x2Sp, y29Siz)
+                g.DrawLine(drawPen, x22Siz, y2Sp, x22Siz, y29Siz)
+                g.DrawLine(drawPen, x27Siz, y2Sp, x27Siz, y29Siz)
+                g.DrawLine(drawPen, x32Siz, y2Sp, x32Siz, y29Siz)
 
                 ' 風荷重、実荷重への表示設定
                 WindLDir1TextBox.Show()
@@ -375,16 +378,16 @@ Partial Public Class set_calc_condition
             GlassSpec55Button.Hide()
 
             ' Only the header and tier 1 are outlined. The vertical lines stop at y25.
-            g.DrawLine(New Pen(Color.Black), x2Sp, y2Sp, x32Siz, y2Sp)
-            g.DrawLine(New Pen(Color.Black), x2Sp, y24Siz, x32Siz, y24Siz)
-            g.DrawLine(New Pen(Color.Black), x2Sp, y25Siz, x32Siz, y25Siz)
-            g.DrawLine(New Pen(Color.Black), x22Siz, y2Sp, x22Siz, y25Siz)
-            g.DrawLine(New Pen(Color.Black), x32Siz, y2Sp, x32Siz, y25Siz)
+            g.DrawLine(drawPen, x2Sp, y2Sp, x32Siz, y2Sp)
+            g.DrawLine(drawPen, x2Sp, y24Siz, x32Siz, y24Siz)
+            g.DrawLine(drawPen, x2Sp, y25Siz, x32Siz, y25Siz)
+            g.DrawLine(drawPen, x22Siz, y2Sp, x22Siz, y25Siz)
+            g.DrawLine(drawPen, x32Siz, y2Sp, x32Siz, y25Siz)
 
         End If
 
         ' ガラス構成表示
-        g.DrawString("ガラス構成", New Font(face, siz), Brushes.Black, (x27Siz + x32Siz) / 2, (y2Sp + y23Siz) / 2, stringFormat1)
+        g.DrawString("ガラス構成", drawFont, Brushes.Black, (x27Siz + x32Siz) / 2, (y2Sp + y23Siz) / 2, stringFormat1)
         ' Button row r sits at y24 + (r - 1) * 30 and column c at x27 + (c - 1) * 70. Button 11
         ' lands at (350, 335) in the default layout.
         GlassSpec11Button.Location = New System.Drawing.Point(KItiX + x27Siz + x1Sp, KItiY + y24Siz + y1Sp)
@@ -427,6 +430,9 @@ Partial Public Class set_calc_condition
         ' The Graphics is released, but the bitmap is not. The picture box keeps displaying
         ' Bitmap1.
         g.Dispose()
+        drawFont.Dispose()
+        drawFont2.Dispose()
+        drawPen.Dispose()
 
         ' 表示ボタンに画像を設定
         DispBtnPictureBox.Image = Bitmap1
