@@ -205,11 +205,14 @@ Partial Public Class set_calc_condition
                 WelbeRa.K_Shurui(WelbeRa.Kaidaka_No) = 4
             End If
 
-            ' This row stores the pressure without checking Wind_load_set_Flag and fills only slot
-            ' 0 of the last index. An empty box leaves the previous value.
-            If WindLDir2TextBox.Text <> "" Then
-                WelbeRa.Sekkei_Fuuatsu(WelbeRa.Kaidaka_No, 0, 0) = Val(WindLDir2TextBox.Text)
-                WelbeRa.max_kaisou = 1
+            ' As in the first row, the pressure is stored only when Wind_load_set_Flag is set, into
+            ' both slots 0 and 1 of the last index. An empty box leaves the previous value.
+            If WelbeRa.Wind_load_set_Flag Then
+                If WindLDir2TextBox.Text <> "" Then
+                    WelbeRa.Sekkei_Fuuatsu(WelbeRa.Kaidaka_No, 0, 0) = Val(WindLDir2TextBox.Text)
+                    WelbeRa.Sekkei_Fuuatsu(WelbeRa.Kaidaka_No, 0, 1) = Val(WindLDir2TextBox.Text)
+                    WelbeRa.max_kaisou = 1
+                End If
             End If
 
             Call support_method()   '図及び寸法の作成
