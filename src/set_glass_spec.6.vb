@@ -1223,8 +1223,8 @@ Partial Public Class set_glass_spec
                 If GapKind1ComboBox.SelectedIndex = 2 And GapKind3ComboBox.SelectedIndex = 2 Then
                     '空気層が2つ”2辺”の時は設定
                     thick_a = WelbeRa.K_G_Thick(k_No, i, 0)
-                    ' With four gaps, three air-gap pairs are recognised, each giving three
-                    ' groups. Gaps 1 and 3 air give layer 1, layers 2 + 3 and layers 4 + 5.
+                    ' With four gaps, each pair of air gaps gives three groups and a single air
+                    ' gap gives two. Gaps 1 and 3 air give layer 1, layers 2 + 3 and layers 4 + 5.
                     thick_b = WelbeRa.K_G_Thick(k_No, i, 1) + WelbeRa.K_G_Thick(k_No, i, 2)
                     thick_c = WelbeRa.K_G_Thick(k_No, i, 3) + WelbeRa.K_G_Thick(k_No, i, 4)
                 ElseIf GapKind2ComboBox.SelectedIndex = 2 And GapKind3ComboBox.SelectedIndex = 2 Then
@@ -1237,6 +1237,37 @@ Partial Public Class set_glass_spec
                     thick_a = WelbeRa.K_G_Thick(k_No, i, 0) + WelbeRa.K_G_Thick(k_No, i, 1)
                     thick_b = WelbeRa.K_G_Thick(k_No, i, 2) + WelbeRa.K_G_Thick(k_No, i, 3)
                     thick_c = WelbeRa.K_G_Thick(k_No, i, 4)
+                ElseIf GapKind1ComboBox.SelectedIndex = 2 And GapKind4ComboBox.SelectedIndex = 2 Then
+                    '空気層が2つ”2辺”の時は設定
+                    thick_a = WelbeRa.K_G_Thick(k_No, i, 0)
+                    thick_b = WelbeRa.K_G_Thick(k_No, i, 1) + WelbeRa.K_G_Thick(k_No, i, 2) + WelbeRa.K_G_Thick(k_No, i, 3)
+                    thick_c = WelbeRa.K_G_Thick(k_No, i, 4)
+                ElseIf GapKind1ComboBox.SelectedIndex = 2 And GapKind2ComboBox.SelectedIndex = 2 Then
+                    '空気層が2つ”2辺”の時は設定
+                    thick_a = WelbeRa.K_G_Thick(k_No, i, 0)
+                    thick_b = WelbeRa.K_G_Thick(k_No, i, 1)
+                    thick_c = WelbeRa.K_G_Thick(k_No, i, 2) + WelbeRa.K_G_Thick(k_No, i, 3) + WelbeRa.K_G_Thick(k_No, i, 4)
+                ElseIf GapKind3ComboBox.SelectedIndex = 2 And GapKind4ComboBox.SelectedIndex = 2 Then
+                    '空気層が2つ”2辺”の時は設定
+                    thick_a = WelbeRa.K_G_Thick(k_No, i, 0) + WelbeRa.K_G_Thick(k_No, i, 1) + WelbeRa.K_G_Thick(k_No, i, 2)
+                    thick_b = WelbeRa.K_G_Thick(k_No, i, 3)
+                    thick_c = WelbeRa.K_G_Thick(k_No, i, 4)
+                ElseIf GapKind1ComboBox.SelectedIndex = 2 And GapKind2ComboBox.SelectedIndex <> 2 And GapKind3ComboBox.SelectedIndex <> 2 And GapKind4ComboBox.SelectedIndex <> 2 Then
+                    thick_a = WelbeRa.K_G_Thick(k_No, i, 0)
+                    thick_c = WelbeRa.K_G_Thick(k_No, i, 1) + WelbeRa.K_G_Thick(k_No, i, 2) + WelbeRa.K_G_Thick(k_No, i, 3) + WelbeRa.K_G_Thick(k_No, i, 4)
+                    thick_b = thick_a
+                ElseIf GapKind2ComboBox.SelectedIndex = 2 And GapKind1ComboBox.SelectedIndex <> 2 And GapKind3ComboBox.SelectedIndex <> 2 And GapKind4ComboBox.SelectedIndex <> 2 Then
+                    thick_a = WelbeRa.K_G_Thick(k_No, i, 0) + WelbeRa.K_G_Thick(k_No, i, 1)
+                    thick_c = WelbeRa.K_G_Thick(k_No, i, 2) + WelbeRa.K_G_Thick(k_No, i, 3) + WelbeRa.K_G_Thick(k_No, i, 4)
+                    thick_b = thick_a
+                ElseIf GapKind3ComboBox.SelectedIndex = 2 And GapKind1ComboBox.SelectedIndex <> 2 And GapKind2ComboBox.SelectedIndex <> 2 And GapKind4ComboBox.SelectedIndex <> 2 Then
+                    thick_a = WelbeRa.K_G_Thick(k_No, i, 0) + WelbeRa.K_G_Thick(k_No, i, 1) + WelbeRa.K_G_Thick(k_No, i, 2)
+                    thick_c = WelbeRa.K_G_Thick(k_No, i, 3) + WelbeRa.K_G_Thick(k_No, i, 4)
+                    thick_b = thick_a
+                ElseIf GapKind4ComboBox.SelectedIndex = 2 And GapKind1ComboBox.SelectedIndex <> 2 And GapKind2ComboBox.SelectedIndex <> 2 And GapKind3ComboBox.SelectedIndex <> 2 Then
+                    thick_a = WelbeRa.K_G_Thick(k_No, i, 0) + WelbeRa.K_G_Thick(k_No, i, 1) + WelbeRa.K_G_Thick(k_No, i, 2) + WelbeRa.K_G_Thick(k_No, i, 3)
+                    thick_c = WelbeRa.K_G_Thick(k_No, i, 4)
+                    thick_b = thick_a
                 End If
                 '最大の厚さ（max_thick)を探す
                 max_thick = thick_a
