@@ -3,6 +3,10 @@ Public Class set_roof_condition
     Dim Cmd_Ok_Flag As Short
     Dim Y_constd As Single
     Dim ArchRoofFlad As Boolean
+    Dim Y_Keid As Double
+    Dim Rdd As Double
+    Dim Rhd As Double
+    Dim Rfd As Double
 
     Private Sub set_roof_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -14,6 +18,10 @@ Public Class set_roof_condition
         Next
         Yane_nod = WelbeRa.Yane_No
         Y_constd = WelbeRa.Y_const
+        Y_Keid = WelbeRa.Y_Kei
+        Rdd = WelbeRa.Rd
+        Rhd = WelbeRa.Rh
+        Rfd = WelbeRa.Rf
         ' Setting the index raises SelectedIndexChanged, which enables the fields and sets the
         ' picture. Yane_No must lie below Yane_Cnt_Max.
         RoofKindComboBox.SelectedIndex = WelbeRa.Yane_No
@@ -57,8 +65,8 @@ Public Class set_roof_condition
     End Sub
 
     Private Sub RoofKindComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RoofKindComboBox.SelectedIndexChanged
-        ' The selection is written to WelbeRa.Yane_No at once, before OK is pressed; Cancel only
-        ' closes the form.
+        ' The selection is written to WelbeRa.Yane_No at once, before OK is pressed; Cancel puts
+        ' back the values saved at load.
         WelbeRa.Yane_No = RoofKindComboBox.SelectedIndex
         Select Case WelbeRa.Yane_No
             Case 0, 2, 3, 4, 6, 7
@@ -102,9 +110,11 @@ Public Class set_roof_condition
             Case 0
                 NoteLabel.Text = WelbeRa.Notes_roof(0)
             Case 6, 7
-                ' Above 10 degrees the note text is left as it was.
+                ' Above 10 degrees no note is shown.
                 If WelbeRa.Y_Kei <= 10 Then
                     NoteLabel.Text = WelbeRa.Notes_roof(1)
+                Else
+                    NoteLabel.Text = ""
                 End If
             Case Else
                 NoteLabel.Text = ""
@@ -235,6 +245,11 @@ Public Class set_roof_condition
     End Sub
 
     Private Sub CancelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
+        WelbeRa.Yane_No = Yane_nod
+        WelbeRa.Y_Kei = Y_Keid
+        WelbeRa.Rd = Rdd
+        WelbeRa.Rh = Rhd
+        WelbeRa.Rf = Rfd
         Me.Close()
     End Sub
 
