@@ -10,11 +10,26 @@ Public Class set_snow_condition
     Dim D_SekiSetu0 As Single
     Dim chk_city As Integer
     Dim chng_city_count As Integer
+    Dim LsD As Double
+    Dim RsD As Double
+    Dim SekiSetu_cal0 As Double
+    Dim Ps_FlagD As Short
+    Dim s_alfaD As Single
+
+    Public Sub New()
+        ' The values Cancel puts back are taken before InitializeComponent, whose text settings
+        ' already run the change handlers that overwrite Ls, Ps_Flag and s_alfa.
+        LsD = WelbeRa.Ls
+        RsD = WelbeRa.Rs
+        S_Sai_NoD = WelbeRa.S_Sai_No
+        SekiSetu_cal0 = WelbeRa.SekiSetu_cal
+        Ps_FlagD = WelbeRa.Ps_Flag
+        s_alfaD = WelbeRa.s_alfa
+        InitializeComponent()
+    End Sub
 
     Private Sub set_snow_condition_Load(sender As Object, e As EventArgs) Handles Me.Load
         Dim i As Integer
-
-        WelbeRa.Ken_No_s = -1
 
         FormBorderStyle = FormBorderStyle.FixedSingle
 
@@ -74,7 +89,7 @@ Public Class set_snow_condition
                 End If
             Next
 
-            If WelbeRa.Ken_No = WelbeRa.Ken_No_s Then
+            If WelbeRa.Ken_No = WelbeRa.Ken_No_s And WelbeRa.disp_s_city_No <> "" Then
                 WelbeRa.disp_s_city = WelbeRa.S_Shi_Name(WelbeRa.disp_s_city_No)
 
                 For i1 = 0 To WelbeRa.S_Shi_Cnt - 1
@@ -203,7 +218,9 @@ Public Class set_snow_condition
 
         Dim btm As New Bitmap(LinePictureBox2.Width, LinePictureBox2.Height)
         Dim g As Graphics = Graphics.FromImage(btm)
-        g.DrawLine(New Pen(Color.Gray, 3), 0, 0, 700, 0)
+        Using p As New Pen(Color.Gray, 3)
+            g.DrawLine(p, 0, 0, 700, 0)
+        End Using
         g.Dispose()
 
         LinePictureBox2.Image = btm
@@ -232,6 +249,7 @@ Public Class set_snow_condition
         WelbeRa.S_Dome = 0
         WelbeRa.S_Oroshi = 0
         WelbeRa.Dins2_Flag = 0
+        WelbeRa.Ken_No_s = -1
     End Sub
 
     Private Sub CityComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CityComboBox.SelectedIndexChanged
@@ -355,9 +373,14 @@ Public Class set_snow_condition
     End Sub
 
     Private Sub CancelButton_Click(sender As Object, e As EventArgs) Handles CancelButton.Click
-        ' Writes back the city index and mode held in the form's own fields.
+        ' Writes back the city index, mode and inputs held in the form's own fields.
         WelbeRa.S_Shi_No = WelbeRa.S_Shi_NoD
-        WelbeRa.SekiSetu_cal = SekiSetu_calD
+        WelbeRa.Ls = LsD
+        WelbeRa.Rs = RsD
+        WelbeRa.S_Sai_No = S_Sai_NoD
+        WelbeRa.SekiSetu_cal = SekiSetu_cal0
+        WelbeRa.Ps_Flag = Ps_FlagD
+        WelbeRa.s_alfa = s_alfaD
         WelbeRa.SetsndCalc = SetsndCalcD
 
         Me.Close()
