@@ -21,6 +21,7 @@ Public Class show_wind_load_wall
     ''' reads it to decide HasMorePages.
     ''' </summary>
     Dim np As Integer               '印刷ページ数
+    Dim print_restart As Boolean    '印刷ジョブ開始
     ''' <summary>
     ''' ns and ne are the first and last row numbers, counted from 1, printed on the current page.
     ''' </summary>
@@ -32,7 +33,8 @@ Public Class show_wind_load_wall
     ''' </summary>
     Dim nnn As Integer
     ''' <summary>
-    ''' cs is the total row count, one per (i, j) pair of WelbeRa.kaisuu_count. ne is clamped to it,
+    ''' cs is the total row count, one per (i, j) pair of WelbeRa.kaisuu_count, or P_Cal_Cnt in the
+    ''' height mode. ne is clamped to it,
     ''' so it has to match the rows filled into the consecu arrays.
     ''' </summary>
     Dim cs As Integer
@@ -88,9 +90,8 @@ Public Class show_wind_load_wall
         Dim bmp As New Bitmap(WindLoadPictureBox.Width, WindLoadPictureBox.Height)  ' Bitmap の作成
         Dim g As Graphics = Graphics.FromImage(bmp)         ' Graphics オブジェクトの作成
 
-        ' The fill covers only the top pic_H pixels. Any part of the bitmap below that band stays
-        ' transparent.
-        Dim rect As New Rectangle(0, 0, WindLoadPictureBox.Width, pic_H)    '四角形の作成
+        ' The fill covers the whole height of the bitmap.
+        Dim rect As New Rectangle(0, 0, WindLoadPictureBox.Width, bmp.Height)    '四角形の作成
         Dim rgn As New Region(rect)
         ' The screen copy uses a light gray background (242, 242, 242); the clip copy uses white.
         Dim sBrush As New SolidBrush(Color.FromArgb(255, 242, 242, 242))
@@ -1018,14 +1019,17 @@ Public Class show_wind_load_wall
         Dim j As Integer
         Dim k As Integer
 
-        ' cs counts kaisuu_count(i) + 1 rows for each i in every table mode. Only the
-        ' floor-numbered printout is split by ns and ne.
+        ' cs counts kaisuu_count(i) + 1 rows for each i in the floor table modes, and P_Cal_Cnt
+        ' rows in the height mode. Every printed table is split by ns and ne.
         cs = 0
         For i = 0 To WelbeRa.max_kaisou
             For j = 0 To WelbeRa.kaisuu_count(i)
                 cs += 1
             Next j
         Next i
+        If Not WelbeRa.WallGlsH_Flag Then
+            cs = WelbeRa.P_Cal_Cnt
+        End If
 
         '===================================================================================
         '印刷ページ数の計算(maxPage=1000 c1=35 c2=50)
@@ -1070,6 +1074,7 @@ Public Class show_wind_load_wall
         If ppd.ShowDialog() = DialogResult.OK Then
 
             '印刷
+            print_restart = True
             pd.Print()
         End If
 
@@ -1081,9 +1086,12 @@ Public Class show_wind_load_wall
     ''' job starts again at page 1.
     ''' </summary>
     Private Sub pd_PrintPage(sender As System.Object, e As System.Drawing.Printing.PrintPageEventArgs)
-        ' ag starts at 1 only the first time the handler runs. After that, its value at the start
-        ' of a job comes from the reset at the end of the previous job.
+        ' PrintForm sets print_restart before each job, so ag starts every job at page 1.
         Static ag As Integer = 1
+        If print_restart Then
+            ag = 1
+            print_restart = False
+        End If
 
         Dim base_x_main As Single
         Dim base_y_main As Single
@@ -1203,10 +1211,12 @@ Public Class show_wind_load_wall
         Dim box_1_w As Single = 75.0! * hrs                     '枠の幅
         Dim box_1_h As Single = 18.0! * hrs                     '枠の高さ
         '==================================================WallGlsH_Flag=True================================================
+        Dim keep_Height As Integer = WindLoadPictureBox.Height
+        Dim keep_pic_H As Integer = pic_H
         If WelbeRa.WallGlsH_Flag Then
-            ' These lines also resize the on-screen WindLoadPictureBox and overwrite pic_H on
-            ' every printed page. They use print-layout values: row height 18 plus offset 380 on
-            ' page 1 and 0 on later pages.
+            ' These lines also resize the on-screen WindLoadPictureBox and overwrite pic_H with
+            ' print-layout values: row height 18 plus offset 380 on page 1 and 0 on later pages.
+            ' Both are put back right after this block.
             If WelbeRa.gls_height_Flag = True Then
                 '高さを求めておく
                 WindLoadPictureBox.Height = (WelbeRa.top_flr + 3) * box_1_h + offset_Y22
@@ -1224,6 +1234,8 @@ Public Class show_wind_load_wall
             '高さを求めておく
             pic_H = (WelbeRa.P_Cal_Cnt + 3) * box_1_h + offset_Y22
         End If
+        WindLoadPictureBox.Height = keep_Height
+        pic_H = keep_pic_H
 
         '---風圧力計算表の中の数字---
         Dim p_max As Single                               '最大の風圧力
@@ -1234,9 +1246,16 @@ Public Class show_wind_load_wall
         '連続した階を抽出し、それをページごとに表示する
         '------------------------------------------------------------------------------
 
+        ns = c1 + c2 * (ag - 2) + 1
+        ne = c1 + c2 * (ag - 1)
+        If ag = 1 Then
+            ns = 1
+        End If
+        If ne >= cs Then
+            ne = cs
+        End If
         If WelbeRa.WallGlsH_Flag Then
-            ' Only this floor-numbered table is split across pages, using ns and ne over the
-            ' consecu arrays.
+            ' This floor-numbered table reads its rows from the consecu arrays, using ns and ne.
             If WelbeRa.gls_height_Flag = True Then      '地表面からのガラス上端高さ表示のとき
                 '各項目の表示 
                 e.Graphics.DrawString("階数", New Font(font_style, font_size_1), Brushes.Black, (base_x_down + 0 * box_1_w + (base_x_down + 1 * box_1_w)) / 2.0, (base_y_down + 0 * box_1_h + (base_y_down + 1 * box_1_h)) / 2.0, stringFormat1)
@@ -1324,10 +1343,13 @@ Public Class show_wind_load_wall
                 e.Graphics.DrawLine(New Pen(Color.Black, 0.5!), base_x_down + 0 * box_1_w, base_y_down + 2 * box_1_h, base_x_down + 4 * box_1_w, base_y_down + 2 * box_1_h)
                 '各階の内容の表示と罫線
                 k_v_Cnt = 0
-                ' In this mode and in the height mode below, every printed page draws the whole
-                ' table from the data; ns and ne are not used here.
+                k_v_Cnt1 = 0
+                ' In this mode and in the height mode below, each printed page draws only rows ns
+                ' to ne of the table, counted from the top.
                 For i = WelbeRa.max_kaisou To 0 Step -1
                     For j = WelbeRa.kaisuu_count(i) To 0 Step -1
+                        k_v_Cnt1 += 1
+                        If k_v_Cnt1 < ns OrElse k_v_Cnt1 > ne Then Continue For
                         e.Graphics.DrawString(WelbeRa.Grnd_GlsTop_h(i, j), New Font(font_style, font_size_1), Brushes.Black, (base_x_down + 0 * box_1_w + (base_x_down + 1 * box_1_w)) / 2.0, (base_y_down + (k_v_Cnt + 2) * box_1_h + (base_y_down + (k_v_Cnt + 3) * box_1_h)) / 2.0, stringFormat1)  '地表面からのガラス上端高さ
                         e.Graphics.DrawString(WelbeRa.Sekkei_Fuuatsu(i, j, 0), New Font(font_style, font_size_1), Brushes.Black, (base_x_down + 1 * box_1_w + (base_x_down + 2 * box_1_w)) / 2.0, (base_y_down + (k_v_Cnt + 2) * box_1_h + (base_y_down + (k_v_Cnt + 3) * box_1_h)) / 2.0, stringFormat1)   '正圧
                         e.Graphics.DrawString(WelbeRa.Sekkei_Fuuatsu(i, j, 1), New Font(font_style, font_size_1), Brushes.Black, (base_x_down + 2 * box_1_w + (base_x_down + 3 * box_1_w)) / 2.0, (base_y_down + (k_v_Cnt + 2) * box_1_h + (base_y_down + (k_v_Cnt + 3) * box_1_h)) / 2.0, stringFormat1)   '負圧一般部
@@ -1365,16 +1387,18 @@ Public Class show_wind_load_wall
             '各階の内容の表示と罫線
             '=====data
             k_v_Cnt = 0
-            ' Only index 0 of the first dimension is read, and the whole list is drawn on every
-            ' page.
+            ' Only index 0 of the first dimension is read. Each page draws rows ns to ne, while
+            ' p_max is taken over the whole list.
             For l = 0 To 0
                 For j = WelbeRa.P_Cal_Cnt - 1 To 0 Step -1
+                    If WelbeRa.P_Cal_Cnt - j >= ns AndAlso WelbeRa.P_Cal_Cnt - j <= ne Then
                     e.Graphics.DrawString(WelbeRa.P_Cal_Z(j), New Font(font_style, font_size_1), Brushes.Black, (base_x_down + 0 * box_1_w + (base_x_down + 1 * box_1_w)) / 2.0, (base_y_down + (k_v_Cnt + 2) * box_1_h + (base_y_down + (k_v_Cnt + 3) * box_1_h)) / 2.0, stringFormat1)  '地上からの高さ
                     e.Graphics.DrawString(WelbeRa.Sekkei_Fuuatsu(l, j, 0), New Font(font_style, font_size_1), Brushes.Black, (base_x_down + 1 * box_1_w + (base_x_down + 2 * box_1_w)) / 2.0, (base_y_down + (k_v_Cnt + 2) * box_1_h + (base_y_down + (k_v_Cnt + 3) * box_1_h)) / 2.0, stringFormat1)          '正圧 
                     e.Graphics.DrawString(WelbeRa.Sekkei_Fuuatsu(l, j, 1), New Font(font_style, font_size_1), Brushes.Black, (base_x_down + 2 * box_1_w + (base_x_down + 3 * box_1_w)) / 2.0, (base_y_down + (k_v_Cnt + 2) * box_1_h + (base_y_down + (k_v_Cnt + 3) * box_1_h)) / 2.0, stringFormat1)   '負圧一般部 
                     e.Graphics.DrawString(WelbeRa.Sekkei_Fuuatsu(l, j, 2), New Font(font_style, font_size_1), Brushes.Black, (base_x_down + 3 * box_1_w + (base_x_down + 4 * box_1_w)) / 2.0, (base_y_down + (k_v_Cnt + 2) * box_1_h + (base_y_down + (k_v_Cnt + 3) * box_1_h)) / 2.0, stringFormat1)   '負圧隅角部 
                     e.Graphics.DrawLine(New Pen(Color.Black, 0.5!), base_x_down, base_y_down + (k_v_Cnt + 3) * box_1_h, base_x_down + 4 * box_1_w, base_y_down + (k_v_Cnt + 3) * box_1_h)                   '枠組　横罫線
                     k_v_Cnt += 1
+                    End If
                     ' p_max becomes the largest positive pressure, as on screen, and sizes the
                     ' chart's pressure axis.
                     If p_max < WelbeRa.Sekkei_Fuuatsu(l, j, 0) Then p_max = WelbeRa.Sekkei_Fuuatsu(l, j, 0)
