@@ -257,7 +257,7 @@ Module strscal
 
         n_try = 0
         i = 0
-        While (i = 0)
+        While (True)
             ''''' ここから配列追加（Addtion）関数
             For j = 1 To ll                                     '１＜＝ ｊ <= ll
                 For k = 1 To (ll + 1)                               '１＜＝ ｋ <= ll+1
@@ -296,7 +296,7 @@ Module strscal
 140:        ''''''------- 特異なので、行を入れ替える
             n_try = n_try + 1
             If (n_try < ll * (ll - 1)) Then
-                i = (n_try - (n_try - 1) / (ll - 1) * (ll - 1))
+                i = (n_try - ((n_try - 1) \ (ll - 1)) * (ll - 1))
                 '''入れ替え
                 For j = 1 To (ll + 1)                               '１＜＝ ｊ <= ll+1
                     dd = G(i, j)
@@ -460,7 +460,7 @@ Module strscal
         If S_bAPRA = 0 Then
             P_1 = 0
             P_2 = 0
-            Exit Sub
+            GoTo RestoreSize
         End If
         ' Both ply stiffnesses scale with thickness cubed over the same denominator. Only their
         ' ratio and K_air set the split.
@@ -469,18 +469,19 @@ Module strscal
         If (S_11 * s_22) = 0 Then
             P_1 = 0
             P_2 = 0
-            Exit Sub
+            GoTo RestoreSize
         End If
         b_1 = K_air + 1 / S_11 + 1 / s_22
         If b_1 = 0 Then
             P_1 = 0
             P_2 = 0
-            Exit Sub
+            GoTo RestoreSize
         End If
         ' P_1 + P_2 is always 1, since both are divided by b_1. With K_air = 0, P_1 = ts³/(ts³ +
         ' tL³). Plies of 5 and 6 give P_1 = 125/341 ≈ 0.37 and P_2 ≈ 0.63.
         P_1 = (K_air + 1 / s_22) / b_1
         P_2 = 1 / S_11 / b_1
+RestoreSize:
         '  三角形などのSizeA/Bは、Solve前のSizeA/Bに戻す
         My.Forms.WelbeRa.Str_Beta = ITA_r
         My.Forms.WelbeRa.Disp_Alpha = ALPHA_r
