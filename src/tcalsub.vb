@@ -942,10 +942,9 @@ Module tcalsub
                                     End If
 
 
-                                    ' This is a strict less-than, so a load exactly at the limit
-                                    ' is not accepted here, whereas the single and laminated
-                                    ' searches accept equality.
-                                    If WelbeRa.SHG_PT(ii, 0, j) < R1 Then
+                                    ' A load exactly at the limit is accepted, as in the single
+                                    ' and laminated searches.
+                                    If WelbeRa.SHG_PT(ii, 0, j) <= R1 Then
                                         WelbeRa.SHG_K_PT(ii, 0, j) = R1
 
                                         For ig = 0 To 1
