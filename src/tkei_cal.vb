@@ -340,7 +340,7 @@ Module tkei_cal
 
     '   ***  Cpiの算出 ***
     Select Case WelbeRa.Yane_No
-      ' Yane_No 6, or a Tmono_No other than 0 or 1, matches no case, so S_CpiGpi and H_CpiGpi keep
+      ' A Tmono_No other than 0 or 1 matches no case, so S_CpiGpi and H_CpiGpi keep
       ' whatever they held before.
       Case 0, 1, 2, 3, 4, 5
         Select Case WelbeRa.Tmono_No
@@ -351,7 +351,7 @@ Module tkei_cal
             WelbeRa.S_CpiGpi = -1.2
             WelbeRa.H_CpiGpi = 1.5
         End Select
-      Case 7
+      Case 6, 7
         WelbeRa.S_CpiGpi = 0
         WelbeRa.H_CpiGpi = 0
     End Select
