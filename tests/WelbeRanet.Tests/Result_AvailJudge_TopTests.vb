@@ -145,4 +145,75 @@ Public Class Result_AvailJudge_TopTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' 次へ with a 切妻屋根 (the program works out its pressures, Cpi・Gpi −0.5), 戻る, then
+    ''' 独立上家(切妻屋根) → 次へ → 計算: an open canopy has no internal pressure, so Cpi・Gpi is 0 as
+    ''' for 独立上家(翼型屋根), not the gable roof's value left over.
+    ''' </summary>
+    <Fact>
+    Sub AvailJudgeTop_CanopyRoofAfterGoingBack_HasNoInternalPressure()
+        Dim failure As Exception = Nothing
+        Dim roof = Sub(w As set_wind_load, kind As Integer)
+                       WhenShown(Of set_roof_condition)(Sub(f)
+                                                            f.RoofKindComboBox.SelectedIndex = kind
+                                                            f.thetaTextBox.Text = "20"
+                                                            f.OKButton.PerformClick()
+                                                        End Sub)
+                       w.SnowRoofSetButton.PerformClick()
+                   End Sub
+        WithProgram(Sub(intro)
+                        Using part As New select_calc_part
+                            part.Show()
+                            part.CalcPart4RadioButton.Checked = True
+                            WhenShown(Of set_wind_load)(
+                                Sub(w)
+                                    roof(w, 0)
+                                    WhenShown(Of set_snow_condition)(Sub(f) f.OKButton.PerformClick())
+                                    w.SnowCondSetButton.PerformClick()
+                                    w.TxtInput0.Text = "12"
+                                    w.TxtInput1.Text = "10"
+                                    WhenShown(Of set_calc_condition)(
+                                        Sub(c)
+                                            WhenShown(Of set_wind_load)(
+                                                Sub(w2)
+                                                    roof(w2, 6)
+                                                    WhenShown(Of set_calc_condition)(
+                                                        Sub(c2)
+                                                            c2.SuppMethod0RadioButton.Checked = True
+                                                            c2.CalCont2RadioButton.Checked = True
+                                                            WhenShown(Of set_glass_spec)(Sub(gs)
+                                                                                             TwoPanes(gs, 0)
+                                                                                             gs.SetGlassOKButton.PerformClick()
+                                                                                         End Sub)
+                                                            c2.GlassSpec11Button.PerformClick()
+                                                            WhenShown(Of Result_AvailJudge_Top)(
+                                                                Sub(f)
+                                                                    Try
+                                                                        Dim P = Program
+                                                                        Dim cpeGpe As String = Format(P.SHG_Cpe(0) * P.SHG_Gpe(0), P.Format2)
+                                                                        Assert.Equal({0.0F, 0.0F}, {P.SHG_CGpi(0), P.SHG_CGpi(1)})
+                                                                        Assert.Contains("正圧" & cpeGpe & Format(0, P.Format2) & cpeGpe, PrintedText(f))
+                                                                    Catch ex As Exception
+                                                                        failure = ex
+                                                                    End Try
+                                                                    f.Close()
+                                                                End Sub)
+                                                            c2.SetCalcCalcButton.PerformClick()
+                                                            c2.Close()
+                                                        End Sub)
+                                                    w2.SetWLNextButton.PerformClick()
+                                                    w2.Close()
+                                                End Sub)
+                                            c.SetCalcBackButton.PerformClick()
+                                            c.Close()
+                                        End Sub)
+                                    w.SetWLNextButton.PerformClick()
+                                    w.Close()
+                                End Sub)
+                            part.SelectPartOKButton.PerformClick()
+                        End Using
+                    End Sub)
+        If failure IsNot Nothing Then Throw failure
+    End Sub
+
 End Class
