@@ -45,6 +45,7 @@ Public Class select_calc_part
 
         Dim Moji_Size As Single = 12
         Dim Font_kind As String = "MS UI Gothic"
+        Dim flowFont As New Font(Font_kind, Moji_Size)
 
         FlowPictureBox.Size = New Size(CInt(IMG_W), CInt(IMG_H))
 
@@ -67,40 +68,42 @@ Public Class select_calc_part
         Dim Yh As Single = IMG_H - 1
 
         ' 矢印を描く 
-        g.FillPolygon(New SolidBrush(Color.LightBlue), New Point() {New Point(0, 0), New Point(CInt(X(2)), 0), New Point(CInt(X(3)), CInt(IMG_H / 2)), _
+        g.FillPolygon(Brushes.LightBlue, New Point() {New Point(0, 0), New Point(CInt(X(2)), 0), New Point(CInt(X(3)), CInt(IMG_H / 2)), _
                                                                     New Point(CInt(X(2)), CInt(Yh)), New Point(0, CInt(Yh))})
         ' 矢印の輪郭を描く 
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(0, 0), New Point(CInt(X(2)), 0), New Point(CInt(X(3)), CInt(IMG_H / 2)), _
+        g.DrawPolygon(Pens.Black, New Point() {New Point(0, 0), New Point(CInt(X(2)), 0), New Point(CInt(X(3)), CInt(IMG_H / 2)), _
                                                           New Point(CInt(X(2)), CInt(Yh)), New Point(0, CInt(Yh))})
 
         ' 矢印を描く 
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(CInt(X(2)), 0), New Point(CInt(X(4)), 0), New Point(CInt(X(5)), CInt(IMG_H / 2)), _
+        g.FillPolygon(Brushes.LightCyan, New Point() {New Point(CInt(X(2)), 0), New Point(CInt(X(4)), 0), New Point(CInt(X(5)), CInt(IMG_H / 2)), _
                                                                     New Point(CInt(X(4)), CInt(Yh)), New Point(CInt(X(2)), CInt(Yh)), New Point(CInt(X(3)), CInt(IMG_H / 2))})
         ' 矢印の輪郭を描く 
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(CInt(X(2)), 0), New Point(CInt(X(4)), 0), New Point(CInt(X(5)), CInt(IMG_H / 2)), _
+        g.DrawPolygon(Pens.Black, New Point() {New Point(CInt(X(2)), 0), New Point(CInt(X(4)), 0), New Point(CInt(X(5)), CInt(IMG_H / 2)), _
                                                           New Point(CInt(X(4)), CInt(Yh)), New Point(CInt(X(2)), CInt(Yh)), New Point(CInt(X(3)), CInt(IMG_H / 2))})
 
         ' 矢印を描く 
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(CInt(X(4)), 0), New Point(CInt(X(6)), 0), New Point(CInt(X(7)), CInt(IMG_H / 2)), _
+        g.FillPolygon(Brushes.LightCyan, New Point() {New Point(CInt(X(4)), 0), New Point(CInt(X(6)), 0), New Point(CInt(X(7)), CInt(IMG_H / 2)), _
                                                                     New Point(CInt(X(6)), CInt(Yh)), New Point(CInt(X(4)), CInt(Yh)), New Point(CInt(X(5)), CInt(IMG_H / 2))})
         ' 矢印の輪郭を描く 
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(CInt(X(4)), 0), New Point(CInt(X(6)), 0), New Point(CInt(X(7)), CInt(IMG_H / 2)), _
+        g.DrawPolygon(Pens.Black, New Point() {New Point(CInt(X(4)), 0), New Point(CInt(X(6)), 0), New Point(CInt(X(7)), CInt(IMG_H / 2)), _
                                                           New Point(CInt(X(6)), CInt(Yh)), New Point(CInt(X(4)), CInt(Yh)), New Point(CInt(X(5)), CInt(IMG_H / 2))})
 
 
         ' 矢印を描く 
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(CInt(X(6)), 0), New Point(CInt(IMG_W), 0), New Point(CInt(IMG_W), CInt(Yh)), New Point(CInt(X(6)), CInt(Yh)), New Point(CInt(X(7)), CInt(IMG_H / 2))})
+        g.FillPolygon(Brushes.LightCyan, New Point() {New Point(CInt(X(6)), 0), New Point(CInt(IMG_W), 0), New Point(CInt(IMG_W), CInt(Yh)), New Point(CInt(X(6)), CInt(Yh)), New Point(CInt(X(7)), CInt(IMG_H / 2))})
         ' 矢印の輪郭を描く 
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(CInt(X(6)), 0), New Point(CInt(IMG_W - 1), 0), New Point(CInt(IMG_W - 1), CInt(Yh)), New Point(CInt(X(6)), CInt(Yh)), New Point(CInt(X(7)), CInt(IMG_H / 2))})
+        g.DrawPolygon(Pens.Black, New Point() {New Point(CInt(X(6)), 0), New Point(CInt(IMG_W - 1), 0), New Point(CInt(IMG_W - 1), CInt(Yh)), New Point(CInt(X(6)), CInt(Yh)), New Point(CInt(X(7)), CInt(IMG_H / 2))})
 
         ' The first step is black and the later ones are gray, marking this screen as the current
         ' step. Each label is centred between its shape's tip and the previous tip.
-        g.DrawString("検討部位", New Font(Font_kind, Moji_Size), Brushes.Black, (X(1) + X(3)) / 2, (0 + Yh) / 2, sf)
-        g.DrawString("設計風圧力", New Font(Font_kind, Moji_Size), Brushes.Gray, (X(3) + X(5)) / 2, (0 + Yh) / 2, sf)
-        g.DrawString("許容風圧力・許容応力", New Font(Font_kind, Moji_Size), Brushes.Gray, (X(5) + X(7)) / 2, (0 + Yh) / 2, sf)
-        g.DrawString("結果", New Font(Font_kind, Moji_Size), Brushes.Gray, (X(7) + IMG_W) / 2, (0 + Yh) / 2, sf)
+        g.DrawString("検討部位", flowFont, Brushes.Black, (X(1) + X(3)) / 2, (0 + Yh) / 2, sf)
+        g.DrawString("設計風圧力", flowFont, Brushes.Gray, (X(3) + X(5)) / 2, (0 + Yh) / 2, sf)
+        g.DrawString("許容風圧力・許容応力", flowFont, Brushes.Gray, (X(5) + X(7)) / 2, (0 + Yh) / 2, sf)
+        g.DrawString("結果", flowFont, Brushes.Gray, (X(7) + IMG_W) / 2, (0 + Yh) / 2, sf)
 
-        ' Only the Graphics is disposed. The bitmap stays alive as the PictureBox image.
+        ' The drawing objects are disposed. The bitmap stays alive as the PictureBox image.
+        flowFont.Dispose()
+        sf.Dispose()
         g.Dispose()
         FlowPictureBox.Image = flowBmp
 
@@ -215,6 +218,7 @@ Public Class select_calc_part
         ' just loaded.
         If WelbeRa.LoadData_NG_Flag = 0 Then  'データ読込OKの時
 
+            WelbeRa.LoadDataFlag = 0
             Select Case WelbeRa.OptSelected_No
                 Case 0
                     CalcPart1RadioButton.Checked = True
