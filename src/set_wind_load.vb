@@ -52,29 +52,39 @@ Public Class set_wind_load
         ' image.
         Dim Y_G As Single = flow_hi - 1
 
+        Dim cyan_brush As New SolidBrush(Color.LightCyan)
+        Dim blue_brush As New SolidBrush(Color.LightBlue)
+        Dim black_pen As New Pen(Color.Black)
+        Dim hoko_font As New Font(font_hoko, hoko_Pn1)
+
         'flow_form 1
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(0, 0), New Point(X1, 0), New Point(X1D, flow_hi / 2), New Point(X1, Y_G), New Point(0, Y_G)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(0, 0), New Point(X1, 0), New Point(X1D, flow_hi / 2), New Point(X1, Y_G), New Point(0, Y_G)})
+        g.FillPolygon(cyan_brush, New Point() {New Point(0, 0), New Point(X1, 0), New Point(X1D, flow_hi / 2), New Point(X1, Y_G), New Point(0, Y_G)})
+        g.DrawPolygon(black_pen, New Point() {New Point(0, 0), New Point(X1, 0), New Point(X1D, flow_hi / 2), New Point(X1, Y_G), New Point(0, Y_G)})
 
         'flow_form 2
-        g.FillPolygon(New SolidBrush(Color.LightBlue), New Point() {New Point(X1, 0), New Point(X2, 0), New Point(X2D, flow_hi / 2), New Point(X2, Y_G), New Point(X1, Y_G), New Point(X1D, flow_hi / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(X1, 0), New Point(X2, 0), New Point(X2D, flow_hi / 2), New Point(X2, Y_G), New Point(X1, Y_G), New Point(X1D, flow_hi / 2)})
+        g.FillPolygon(blue_brush, New Point() {New Point(X1, 0), New Point(X2, 0), New Point(X2D, flow_hi / 2), New Point(X2, Y_G), New Point(X1, Y_G), New Point(X1D, flow_hi / 2)})
+        g.DrawPolygon(black_pen, New Point() {New Point(X1, 0), New Point(X2, 0), New Point(X2D, flow_hi / 2), New Point(X2, Y_G), New Point(X1, Y_G), New Point(X1D, flow_hi / 2)})
 
         'flow_form 3
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(X2, 0), New Point(X3, 0), New Point(X3D, flow_hi / 2), New Point(X3, Y_G), New Point(X2, Y_G), New Point(X2D, flow_hi / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(X2, 0), New Point(X3, 0), New Point(X3D, flow_hi / 2), New Point(X3, Y_G), New Point(X2, Y_G), New Point(X2D, flow_hi / 2)})
+        g.FillPolygon(cyan_brush, New Point() {New Point(X2, 0), New Point(X3, 0), New Point(X3D, flow_hi / 2), New Point(X3, Y_G), New Point(X2, Y_G), New Point(X2D, flow_hi / 2)})
+        g.DrawPolygon(black_pen, New Point() {New Point(X2, 0), New Point(X3, 0), New Point(X3D, flow_hi / 2), New Point(X3, Y_G), New Point(X2, Y_G), New Point(X2D, flow_hi / 2)})
 
         'flow_form 4
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(X3, 0), New Point(wide, 0), New Point(wide, Y_G), New Point(X3, Y_G), New Point(X3D, flow_hi / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(X3, 0), New Point(wide - 1, 0), New Point(wide - 1, Y_G), New Point(X3, Y_G), New Point(X3D, flow_hi / 2)})
+        g.FillPolygon(cyan_brush, New Point() {New Point(X3, 0), New Point(wide, 0), New Point(wide, Y_G), New Point(X3, Y_G), New Point(X3D, flow_hi / 2)})
+        g.DrawPolygon(black_pen, New Point() {New Point(X3, 0), New Point(wide - 1, 0), New Point(wide - 1, Y_G), New Point(X3, Y_G), New Point(X3D, flow_hi / 2)})
 
 
         ''文字挿入
-        g.DrawString("検討部位(" + WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) + ")", New Font(font_hoko, hoko_Pn1), Brushes.Gray, (X0 + X1D) / 2, (0 + Y_G) / 2, sf)
-        g.DrawString("設計風圧力", New Font(font_hoko, hoko_Pn1), Brushes.Black, (X1D + X2D) / 2, (0 + Y_G) / 2, sf)
-        g.DrawString("許容風圧力・許容応力", New Font(font_hoko, hoko_Pn1), Brushes.Gray, (X2D + X3D) / 2, (0 + Y_G) / 2, sf)
-        g.DrawString("結果", New Font(font_hoko, hoko_Pn1), Brushes.Gray, (X3D + wide) / 2, (0 + Y_G) / 2, sf)
+        g.DrawString("検討部位(" + WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) + ")", hoko_font, Brushes.Gray, (X0 + X1D) / 2, (0 + Y_G) / 2, sf)
+        g.DrawString("設計風圧力", hoko_font, Brushes.Black, (X1D + X2D) / 2, (0 + Y_G) / 2, sf)
+        g.DrawString("許容風圧力・許容応力", hoko_font, Brushes.Gray, (X2D + X3D) / 2, (0 + Y_G) / 2, sf)
+        g.DrawString("結果", hoko_font, Brushes.Gray, (X3D + wide) / 2, (0 + Y_G) / 2, sf)
 
+        cyan_brush.Dispose()
+        blue_brush.Dispose()
+        black_pen.Dispose()
+        hoko_font.Dispose()
+        sf.Dispose()
         g.Dispose()
         FlowPictureBox.Image = bmp
 
@@ -95,7 +105,9 @@ Public Class set_wind_load
         Dim g As Graphics
         g = Graphics.FromImage(bmp)
 
-        g.DrawLine(New Pen(Color.Gray, 3.0F), 0, 0, 700, 0)
+        Dim line_pen As New Pen(Color.Gray, 3.0F)
+        g.DrawLine(line_pen, 0, 0, 700, 0)
+        line_pen.Dispose()
         g.Dispose()
         LinePictureBox.Image = bmp
 
@@ -420,7 +432,7 @@ Public Class set_wind_load
             If TxtInput2.Enabled Then
                 ' Below 60 m with a ratio of 2 or less, the flag selects show_wind_load_2. When
                 ' TxtInput2 is disabled, the flag keeps its previous value.
-                If TxtInput0.Text < 60 And WelbeRa.Bldgasp <= 2 Then
+                If Val(TxtInput0.Text) < 60 And WelbeRa.Bldgasp <= 2 Then
                     WelbeRa.RWpeakwflag = 1
                 Else
                     WelbeRa.RWpeakwflag = 0                                '最大風圧力等を負担幅別に表示するための変数追加
@@ -502,7 +514,7 @@ Public Class set_wind_load
                 RepPerTextBox.Focus()
                 Exit Sub
             End If
-            If WelbeRa.sai_dir = 0 Then
+            If Val(RepPerTextBox.Text) = 0 Then
                 RepPerTextBox.Focus()
                 Exit Sub
             End If
@@ -511,7 +523,7 @@ Public Class set_wind_load
         ' Same rule as in SetWLShowButton_Click, applied here for every option before moving on.
         WelbeRa.Bldgasp = Val(TxtInput0.Text) / (Val(TxtInput1.Text) * Val(TxtInput2.Text)) ^ 0.5
         If TxtInput2.Enabled Then
-            If TxtInput0.Text < 60 And WelbeRa.Bldgasp <= 2 Then
+            If Val(TxtInput0.Text) < 60 And WelbeRa.Bldgasp <= 2 Then
                 WelbeRa.RWpeakwflag = 1
             Else
                 WelbeRa.RWpeakwflag = 0                                '最大風圧力等を負担幅別に表示するための変数追加
