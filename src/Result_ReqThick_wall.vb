@@ -22,6 +22,10 @@ Partial Public Class Result_ReqThick_wall
         'フロー画像の属性
         Dim font_size As Single = 12
         Dim font_name As String = "MS UI Gothic"
+        Dim flow_font As New System.Drawing.Font(font_name, font_size)
+        Dim step_brush As New SolidBrush(Color.LightCyan)
+        Dim result_brush As New SolidBrush(Color.LightBlue)
+        Dim line_pen As New Pen(Color.Black)
 
         'フローの設定
         Dim Y1 = pic_L / 4 * 0 - pic_W / 4
@@ -44,42 +48,46 @@ Partial Public Class Result_ReqThick_wall
         Dim Y5 = pic_W - 1
 
         'フロー（1段目）の描画
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {
+        g.FillPolygon(step_brush, New Point() {
                       New Point(0, 0), New Point(Y2, 0), New Point(Y2_X, pic_W / 2), New Point(Y2, Y5), New Point(0, Y5)})
         ' The outline is drawn after the fill so the fill cannot cover it, and both repeat the
         ' same points, so change them together.
-        g.DrawPolygon(New Pen(Color.Black), New Point() {
+        g.DrawPolygon(line_pen, New Point() {
                       New Point(0, 0), New Point(Y2, 0), New Point(Y2_X, pic_W / 2), New Point(Y2, Y5), New Point(0, Y5)})
 
         'フロー（2段目）の描画
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {
+        g.FillPolygon(step_brush, New Point() {
                       New Point(Y2, 0), New Point(Y3, 0), New Point(Y3_X, pic_W / 2), New Point(Y3, Y5), New Point(Y2, Y5), New Point(Y2_X, pic_W / 2)})
         ' Each middle step is notched on the left to take the previous arrow tip, so the shapes
         ' meet without overlapping.
-        g.DrawPolygon(New Pen(Color.Black), New Point() {
+        g.DrawPolygon(line_pen, New Point() {
                       New Point(Y2, 0), New Point(Y3, 0), New Point(Y3_X, pic_W / 2), New Point(Y3, Y5), New Point(Y2, Y5), New Point(Y2_X, pic_W / 2)})
 
         'フロー（3段目）の描画
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {
+        g.FillPolygon(step_brush, New Point() {
                       New Point(Y3, 0), New Point(Y4, 0), New Point(Y4_X, pic_W / 2), New Point(Y4, Y5), New Point(Y3, Y5), New Point(Y3_X, pic_W / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {
+        g.DrawPolygon(line_pen, New Point() {
                       New Point(Y3, 0), New Point(Y4, 0), New Point(Y4_X, pic_W / 2), New Point(Y4, Y5), New Point(Y3, Y5), New Point(Y3_X, pic_W / 2)})
 
         'フロー（4段目）の描画
-        g.FillPolygon(New SolidBrush(Color.LightBlue), New Point() {
+        g.FillPolygon(result_brush, New Point() {
                       New Point(Y4, 0), New Point(pic_L, 0), New Point(pic_L, Y5), New Point(Y4, Y5), New Point(Y4_X, pic_W / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {
+        g.DrawPolygon(line_pen, New Point() {
                       New Point(Y4, 0), New Point(pic_L - 1, 0), New Point(pic_L - 1, Y5), New Point(Y4, Y5), New Point(Y4_X, pic_W / 2)})
 
         'フロー文字の描画
-        g.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", New System.Drawing.Font(font_name, font_size), Brushes.Gray, (Y1_X + Y2_X) / 2, (0 + Y5) / 2, sf)
+        g.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", flow_font, Brushes.Gray, (Y1_X + Y2_X) / 2, (0 + Y5) / 2, sf)
         ' Each label is centered between the tips bounding its step, e.g. (296.25 + 583.5) / 2 ≈
         ' 439.9 here.
-        g.DrawString("設計風圧力", New System.Drawing.Font(font_name, font_size), Brushes.Gray, (Y2_X + Y3_X) / 2, (0 + Y5) / 2, sf)
-        g.DrawString("許容風圧力・許容応力", New System.Drawing.Font(font_name, font_size), Brushes.Gray, (Y3_X + Y4_X) / 2, (0 + Y5) / 2, sf)
+        g.DrawString("設計風圧力", flow_font, Brushes.Gray, (Y2_X + Y3_X) / 2, (0 + Y5) / 2, sf)
+        g.DrawString("許容風圧力・許容応力", flow_font, Brushes.Gray, (Y3_X + Y4_X) / 2, (0 + Y5) / 2, sf)
         ' Only the result step gets a LightBlue fill and a black label, which sets it apart from
         ' the gray ones.
-        g.DrawString("結果", New System.Drawing.Font(font_name, font_size), Brushes.Black, (Y4_X + pic_L) / 2, (0 + Y5) / 2, sf)
+        g.DrawString("結果", flow_font, Brushes.Black, (Y4_X + pic_L) / 2, (0 + Y5) / 2, sf)
+        flow_font.Dispose()
+        step_brush.Dispose()
+        result_brush.Dispose()
+        line_pen.Dispose()
 
         ' This releases only the drawing surface; the bitmap lives on as the PictureBox image.
         g.Dispose()
