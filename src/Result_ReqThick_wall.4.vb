@@ -8,6 +8,7 @@ Partial Public Class Result_ReqThick_wall
     Dim c1 As Integer = 12
     Dim c2 As Integer = 16
     Dim np As Integer
+    Dim print_restart As Boolean    '印刷ジョブ開始
 
 
     Private Sub wall_kekka_matome()
@@ -132,6 +133,7 @@ Partial Public Class Result_ReqThick_wall
         'ダイアログを表示する（OKボタンがクリックされたら印刷開始）
         If pdlg.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             'プリント実行
+            print_restart = True
             pd.Print()
         End If
     End Sub

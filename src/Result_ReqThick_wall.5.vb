@@ -5,11 +5,15 @@ Partial Public Class Result_ReqThick_wall
 
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
         ' Static keeps the page number between PrintPage calls of one print run. Because the
-        ' procedure is not Shared, each instance of this form has its own counter. The counter
-        ' returns to 1 only after the last page has been drawn (see the end of this method).
+        ' procedure is not Shared, each instance of this form has its own counter. PrintForm
+        ' sets print_restart before each job, so the counter starts every job at page 1.
         ' Every page-dependent choice below depends on it: the conditions block, the drawings,
         ' the notes, the row range and the 400 floor.
         Static nowPageCnt As Integer = 1
+        If print_restart Then
+            nowPageCnt = 1
+            print_restart = False
+        End If
 
         ' stringFormat1 is a class field, centred both ways and set again on every page. Every
         ' table DrawString passes it, so the X and Y given are cell centres, computed as (left
