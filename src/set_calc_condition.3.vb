@@ -26,6 +26,10 @@ Partial Public Class set_calc_condition
 		Dim ht As Single = 36                  ' FlowPictureBoxの高さ
 		Dim fz As Single = 12                  ' 文字サイズ
 		Dim fc As String = "MS UI Gothic"      ' フォント名
+		Dim br1 As New SolidBrush(Color.LightCyan)
+		Dim br2 As New SolidBrush(Color.LightBlue)
+		Dim pn As New Pen(Color.Black)
+		Dim fnt As New Font(fc, fz)
 
 		'サイズ再指定
 		FlowPictureBox.Size = New Size(wd, ht)
@@ -48,36 +52,36 @@ Partial Public Class set_calc_condition
 		Dim y As Single = ht - 1        ' 下辺のY座標（ 1ドット引く）
 
 		' 塗りつぶし状態１
-		g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() _
+		g.FillPolygon(br1, New Point() _
 		{new Point(0, 0), new Point(x2, 0), new Point(x3, ht / 2), new Point(x2, y), new Point(0, y)})
 		'縁取り状態１
-		g.DrawPolygon(New Pen(Color.Black), New Point() _
+		g.DrawPolygon(pn, New Point() _
 		{new Point(0, 0), new Point(x2, 0), new Point(x3, ht / 2), new Point(x2, y), new Point(0, y)})
 
 		' 塗りつぶし状態２
-		g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() _
+		g.FillPolygon(br1, New Point() _
 		{new Point(x2, 0), new Point(x4, 0), new Point(x5, ht / 2), new Point(x4, y), new Point(x2, y), _
 		 new Point(x3, ht / 2)})
 		' 縁取り状態２
-		g.DrawPolygon(New Pen(Color.Black), New Point() _
+		g.DrawPolygon(pn, New Point() _
 		{new Point(x2, 0), new Point(x4, 0), new Point(x5, ht / 2), new Point(x4, y), new Point(x2, y), _
 		 new Point(x3, ht / 2)})
 
 		' 塗りつぶし状態３
-		g.FillPolygon(New SolidBrush(Color.LightBlue), New Point() _
+		g.FillPolygon(br2, New Point() _
 		{new Point(x4, 0), new Point(x6, 0), new Point(x7, ht / 2), new Point(x6, y), new Point(x4, y), _
 		 new Point(x5, ht / 2)})
 		' 縁取り状態３
-		g.DrawPolygon(New Pen(Color.Black), New Point() _
+		g.DrawPolygon(pn, New Point() _
 		{new Point(x4, 0), new Point(x6, 0), new Point(x7, ht / 2), new Point(x6, y), new Point(x4, y), _
 		 new Point(x5, ht / 2)})
 
 		' 塗りつぶし状態４
-		g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() _
+		g.FillPolygon(br1, New Point() _
 		{new Point(x6, 0), new Point(wd, 0), new Point(wd, y), new Point(x6, y), _
 		 new Point(x7, ht / 2)})
 		' 縁取り状態４
-		g.DrawPolygon(New Pen(Color.Black), New Point() _
+		g.DrawPolygon(pn, New Point() _
 		{new Point(x6, 0), new Point(wd - 1, 0), new Point(wd - 1, y), new Point(x6, y), _
 		 new Point(x7, ht / 2)})
 
@@ -86,21 +90,26 @@ Partial Public Class set_calc_condition
 		'------------------------------
 		' ①検討部位(...)
 		g.DrawString("検討部位(" & WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) & ")", _
-				 New Font(fc, fz), Brushes.Gray, (x1 + x3) / 2, (0 + y) / 2, sf)
+				 fnt, Brushes.Gray, (x1 + x3) / 2, (0 + y) / 2, sf)
 		' ②設計風圧力
-		g.DrawString("設計風圧力", New Font(fc, fz), Brushes.Gray, _
+		g.DrawString("設計風圧力", fnt, Brushes.Gray, _
 				 (x3 + x5) / 2, (0 + y) / 2, sf)
 		' ③許容応力
-		g.DrawString("許容風圧力・許容応力", New Font(fc, fz), Brushes.Black, _
+		g.DrawString("許容風圧力・許容応力", fnt, Brushes.Black, _
 				 (x5 + x7) / 2, (0 + y) / 2, sf)
 		' ④結果
-		g.DrawString("結果", New Font(fc, fz), Brushes.Gray, _
+		g.DrawString("結果", fnt, Brushes.Gray, _
 				 (x7 + wd) / 2, (0 + y) / 2, sf)
 
 		'------------------
 		' メモリの解放
 		'------------------
 		g.Dispose()
+		br1.Dispose()
+		br2.Dispose()
+		pn.Dispose()
+		fnt.Dispose()
+		sf.Dispose()
 
 		' ピクチャーを表示する
 		FlowPictureBox.Image = imag
@@ -129,7 +138,11 @@ Partial Public Class set_calc_condition
 		Case 0
 			CalCont0RadioButton.Checked = True
 		Case 1
-			CalCont1RadioButton.Checked = True
+			If CalCont1RadioButton.Enabled Then
+				CalCont1RadioButton.Checked = True
+			Else
+				CalCont0RadioButton.Checked = True
+			End If
 		Case 2
 			CalCont2RadioButton.Checked = True
 		End Select
