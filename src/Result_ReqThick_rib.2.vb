@@ -39,28 +39,30 @@ Partial Public Class Result_ReqThick_rib
         ' outline stays visible.
         Dim Flow_Yst As Single = H - 1
 
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(0, 0), New Point(CInt(Flow_X3), 0), New Point(CInt(Flow_X4), CInt(H / 2)), New Point(CInt(Flow_X3), CInt(Flow_Yst)), New Point(0, CInt(Flow_Yst))})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(0, 0), New Point(CInt(Flow_X3), 0), New Point(CInt(Flow_X4), CInt(H / 2)), New Point(CInt(Flow_X3), CInt(Flow_Yst)), New Point(0, CInt(Flow_Yst))})
+        g.FillPolygon(Brushes.LightCyan, New Point() {New Point(0, 0), New Point(CInt(Flow_X3), 0), New Point(CInt(Flow_X4), CInt(H / 2)), New Point(CInt(Flow_X3), CInt(Flow_Yst)), New Point(0, CInt(Flow_Yst))})
+        g.DrawPolygon(Pens.Black, New Point() {New Point(0, 0), New Point(CInt(Flow_X3), 0), New Point(CInt(Flow_X4), CInt(H / 2)), New Point(CInt(Flow_X3), CInt(Flow_Yst)), New Point(0, CInt(Flow_Yst))})
 
         ' Middle steps take a notch at (X4, H / 2) matching the previous tip, so neighbouring
         ' shapes share an outline.
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(CInt(Flow_X3), 0), New Point(CInt(Flow_X5), 0), New Point(CInt(Flow_X6), CInt(H / 2)), New Point(CInt(Flow_X5), CInt(Flow_Yst)), New Point(CInt(Flow_X3), CInt(Flow_Yst)), New Point(CInt(Flow_X4), CInt(H / 2))})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(CInt(Flow_X3), 0), New Point(CInt(Flow_X5), 0), New Point(CInt(Flow_X6), CInt(H / 2)), New Point(CInt(Flow_X5), CInt(Flow_Yst)), New Point(CInt(Flow_X3), CInt(Flow_Yst)), New Point(CInt(Flow_X4), CInt(H / 2))})
+        g.FillPolygon(Brushes.LightCyan, New Point() {New Point(CInt(Flow_X3), 0), New Point(CInt(Flow_X5), 0), New Point(CInt(Flow_X6), CInt(H / 2)), New Point(CInt(Flow_X5), CInt(Flow_Yst)), New Point(CInt(Flow_X3), CInt(Flow_Yst)), New Point(CInt(Flow_X4), CInt(H / 2))})
+        g.DrawPolygon(Pens.Black, New Point() {New Point(CInt(Flow_X3), 0), New Point(CInt(Flow_X5), 0), New Point(CInt(Flow_X6), CInt(H / 2)), New Point(CInt(Flow_X5), CInt(Flow_Yst)), New Point(CInt(Flow_X3), CInt(Flow_Yst)), New Point(CInt(Flow_X4), CInt(H / 2))})
 
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(CInt(Flow_X5), 0), New Point(CInt(Flow_X7), 0), New Point(CInt(Flow_X8), CInt(H / 2)), New Point(CInt(Flow_X7), CInt(Flow_Yst)), New Point(CInt(Flow_X5), CInt(Flow_Yst)), New Point(CInt(Flow_X6), CInt(H / 2))})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(CInt(Flow_X5), 0), New Point(CInt(Flow_X7), 0), New Point(CInt(Flow_X8), CInt(H / 2)), New Point(CInt(Flow_X7), CInt(Flow_Yst)), New Point(CInt(Flow_X5), CInt(Flow_Yst)), New Point(CInt(Flow_X6), CInt(H / 2))})
+        g.FillPolygon(Brushes.LightCyan, New Point() {New Point(CInt(Flow_X5), 0), New Point(CInt(Flow_X7), 0), New Point(CInt(Flow_X8), CInt(H / 2)), New Point(CInt(Flow_X7), CInt(Flow_Yst)), New Point(CInt(Flow_X5), CInt(Flow_Yst)), New Point(CInt(Flow_X6), CInt(H / 2))})
+        g.DrawPolygon(Pens.Black, New Point() {New Point(CInt(Flow_X5), 0), New Point(CInt(Flow_X7), 0), New Point(CInt(Flow_X8), CInt(H / 2)), New Point(CInt(Flow_X7), CInt(Flow_Yst)), New Point(CInt(Flow_X5), CInt(Flow_Yst)), New Point(CInt(Flow_X6), CInt(H / 2))})
 
         ' Only the result step uses LightBlue and a flat right edge at W.
-        g.FillPolygon(New SolidBrush(Color.LightBlue), New Point() {New Point(CInt(Flow_X7), 0), New Point(CInt(W), 0), New Point(CInt(W), CInt(Flow_Yst)), New Point(CInt(Flow_X7), CInt(Flow_Yst)), New Point(CInt(Flow_X8), CInt(H / 2))})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(CInt(Flow_X7), 0), New Point(CInt(W - 1), 0), New Point(CInt(W - 1), CInt(Flow_Yst)), New Point(CInt(Flow_X7), CInt(Flow_Yst)), New Point(CInt(Flow_X8), CInt(H / 2))})
+        g.FillPolygon(Brushes.LightBlue, New Point() {New Point(CInt(Flow_X7), 0), New Point(CInt(W), 0), New Point(CInt(W), CInt(Flow_Yst)), New Point(CInt(Flow_X7), CInt(Flow_Yst)), New Point(CInt(Flow_X8), CInt(H / 2))})
+        g.DrawPolygon(Pens.Black, New Point() {New Point(CInt(Flow_X7), 0), New Point(CInt(W - 1), 0), New Point(CInt(W - 1), CInt(Flow_Yst)), New Point(CInt(Flow_X7), CInt(Flow_Yst)), New Point(CInt(Flow_X8), CInt(H / 2))})
 
         ' Labels are centred between the left notch and the right tip, e.g. (9 + 276.25) / 2 =
         ' 142.625 across and 17.5 down.
-        g.DrawString("検討部位(" + WelbeRa.OptSelected_Name(CInt(WelbeRa.OptSelected_No)) + ")", New Font(Fstyle, Fsize), Brushes.Gray, (Flow_X2 + Flow_X4) / 2, (0 + Flow_Yst) / 2, sf)
-        g.DrawString("設計風圧力", New Font(Fstyle, Fsize), Brushes.Gray, (Flow_X4 + Flow_X6) / 2, (0 + Flow_Yst) / 2, sf)
-        g.DrawString("許容風圧力・許容応力", New Font(Fstyle, Fsize), Brushes.Gray, (Flow_X6 + Flow_X8) / 2, (0 + Flow_Yst) / 2, sf)
+        Dim flowFont As New Font(Fstyle, Fsize)
+        g.DrawString("検討部位(" + WelbeRa.OptSelected_Name(CInt(WelbeRa.OptSelected_No)) + ")", flowFont, Brushes.Gray, (Flow_X2 + Flow_X4) / 2, (0 + Flow_Yst) / 2, sf)
+        g.DrawString("設計風圧力", flowFont, Brushes.Gray, (Flow_X4 + Flow_X6) / 2, (0 + Flow_Yst) / 2, sf)
+        g.DrawString("許容風圧力・許容応力", flowFont, Brushes.Gray, (Flow_X6 + Flow_X8) / 2, (0 + Flow_Yst) / 2, sf)
         ' Black text, unlike the gray of the others, marks the result step.
-        g.DrawString("結果", New Font(Fstyle, Fsize), Brushes.Black, (Flow_X8 + W) / 2, (0 + Flow_Yst) / 2, sf)
+        g.DrawString("結果", flowFont, Brushes.Black, (Flow_X8 + W) / 2, (0 + Flow_Yst) / 2, sf)
+        flowFont.Dispose()
         g.Dispose()
 
         FlowPictureBox.Image = SaveMap
