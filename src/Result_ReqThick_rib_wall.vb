@@ -38,26 +38,28 @@ Partial Public Class Result_ReqThick_rib_wall
 #End Region
 
         '*** 1回目 検討部位
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(0, 0), New Point(x21, 0), New Point(x22, DrawHeight / 2), New Point(x21, y1), New Point(0, y1)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(0, 0), New Point(x21, 0), New Point(x22, DrawHeight / 2), New Point(x21, y1), New Point(0, y1)})
+        g.FillPolygon(Brushes.LightCyan, New Point() {New Point(0, 0), New Point(x21, 0), New Point(x22, DrawHeight / 2), New Point(x21, y1), New Point(0, y1)})
+        g.DrawPolygon(Pens.Black, New Point() {New Point(0, 0), New Point(x21, 0), New Point(x22, DrawHeight / 2), New Point(x21, y1), New Point(0, y1)})
         '*** 2回目 設計風圧力
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(x21, 0), New Point(x31, 0), New Point(x32, DrawHeight / 2), New Point(x31, y1), New Point(x21, y1), New Point(x22, DrawHeight / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(x21, 0), New Point(x31, 0), New Point(x32, DrawHeight / 2), New Point(x31, y1), New Point(x21, y1), New Point(x22, DrawHeight / 2)})
+        g.FillPolygon(Brushes.LightCyan, New Point() {New Point(x21, 0), New Point(x31, 0), New Point(x32, DrawHeight / 2), New Point(x31, y1), New Point(x21, y1), New Point(x22, DrawHeight / 2)})
+        g.DrawPolygon(Pens.Black, New Point() {New Point(x21, 0), New Point(x31, 0), New Point(x32, DrawHeight / 2), New Point(x31, y1), New Point(x21, y1), New Point(x22, DrawHeight / 2)})
         '*** 3回目 許容風圧力・許容応力
-        g.FillPolygon(New SolidBrush(Color.LightCyan), New Point() {New Point(x31, 0), New Point(x41, 0), New Point(x42, DrawHeight / 2), New Point(x41, y1), New Point(x31, y1), New Point(x32, DrawHeight / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(x31, 0), New Point(x41, 0), New Point(x42, DrawHeight / 2), New Point(x41, y1), New Point(x31, y1), New Point(x32, DrawHeight / 2)})
+        g.FillPolygon(Brushes.LightCyan, New Point() {New Point(x31, 0), New Point(x41, 0), New Point(x42, DrawHeight / 2), New Point(x41, y1), New Point(x31, y1), New Point(x32, DrawHeight / 2)})
+        g.DrawPolygon(Pens.Black, New Point() {New Point(x31, 0), New Point(x41, 0), New Point(x42, DrawHeight / 2), New Point(x41, y1), New Point(x31, y1), New Point(x32, DrawHeight / 2)})
         '*** 4回目 結果
-        g.FillPolygon(New SolidBrush(Color.LightBlue), New Point() {New Point(x41, 0), New Point(DrawWidth, 0), New Point(DrawWidth, y1), New Point(x41, y1), New Point(x42, DrawHeight / 2)})
-        g.DrawPolygon(New Pen(Color.Black), New Point() {New Point(x41, 0), New Point(DrawWidth - 1, 0), New Point(DrawWidth - 1, y1), New Point(x41, y1), New Point(x42, DrawHeight / 2)})
+        g.FillPolygon(Brushes.LightBlue, New Point() {New Point(x41, 0), New Point(DrawWidth, 0), New Point(DrawWidth, y1), New Point(x41, y1), New Point(x42, DrawHeight / 2)})
+        g.DrawPolygon(Pens.Black, New Point() {New Point(x41, 0), New Point(DrawWidth - 1, 0), New Point(DrawWidth - 1, y1), New Point(x41, y1), New Point(x42, DrawHeight / 2)})
 
         ' Labels are drawn after every shape so no fill covers them. Each is centered between its
         ' step's notch and tip, e.g. (9 + 296.25) / 2 ≈ 152.6 for the first.
-        g.DrawString("検討部位(" + WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) + ")", New Font(FontStr, FontSize), Brushes.Gray, (x12 + x22) / 2, (0 + y1) / 2, sf)
-        g.DrawString("設計風圧力", New Font(FontStr, FontSize), Brushes.Gray, (x22 + x32) / 2, (0 + y1) / 2, sf)
-        g.DrawString("許容風圧力・許容応力", New Font(FontStr, FontSize), Brushes.Gray, (x32 + x42) / 2, (0 + y1) / 2, sf)
-        g.DrawString("結果", New Font(FontStr, FontSize), Brushes.Black, (x42 + DrawWidth) / 2, (0 + y1) / 2, sf)
+        Dim drawFont As New Font(FontStr, FontSize)
+        g.DrawString("検討部位(" + WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) + ")", drawFont, Brushes.Gray, (x12 + x22) / 2, (0 + y1) / 2, sf)
+        g.DrawString("設計風圧力", drawFont, Brushes.Gray, (x22 + x32) / 2, (0 + y1) / 2, sf)
+        g.DrawString("許容風圧力・許容応力", drawFont, Brushes.Gray, (x32 + x42) / 2, (0 + y1) / 2, sf)
+        g.DrawString("結果", drawFont, Brushes.Black, (x42 + DrawWidth) / 2, (0 + y1) / 2, sf)
 
-        ' Only the Graphics is released; the bitmap lives on as the PictureBox image.
+        ' The Graphics and the font are released; the bitmap lives on as the PictureBox image.
+        drawFont.Dispose()
         g.Dispose()
         'Canvasに描画した画像をFlowPictureBoxに表示する
         FlowPictureBox.Image = canvas
