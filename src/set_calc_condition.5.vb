@@ -28,14 +28,18 @@ Partial Public Class set_calc_condition
             End If
 
             '基本風圧力
-            If WindLDir3TextBox.Text <> "" Then
-                ' Only written when the box is not empty, so clearing it keeps the earlier
-                ' pressure. Val reads the leading number and drops the rest: "1.6kN" gives 1.6,
-                ' and text without a leading number gives 0. Only slot (level, 0, 0) is set.
-                My.Forms.WelbeRa.Sekkei_Fuuatsu(My.Forms.WelbeRa.Kaidaka_No, 0, 0) = Val(WindLDir3TextBox.Text)
-                ' Set to this level's index only when a pressure was entered; the fourth-level
-                ' handler sets 3.
-                My.Forms.WelbeRa.max_kaisou = 2
+            If My.Forms.WelbeRa.Wind_load_set_Flag Then
+                If WindLDir3TextBox.Text <> "" Then
+                    ' Only written when the box is not empty, so clearing it keeps the earlier
+                    ' pressure. Val reads the leading number and drops the rest: "1.6kN" gives 1.6,
+                    ' and text without a leading number gives 0. As in the first row, slots
+                    ' (level, 0, 0) and (level, 0, 1) are set, and only when Wind_load_set_Flag is set.
+                    My.Forms.WelbeRa.Sekkei_Fuuatsu(My.Forms.WelbeRa.Kaidaka_No, 0, 0) = Val(WindLDir3TextBox.Text)
+                    My.Forms.WelbeRa.Sekkei_Fuuatsu(My.Forms.WelbeRa.Kaidaka_No, 0, 1) = Val(WindLDir3TextBox.Text)
+                    ' Set to this level's index only when a pressure was entered; the fourth-level
+                    ' handler sets 3.
+                    My.Forms.WelbeRa.max_kaisou = 2
+                End If
             End If
 
             '共通設定
@@ -196,11 +200,14 @@ Partial Public Class set_calc_condition
             End If
 
             '基本風圧力
-            If WindLDir4TextBox.Text <> "" Then
-                ' As on the third level, an empty box keeps the earlier pressure, and Val turns
-                ' text with no leading number into 0.
-                My.Forms.WelbeRa.Sekkei_Fuuatsu(My.Forms.WelbeRa.Kaidaka_No, 0, 0) = Val(WindLDir4TextBox.Text)
-                My.Forms.WelbeRa.max_kaisou = 3
+            If My.Forms.WelbeRa.Wind_load_set_Flag Then
+                If WindLDir4TextBox.Text <> "" Then
+                    ' As on the third level, an empty box keeps the earlier pressure, and Val turns
+                    ' text with no leading number into 0.
+                    My.Forms.WelbeRa.Sekkei_Fuuatsu(My.Forms.WelbeRa.Kaidaka_No, 0, 0) = Val(WindLDir4TextBox.Text)
+                    My.Forms.WelbeRa.Sekkei_Fuuatsu(My.Forms.WelbeRa.Kaidaka_No, 0, 1) = Val(WindLDir4TextBox.Text)
+                    My.Forms.WelbeRa.max_kaisou = 3
+                End If
             End If
 
             '共通設定
