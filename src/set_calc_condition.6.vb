@@ -18,11 +18,15 @@ Partial Public Class set_calc_condition
             ElseIf sender.name = "GlassSpec55Button" Then
                 WelbeRa.K_Shurui(WelbeRa.Kaidaka_No) = 4
             End If
-            ' The top-floor wind pressure is stored before the spec dialog opens. max_kaisou
-            ' becomes 4 only when the box has text.
-            If WindLDir5TextBox.Text <> "" Then
-                WelbeRa.Sekkei_Fuuatsu(WelbeRa.Kaidaka_No, 0, 0) = Val(WindLDir5TextBox.Text)
-                WelbeRa.max_kaisou = 4    '最上階で上下左右風圧の内、一つ入力あり
+            ' The top-floor wind pressure is stored before the spec dialog opens, as in the first
+            ' row: only when Wind_load_set_Flag is set, into slots 0 and 1. max_kaisou becomes 4
+            ' only when the box has text.
+            If WelbeRa.Wind_load_set_Flag Then
+                If WindLDir5TextBox.Text <> "" Then
+                    WelbeRa.Sekkei_Fuuatsu(WelbeRa.Kaidaka_No, 0, 0) = Val(WindLDir5TextBox.Text)
+                    WelbeRa.Sekkei_Fuuatsu(WelbeRa.Kaidaka_No, 0, 1) = Val(WindLDir5TextBox.Text)
+                    WelbeRa.max_kaisou = 4    '最上階で上下左右風圧の内、一つ入力あり
+                End If
             End If
             ' The support and calculation choices are stored before the modal spec dialog opens,
             ' so the globals match the radio buttons while it is shown.
@@ -241,22 +245,27 @@ Partial Public Class set_calc_condition
             ' old Sekkei_Fuuatsu value, and Val gives 0 for text that is not numeric.
             If WindLDir1TextBox.Text <> "" Then
                 WelbeRa.Sekkei_Fuuatsu(0, 0, 0) = Val(WindLDir1TextBox.Text)
+                WelbeRa.Sekkei_Fuuatsu(0, 0, 1) = Val(WindLDir1TextBox.Text)
                 WelbeRa.max_kaisou = 0
             End If
             If WindLDir2TextBox.Text <> "" Then
                 WelbeRa.Sekkei_Fuuatsu(1, 0, 0) = Val(WindLDir2TextBox.Text)
+                WelbeRa.Sekkei_Fuuatsu(1, 0, 1) = Val(WindLDir2TextBox.Text)
                 WelbeRa.max_kaisou = 1
             End If
             If WindLDir3TextBox.Text <> "" Then
                 WelbeRa.Sekkei_Fuuatsu(2, 0, 0) = Val(WindLDir3TextBox.Text)
+                WelbeRa.Sekkei_Fuuatsu(2, 0, 1) = Val(WindLDir3TextBox.Text)
                 WelbeRa.max_kaisou = 2
             End If
             If WindLDir4TextBox.Text <> "" Then
                 WelbeRa.Sekkei_Fuuatsu(3, 0, 0) = Val(WindLDir4TextBox.Text)
+                WelbeRa.Sekkei_Fuuatsu(3, 0, 1) = Val(WindLDir4TextBox.Text)
                 WelbeRa.max_kaisou = 3
             End If
             If WindLDir5TextBox.Text <> "" Then
                 WelbeRa.Sekkei_Fuuatsu(4, 0, 0) = Val(WindLDir5TextBox.Text)
+                WelbeRa.Sekkei_Fuuatsu(4, 0, 1) = Val(WindLDir5TextBox.Text)
                 WelbeRa.max_kaisou = 4    '最上階で上下左右風圧の内、一つ入力あり
             End If
         End If
