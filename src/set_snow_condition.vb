@@ -15,6 +15,8 @@ Public Class set_snow_condition
     Dim SekiSetu_cal0 As Double
     Dim Ps_FlagD As Short
     Dim s_alfaD As Single
+    Dim S_DomeD As Short
+    Dim S_OroshiD As Short
 
     Public Sub New()
         ' The values Cancel puts back are taken before InitializeComponent, whose text settings
@@ -25,6 +27,8 @@ Public Class set_snow_condition
         SekiSetu_cal0 = WelbeRa.SekiSetu_cal
         Ps_FlagD = WelbeRa.Ps_Flag
         s_alfaD = WelbeRa.s_alfa
+        S_DomeD = WelbeRa.S_Dome
+        S_OroshiD = WelbeRa.S_Oroshi
         InitializeComponent()
     End Sub
 
@@ -381,6 +385,8 @@ Public Class set_snow_condition
         WelbeRa.SekiSetu_cal = SekiSetu_cal0
         WelbeRa.Ps_Flag = Ps_FlagD
         WelbeRa.s_alfa = s_alfaD
+        WelbeRa.S_Dome = S_DomeD
+        WelbeRa.S_Oroshi = S_OroshiD
         WelbeRa.SetsndCalc = SetsndCalcD
 
         Me.Close()
