@@ -378,7 +378,7 @@ Partial Public Class Cal_stress_displace
             ' Combo index n maps to STFN_Type entry n - 1.
             WelbeRa.K_G_Siji(i_sec, i_kai) = StfTypeComboBox.SelectedIndex - 1
             WelbeRa.disp_STFN_Type(i_sec, i_kai) = WelbeRa.STFN_Type(StfTypeComboBox.SelectedIndex - 1)
-            If RibTTextBox.Text = "0" Or RibTTextBox.Text = "" Then
+            If RibTTextBox.Text = "0" Or Not IsNumeric(RibTTextBox.Text) Then
                 MessageBox.Show("リブ板厚未入力")
                 Exit Sub
             End If

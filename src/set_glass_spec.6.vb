@@ -131,7 +131,7 @@ Partial Public Class set_glass_spec
 
             If GapKind1ComboBox.SelectedIndex = 2 Then
                 If GapThickTextBox1.Enabled Then
-                    If GapThickTextBox1.Text = "" Or GapThickTextBox1.Text = "0" Then
+                    If Not IsNumeric(GapThickTextBox1.Text) Or GapThickTextBox1.Text = "0" Then
                         GapThickTextBox1.Focus()
                         WelbeRa.glass_chk(k_No, i) = 0
                         Exit Sub
@@ -153,7 +153,7 @@ Partial Public Class set_glass_spec
 
             If GapKind2ComboBox.SelectedIndex = 2 Then
                 If GapThickTextBox2.Enabled Then
-                    If GapThickTextBox2.Text = "" Or GapThickTextBox2.Text = "0" Then
+                    If Not IsNumeric(GapThickTextBox2.Text) Or GapThickTextBox2.Text = "0" Then
                         GapThickTextBox2.Focus()
                         WelbeRa.glass_chk(k_No, i) = 0
                         Exit Sub
@@ -176,7 +176,7 @@ Partial Public Class set_glass_spec
 
             If GapKind3ComboBox.SelectedIndex = 2 Then
                 If GapThickTextBox3.Enabled Then
-                    If GapThickTextBox3.Text = "" Or GapThickTextBox3.Text = "0" Then
+                    If Not IsNumeric(GapThickTextBox3.Text) Or GapThickTextBox3.Text = "0" Then
                         GapThickTextBox3.Focus()
                         WelbeRa.glass_chk(k_No, i) = 0
                         Exit Sub
@@ -198,7 +198,7 @@ Partial Public Class set_glass_spec
 
             If GapKind4ComboBox.SelectedIndex = 2 Then
                 If GapThickTextBox4.Enabled Then
-                    If GapThickTextBox4.Text = "" Or GapThickTextBox4.Text = "0" Then
+                    If Not IsNumeric(GapThickTextBox4.Text) Or GapThickTextBox4.Text = "0" Then
                         GapThickTextBox4.Focus()
                         WelbeRa.glass_chk(k_No, i) = 0
                         Exit Sub
@@ -221,7 +221,7 @@ Partial Public Class set_glass_spec
 
             If GapKind5ComboBox.SelectedIndex = 2 Then
                 If GapThickTextBox5.Enabled Then
-                    If GapThickTextBox5.Text = "" Or GapThickTextBox5.Text = "0" Then
+                    If Not IsNumeric(GapThickTextBox5.Text) Or GapThickTextBox5.Text = "0" Then
                         GapThickTextBox5.Focus()
                         WelbeRa.glass_chk(k_No, i) = 0
                         Exit Sub
@@ -344,14 +344,14 @@ Partial Public Class set_glass_spec
             ' Widths are required only for boxes that are enabled. A disabled box is passed over
             ' whatever it contains.
             If GapThickTextBox1.Enabled Then
-                If GapThickTextBox1.Text = "" Or GapThickTextBox1.Text = "0" Then
+                If Not IsNumeric(GapThickTextBox1.Text) Or GapThickTextBox1.Text = "0" Then
                     GapThickTextBox1.Focus()
                     WelbeRa.glass_chk(k_No, i) = 0
                     Exit Sub
                 End If
             End If
             If GapThickTextBox2.Enabled Then
-                If GapThickTextBox2.Text = "" Or GapThickTextBox2.Text = "0" Then
+                If Not IsNumeric(GapThickTextBox2.Text) Or GapThickTextBox2.Text = "0" Then
                     GapThickTextBox2.Focus()
                     WelbeRa.glass_chk(k_No, i) = 0
                     Exit Sub
@@ -396,21 +396,21 @@ Partial Public Class set_glass_spec
                 End If
             End If
             If GapThickTextBox1.Enabled Then
-                If GapThickTextBox1.Text = "" Or GapThickTextBox1.Text = "0" Then
+                If Not IsNumeric(GapThickTextBox1.Text) Or GapThickTextBox1.Text = "0" Then
                     GapThickTextBox1.Focus()
                     WelbeRa.glass_chk(k_No, i) = 0
                     Exit Sub
                 End If
             End If
             If GapThickTextBox2.Enabled Then
-                If GapThickTextBox2.Text = "" Or GapThickTextBox2.Text = "0" Then
+                If Not IsNumeric(GapThickTextBox2.Text) Or GapThickTextBox2.Text = "0" Then
                     GapThickTextBox2.Focus()
                     WelbeRa.glass_chk(k_No, i) = 0
                     Exit Sub
                 End If
             End If
             If GapThickTextBox3.Enabled Then
-                If GapThickTextBox3.Text = "" Or GapThickTextBox3.Text = "0" Then
+                If Not IsNumeric(GapThickTextBox3.Text) Or GapThickTextBox3.Text = "0" Then
                     GapThickTextBox3.Focus()
                     WelbeRa.glass_chk(k_No, i) = 0
                     Exit Sub
@@ -447,28 +447,28 @@ Partial Public Class set_glass_spec
                 Exit Sub
             End If
             If GapThickTextBox1.Enabled Then
-                If GapThickTextBox1.Text = "" Or GapThickTextBox1.Text = "0" Then
+                If Not IsNumeric(GapThickTextBox1.Text) Or GapThickTextBox1.Text = "0" Then
                     GapThickTextBox1.Focus()
                     WelbeRa.glass_chk(k_No, i) = 0
                     Exit Sub
                 End If
             End If
             If GapThickTextBox2.Enabled Then
-                If GapThickTextBox2.Text = "" Or GapThickTextBox2.Text = "0" Then
+                If Not IsNumeric(GapThickTextBox2.Text) Or GapThickTextBox2.Text = "0" Then
                     GapThickTextBox2.Focus()
                     WelbeRa.glass_chk(k_No, i) = 0
                     Exit Sub
                 End If
             End If
             If GapThickTextBox3.Enabled Then
-                If GapThickTextBox3.Text = "" Or GapThickTextBox3.Text = "0" Then
+                If Not IsNumeric(GapThickTextBox3.Text) Or GapThickTextBox3.Text = "0" Then
                     GapThickTextBox3.Focus()
                     WelbeRa.glass_chk(k_No, i) = 0
                     Exit Sub
                 End If
             End If
             If GapThickTextBox4.Enabled Then
-                If GapThickTextBox4.Text = "" Or GapThickTextBox4.Text = "0" Then
+                If Not IsNumeric(GapThickTextBox4.Text) Or GapThickTextBox4.Text = "0" Then
                     GapThickTextBox4.Focus()
                     WelbeRa.glass_chk(k_No, i) = 0
                     Exit Sub
@@ -523,35 +523,35 @@ Partial Public Class set_glass_spec
                 Exit Sub
             End If
             If GapThickTextBox1.Enabled Then
-                If GapThickTextBox1.Text = "" Or GapThickTextBox1.Text = "0" Then
+                If Not IsNumeric(GapThickTextBox1.Text) Or GapThickTextBox1.Text = "0" Then
                     GapThickTextBox1.Focus()
                     WelbeRa.glass_chk(k_No, i) = 0
                     Exit Sub
                 End If
             End If
             If GapThickTextBox2.Enabled Then
-                If GapThickTextBox2.Text = "" Or GapThickTextBox2.Text = "0" Then
+                If Not IsNumeric(GapThickTextBox2.Text) Or GapThickTextBox2.Text = "0" Then
                     GapThickTextBox2.Focus()
                     WelbeRa.glass_chk(k_No, i) = 0
                     Exit Sub
                 End If
             End If
             If GapThickTextBox3.Enabled Then
-                If GapThickTextBox3.Text = "" Or GapThickTextBox3.Text = "0" Then
+                If Not IsNumeric(GapThickTextBox3.Text) Or GapThickTextBox3.Text = "0" Then
                     GapThickTextBox3.Focus()
                     WelbeRa.glass_chk(k_No, i) = 0
                     Exit Sub
                 End If
             End If
             If GapThickTextBox4.Enabled Then
-                If GapThickTextBox4.Text = "" Or GapThickTextBox4.Text = "0" Then
+                If Not IsNumeric(GapThickTextBox4.Text) Or GapThickTextBox4.Text = "0" Then
                     GapThickTextBox4.Focus()
                     WelbeRa.glass_chk(k_No, i) = 0
                     Exit Sub
                 End If
             End If
             If GapThickTextBox5.Enabled Then
-                If GapThickTextBox5.Text = "" Or GapThickTextBox5.Text = "0" Then
+                If Not IsNumeric(GapThickTextBox5.Text) Or GapThickTextBox5.Text = "0" Then
                     GapThickTextBox5.Focus()
                     WelbeRa.glass_chk(k_No, i) = 0
                     Exit Sub
