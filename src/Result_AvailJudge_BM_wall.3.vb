@@ -11,6 +11,7 @@ Partial Public Class Result_AvailJudge_BM_wall
     Dim c1 As Integer = 12
     Dim c2 As Integer = 16
     Dim np As Integer                               '印刷するページ
+    Dim print_restart As Boolean    '印刷ジョブ開始
     Dim f As Integer
 #End Region
 
@@ -123,6 +124,7 @@ NEXT_STEP:
         'ダイアログを表示する
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             '印刷の実行
+            print_restart = True
             pd.Print()
         End If
         PrintDialog1.Dispose()

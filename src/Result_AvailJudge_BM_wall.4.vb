@@ -3,9 +3,13 @@ Partial Public Class Result_AvailJudge_BM_wall
 
     Private Sub pd_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         ' Static keeps Page for this form instance across PrintPage calls, so each call knows
-        ' which page it is drawing. The end of this method resets it so the next print job starts
-        ' again at page 1.
+        ' which page it is drawing. PrintForm sets print_restart before each job, so the counter
+        ' starts every job at page 1.
         Static Page As Integer = 1
+        If print_restart Then
+            Page = 1
+            print_restart = False
+        End If
 
         Dim mag, mag1 As Single
         Dim BaseFontSize, SmallFontSize, QuiteSmallFontSize As Single
