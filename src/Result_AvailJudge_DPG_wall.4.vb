@@ -11,6 +11,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
     Private c2 As Integer = 16                '２ページ目以降の行数
 
     Private np As Integer                     '印刷ページ
+    Private print_restart As Boolean          '印刷ジョブ開始
 
     ''' <summary>
     ''' Copies every flagged glass result into the display arrays, one row per glass, indexed by cj.
@@ -147,6 +148,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
                 ' Print raises PrintPage for each page, and pd_PrintPage draws it.
                 If dgr.ShowDialog() = DialogResult.OK Then
+                    print_restart = True
                     pd.Print()
                 End If
             End Using

@@ -11,9 +11,13 @@ Partial Public Class Result_AvailJudge_DPG_wall
     ''' </summary>
     Private Sub pd_PrintPage(sender As Object, e As PrintPageEventArgs)
 
-        ' Page number of the current call. Being Static, it keeps its value between calls, so it
-        ' must return to 1 after the last page or the next print job would start mid-report.
+        ' Page number of the current call. Being Static, it keeps its value between calls;
+        ' PrintForm sets print_restart before each job, so h starts every job at page 1.
         Static h As Integer = 1
+        If print_restart Then
+            h = 1
+            print_restart = False
+        End If
         Dim x1, dy, y1, y2, y3, x_W, y_H, y1_bai As Single
         Dim y4, y5, y6, y7, y8, y9, y10, y11, y12, y13 As Single
         Dim X2, X3, X4 As Single
