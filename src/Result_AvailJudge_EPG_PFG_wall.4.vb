@@ -6,6 +6,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
     Dim maxPage As Integer = 1000
     Dim c1 As Integer = 12, c2 As Integer = 16
     Dim np As Integer
+    Dim print_restart As Boolean    '印刷ジョブ開始
 
 
     Private Sub wall_kekka_matome()
@@ -144,6 +145,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
 
         ' Nothing is printed unless the dialog returns OK.
         If dialog.ShowDialog() = DialogResult.OK Then
+            print_restart = True
             pd.Print()
         End If
 

@@ -5,14 +5,18 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
     Private Sub pd_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
 
         ' p is Static, so it survives between PrintPage calls and serves as the 1-based page
-        ' counter for the whole job. It is set back to 1 only after the page where p reaches np
-        ' has been printed.
+        ' counter for the whole job. PrintForm sets print_restart before each job, so p starts
+        ' every job at page 1.
         Static p As Integer = 1
         ' ns, ne and nnn are Static too, but each is recomputed on every call before it is read,
         ' so only p carries state from one page to the next.
         Static ns As Integer
         Static ne As Integer
         Static nnn As Integer
+        If print_restart Then
+            p = 1
+            print_restart = False
+        End If
 
         '文字列の中央
         stringFormat1.Alignment = StringAlignment.Center
