@@ -7,6 +7,7 @@ Partial Public Class Result_AvailJudge_rib_wall
     Dim c1 As Integer = 12
     Dim c2 As Integer = 16
     Dim np As Integer
+    Dim print_restart As Boolean    '印刷ジョブ開始
 
     Private Sub wall_kekka_matome()
 
@@ -142,6 +143,7 @@ Partial Public Class Result_AvailJudge_rib_wall
         If dlg.ShowDialog() = DialogResult.OK Then
 
             ' 印刷を実行する
+            print_restart = True
             pd.Print()
         End If
     End Sub

@@ -9,9 +9,13 @@ Partial Class Result_AvailJudge_rib_wall
     Private Sub pd_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
 
         ' Static keeps Flag_2 between PrintPage calls, so it is the number of the page being
-        ' drawn, starting at 1. It is put back only in the last-page branch at the end. A job that
-        ' stops before its last page leaves the stored value for the next job.
+        ' drawn, starting at 1. PrintForm sets print_restart before each job, so Flag_2 starts
+        ' every job at page 1, also after a job that stopped before its last page.
         Static Flag_2 As Integer = 1    'ページ数のカウント用
+        If print_restart Then
+            Flag_2 = 1
+            print_restart = False
+        End If
 
         '======================================================
         '           印刷のための基本単位
