@@ -123,6 +123,7 @@ Partial Public Class Result_AvailJudge_wall
             Using pdi As New PrintDialog
                 pdi.Document = pd
                 If pdi.ShowDialog = DialogResult.OK Then
+                    print_restart = True
                     pd.Print()
                 End If
             End Using

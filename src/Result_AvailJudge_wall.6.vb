@@ -10,10 +10,13 @@ Partial Public Class Result_AvailJudge_wall
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
 
         ' v is the page number of the page being drawn, starting at 1. Because it is Static it
-        ' keeps its value between calls and between print jobs. The only thing that brings it back
-        ' to 1 for the next job is the reset at the end of this method on the last page, so any
-        ' change to the page-end logic must keep that reset.
+        ' keeps its value between calls and between print jobs. PrintForm sets print_restart
+        ' before each job, so v starts every job at page 1.
         Static v As Integer = 1
+        If print_restart Then
+            v = 1
+            print_restart = False
+        End If
 
         ' stringFormat1 centres text both ways on the point it is given. Every table cell passes
         ' its centre, computed as the midpoint of its two edges, and relies on this. The header
@@ -1221,8 +1224,7 @@ Partial Public Class Result_AvailJudge_wall
         Else
             e.HasMorePages = False
             ' v is set to 0 so the increment below leaves it at 1. The next print job then starts
-            ' again with page 1 and its header block, drawings and notes. Without this the next
-            ' job would start counting at np + 1.
+            ' again with page 1 and its header block, drawings and notes.
             v = 0
         End If
 

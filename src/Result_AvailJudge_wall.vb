@@ -221,6 +221,7 @@ Partial Public Class Result_AvailJudge_wall
     Dim c2 As Integer = 16
 
     Private np, ns, ne, nnn As Integer
+    Dim print_restart As Boolean    '印刷ジョブ開始
     Private Sub Result_AvailJudge_wall_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' A fixed border stops resizing, since every control sits at a fixed position set in the
