@@ -7,6 +7,7 @@ Partial Public Class Result_ReqArea_wall
     Dim c1 As Integer = 12 '１ページ目の行数
     Dim c2 As Integer = 16 'ｎページ目以降の行数 割り付け行数c2（整数)
     Dim np As Integer 'PageOfの差し込みページ番号
+    Dim print_restart As Boolean '印刷ジョブ開始
     '==========
     Private Sub wall_kekka_matome()
         Dim k As Integer
@@ -107,6 +108,7 @@ Partial Public Class Result_ReqArea_wall
         dlg.Document = ps
         ' Cancelling the dialog prints nothing.
         If dlg.ShowDialog() = DialogResult.OK Then
+            print_restart = True
             ps.Print()
         End If
     End Sub

@@ -11,9 +11,13 @@ Partial Public Class Result_ReqArea_wall
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
 
         ' p is Static, so it keeps its value between PrintPage calls and counts pages across the
-        ' whole job. Every page-1-only branch below depends on it, and it returns to 1 only after
-        ' the last page.
+        ' whole job. Every page-1-only branch below depends on it. PrintForm sets print_restart
+        ' before each job, so p starts every job at page 1.
         Static p As Integer = 1
+        If print_restart Then
+            p = 1
+            print_restart = False
+        End If
 
         Dim Font_h As Single
         Dim Font_w As Single
