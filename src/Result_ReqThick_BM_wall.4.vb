@@ -80,6 +80,7 @@ Partial Public Class Result_ReqThick_BM_wall
     Dim c1 As Integer = 12
     Dim c2 As Integer = 16
     Dim np As Integer
+    Dim print_restart As Boolean    '印刷ジョブ開始
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
 
         For i = 0 To maxPage
@@ -119,6 +120,7 @@ Partial Public Class Result_ReqThick_BM_wall
         'ダイアログを表示する
         If dialog.ShowDialog() = DialogResult.OK Then
             '印刷
+            print_restart = True
             pd.Print()
         End If
     End Sub

@@ -13,6 +13,10 @@ Partial Public Class Result_ReqThick_BM_wall
 
         '共通-----
         Static p_cnt As Integer = 1   'ページカウント
+        If print_restart Then
+            p_cnt = 1
+            print_restart = False
+        End If
         '---------
 
         stringFormat1.Alignment = StringAlignment.Center
@@ -1499,8 +1503,8 @@ Partial Public Class Result_ReqThick_BM_wall
         Else
             e.HasMorePages = False
             ' p_cnt is a Static local, so its value survives between PrintPage calls on this form
-            ' instance. It is reset only here, after the last page: it goes to 0 and the increment
-            ' below makes it 1. That lets the next print job start again at page 1.
+            ' instance. After the last page it goes to 0 and the increment below makes it 1;
+            ' PrintForm also sets print_restart before each job, so every job starts at page 1.
             p_cnt = 0
         End If
         'DrawString(文字列 , 使用書体, 書式設定, X座標, Y座標)
