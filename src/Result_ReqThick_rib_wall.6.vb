@@ -75,19 +75,10 @@ Partial Public Class Result_ReqThick_rib_wall
         sfd.Dispose()
         Dim sFilePath As String = sfd.FileName
 
-        ' This replaces whatever the user had on the clipboard with the picture.
-        Clipboard.SetDataObject(ClipPictureBox.Image, True)
-        Dim iData As IDataObject = Clipboard.GetDataObject()
         ' The user already confirmed overwriting, so any existing file is removed before the new
         ' bitmap is written.
         System.IO.File.Delete(sfd.FileName)
-        If iData.GetDataPresent(DataFormats.Bitmap) Then
-            Dim retImage As Image = _
-                CType(iData.GetData(DataFormats.Bitmap, True), Image)
-            retImage.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        Else
-            ClipPictureBox.Image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        End If
+        ClipPictureBox.Image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
     End Sub
 
 End Class
