@@ -86,21 +86,11 @@ Partial Public Class Result_AvailJudge
         End If
         saveDl.Dispose()
 
-        Clipboard.SetDataObject(Me.ClipPictureBox.Image, True)
-        ' The image makes a round trip through the clipboard; where the clipboard offers no Bitmap
-        ' format back, the image handed to it is saved instead.
-        Dim iData As IDataObject = Clipboard.GetDataObject()
         ' 2011/7/21
         ' 既存のファイルに上書き保存する場合、同名のファイルが存在しているとエラーになる対処
         System.IO.File.Delete(saveDl.FileName)
         ' 対処ここまで
-        If iData.GetDataPresent(DataFormats.Bitmap) Then
-            Dim myImage As Image = _
-                   CType(iData.GetData(DataFormats.Bitmap, True), Image)
-            myImage.Save(saveDl.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        Else
-            Me.ClipPictureBox.Image.Save(saveDl.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        End If
+        Me.ClipPictureBox.Image.Save(saveDl.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
     End Sub
 
 End Class

@@ -115,26 +115,10 @@ Partial Public Class Result_AvailJudge_BM_wall
 
         Dim result11 As String = sfd.FileName
 
-        'クリップボードに画像をコピーする
-        Clipboard.SetDataObject(ClipPictureBox.Image, True)
-
-        'クリップボードからデータを取り出す
-        Dim d As System.Windows.Forms.IDataObject = Clipboard.GetDataObject
         ' The user already confirmed overwriting, so any existing file is removed before saving.
         ' File.Delete does not throw when the file is absent.
         System.IO.File.Delete(sfd.FileName)
-        ' The image goes through the clipboard, which replaces whatever the user had copied. If no
-        ' bitmap is available there, the image handed to it is saved instead.
-        If d.GetDataPresent(System.Windows.Forms.DataFormats.Bitmap) Then
-            'Bitmap形式データを取り出す
-            Dim img As Image = _
-                DirectCast(d.GetData(System.Windows.Forms.DataFormats.Bitmap, True), Image)
-
-            img.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-
-        Else
-            ClipPictureBox.Image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        End If
+        ClipPictureBox.Image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
 
     End Sub
 

@@ -91,22 +91,10 @@ Partial Public Class Result_AvailJudge_DPG
 
         Dim fn As String = sfd.FileName
 
-        '画像をクリップボードにコピー
-        Clipboard.SetDataObject(ClipPictureBox.Image, True)
-        'クリップボードから画像を貼り付けにより得る
-        Dim d As IDataObject = Clipboard.GetDataObject()
         ' Any existing file at the chosen path is deleted before saving; the user has already
         ' confirmed the overwrite through OverwritePrompt.
         File.Delete(sfd.FileName)
-        ' The image reaches the file through the clipboard. If no bitmap format is present,
-        ' the image handed to the clipboard is saved instead.
-        If d.GetDataPresent(DataFormats.Bitmap) Then
-            Dim img As Image = CType(d.GetData(DataFormats.Bitmap, True), Image)
-            ' The file is always written as BMP, whatever extension the user typed.
-            img.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-            img.Dispose()
-        Else
-            ClipPictureBox.Image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        End If
+        ' The file is always written as BMP, whatever extension the user typed.
+        ClipPictureBox.Image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
     End Sub
 End Class

@@ -78,25 +78,12 @@ Partial Public Class Result_AvailJudge_DPG_wall
         Dim FileName As String
         FileName = SaveFileDialog1.FileName
 
-        ' The image goes through the clipboard to get a bitmap, so this replaces whatever the user
-        ' had copied.
-        Clipboard.SetDataObject(ClipPictureBox.Image, True)
-        Dim obj As IDataObject
-        obj = Clipboard.GetDataObject
         ' Any existing file at the chosen path is removed first; the user already confirmed
         ' overwriting in the dialog, and File.Delete does nothing if the file is absent.
         System.IO.File.Delete(SaveFileDialog1.FileName)
 
-        ' With no bitmap format present, the image handed to the clipboard is saved instead.
-        If obj.GetDataPresent(DataFormats.Bitmap) Then
-            Dim img As Image
-            img = CType(obj.GetData(DataFormats.Bitmap, True), Image)
-            ' Always written as BMP, whatever extension the user typed.
-            img.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-            img.Dispose()
-        Else
-            ClipPictureBox.Image.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        End If
+        ' Always written as BMP, whatever extension the user typed.
+        ClipPictureBox.Image.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
 
     End Sub
 

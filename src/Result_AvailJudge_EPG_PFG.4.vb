@@ -144,26 +144,10 @@ Partial Public Class Result_AvailJudge_EPG_PFG
 		
 		strFilePath = SaveFileDialog1.FileName
 		
-		'++++++++++++++++++++++++++++++++++(3) 作図領域(タイトル8よりも下)の内容をクリップボードにコピー（地形・配置図)
-		'++++++++++++++++++++++++++++++++++(3A)
-		Clipboard.SetDataObject(Me.ClipPictureBox.Image, True)
-		'++++++++++++++++++++++++++++++++++(3B)
-		Dim Data As IDataObject
-		Data = Clipboard.GetDataObject
 		'++++++++++++++++++++++++++++++++++(2A)
 		System.IO.File.Delete(SaveFileDialog1.FileName)
 		
-		' The image goes through the clipboard to come back as a Bitmap, so saving also replaces
-		' whatever the user had on the clipboard. If no bitmap format is found, the image
-		' handed to the clipboard is saved instead.
-		If Data.GetDataPresent(DataFormats.Bitmap) Then
-			Dim img As Image
-			img = Data.GetData(DataFormats.Bitmap, True)
-			'++++++++++++++++++++++++++++++++++(3B)
-			img.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-		Else
-			Me.ClipPictureBox.Image.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-		End If
+		Me.ClipPictureBox.Image.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
 		
 	End Sub
 	

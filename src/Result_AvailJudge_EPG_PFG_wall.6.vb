@@ -77,9 +77,6 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
     Private Sub FileToolStripMenuItem_Click(ByVal sender As System.Object, _
                                         ByVal e As System.EventArgs)
 
-        Dim Data As IDataObject
-        Dim Buff As Image
-
         ' SaveFileDialog クラスのインスタンスを作成
         Dim sf As New System.Windows.Forms.SaveFileDialog()
 
@@ -127,21 +124,11 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
         Dim txtFilePath As String
         txtFilePath = sf.FileName
 
-        ' The picture goes onto the clipboard and is read back as a Bitmap before saving, so the
-        ' clipboard keeps the picture after a save as well.
-        Clipboard.SetDataObject(ClipPictureBox.Image, True)
-        Data = Clipboard.GetDataObject()
         '削除する
         System.IO.File.Delete(sf.FileName)
-        ' If the clipboard offers no Bitmap format, the picture handed to it is saved instead.
-        If Data.GetDataPresent(DataFormats.Bitmap) Then
-            Buff = CType(Data.GetData(DataFormats.Bitmap, True), Image)
-            ' The data is always written in BMP format, even when another extension was typed
-            ' under the all-files filter.
-            Call Buff.Save(sf.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        Else
-            ClipPictureBox.Image.Save(sf.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        End If
+        ' The data is always written in BMP format, even when another extension was typed
+        ' under the all-files filter.
+        ClipPictureBox.Image.Save(sf.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
 
     End Sub
 End Class

@@ -109,26 +109,12 @@ Partial Public Class Result_AvailJudge_Top
 
 		Dim fname As String = sfd.FileName
 
-		'クリップボードへ貼付
-		Clipboard.SetDataObject(ClipPictureBox.Image, True)
-
 		'PictureBoxの画像をbmpとして保存する
-		Dim data As IDataObject = Clipboard.GetDataObject()
 		' The user already confirmed any overwrite through OverwritePrompt, and File.Delete does
 		' nothing when the file does not exist.
 		System.IO.File.Delete(sfd.FileName)
 
-		' ビットマップ形式かどうか
-		If data.GetDataPresent(DataFormats.Bitmap) Then
-
-			' DataObjectから取り出す
-			Dim img As Image = DirectCast(data.GetData(DataFormats.Bitmap, True), Image)
-
-			' bmpとして保存
-			img.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
-		Else
-			ClipPictureBox.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
-		End If
+		ClipPictureBox.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
 	End Sub
 
 End Class

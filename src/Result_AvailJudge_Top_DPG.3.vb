@@ -100,22 +100,11 @@ Partial Public Class Result_AvailJudge_Top_DPG
 
         Dim file_name0 As String = sfd.FileName
 
-        ' The image goes through the clipboard, which replaces what the user had copied. True
-        ' keeps it there after the program closes.
-        Windows.Forms.Clipboard.SetDataObject(ClipPictureBox.Image, True)
-
-        Dim d As IDataObject = Windows.Forms.Clipboard.GetDataObject()
         ' OverwritePrompt has already confirmed any replacement, so an existing file at the chosen
         ' path is removed before the new bitmap is written. File.Delete does nothing if the file
         ' is absent.
         System.IO.File.Delete(sfd.FileName)
-        ' If the clipboard gives no bitmap back, the image handed to it is saved instead.
-        If d.GetDataPresent(DataFormats.Bitmap) Then
-            Dim ret_img As Image = CType(d.GetData(DataFormats.Bitmap, True), Image)
-            ret_img.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
-        Else
-            ClipPictureBox.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
-        End If
+        ClipPictureBox.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
 
     End Sub
 

@@ -81,21 +81,10 @@ Partial Public Class Result_AvailJudge_Top_EPG_PFG
 
         Dim result_file_name As String = sfd.FileName
 
-        ' This replaces the user's clipboard content; if no bitmap comes back, the image handed to it is saved.
-        Clipboard.SetDataObject(ClipPictureBox.Image, True)
-        'クリップボードから取得する
-        Dim iData As IDataObject = Clipboard.GetDataObject()
         'result_file_nameを削除
         ' File.Delete raises no error when the file does not exist, so a new name passes here.
         System.IO.File.Delete(sfd.FileName)
-        If iData.GetDataPresent(DataFormats.Bitmap) Then
-            Dim img As Image
-            img = CType(iData.GetData(DataFormats.Bitmap, True), Image)
-            img.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
-            img.Dispose()
-        Else
-            ClipPictureBox.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
-        End If
+        ClipPictureBox.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
     End Sub
 
 End Class

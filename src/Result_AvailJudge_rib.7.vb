@@ -86,22 +86,10 @@ Partial Public Class Result_AvailJudge_rib
         FD.Dispose()
         Dim strFileName As String = FD.FileName
 
-        ' The image is passed through the clipboard before saving, so the clipboard's earlier
-        ' contents are replaced.
-        Clipboard.SetDataObject(ClipPictureBox.Image, True)
-
-        Dim data As IDataObject = Clipboard.GetDataObject()
         ' Removes any existing file, which the overwrite prompt has already let the user confirm;
         ' File.Delete does nothing if the file is absent.
         System.IO.File.Delete(FD.FileName)
-        ' If no bitmap comes back from the clipboard, the image handed to it is saved instead.
-        If data.GetDataPresent(DataFormats.Bitmap) Then
-            Dim img As Image = CType(data.GetData( _
-                                         DataFormats.Bitmap, True), Image)
-            img.Save(FD.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        Else
-            ClipPictureBox.Image.Save(FD.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        End If
+        ClipPictureBox.Image.Save(FD.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
 
     End Sub
 End Class

@@ -128,26 +128,11 @@ Partial Public Class Result_AvailJudge_rib_wall
 
         Dim file_full_name As String = sfd.FileName
 
-        ' This replaces the user's clipboard contents; True keeps the picture there after the
-        ' program exits.
-        Clipboard.SetDataObject(ClipPictureBox.Image, True)
-
-        Dim data As IDataObject = Clipboard.GetDataObject()
         ' The overwrite was already confirmed in the dialog, so any existing file is removed
         ' before the bitmap is written; a missing file is not an error here.
         System.IO.File.Delete(sfd.FileName)
 
-        ' If the clipboard gives back no bitmap, the image handed to it is saved instead.
-        If data.GetDataPresent(DataFormats.Bitmap) Then
-
-            Dim image As Image = DirectCast(data.GetData(DataFormats.Bitmap, True), Image)
-
-            image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-            image.Dispose()
-
-        Else
-            ClipPictureBox.Image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        End If
+        ClipPictureBox.Image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
 
     End Sub
 

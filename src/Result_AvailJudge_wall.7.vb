@@ -96,25 +96,10 @@ Partial Public Class Result_AvailJudge_wall
 
         Dim filePath As String = SaveFileDialog1.FileName
 
-        'クリップボードに、PictureBox上の画像をコピー
-        Clipboard.SetDataObject(ClipPictureBox.Image, True)
-
-        'クリップボードにデータ（Bitmap形式）があるときは、取得
-        Dim data As System.Windows.Forms.IDataObject = Clipboard.GetDataObject()
         'ファイル名のフルパスが必要
         IO.File.Delete(SaveFileDialog1.FileName)
-        ' If no bitmap comes back, the image handed to the clipboard is saved instead.
-        If data.GetDataPresent(DataFormats.Bitmap) Then
-
-            'bmpで書き込むので、Bitmap形式で取得
-            Dim img As Image = CType(data.GetData(DataFormats.Bitmap, True), Image)
-
-            'BMP形式で保存
-            img.Save(SaveFileDialog1.FileName, ImageFormat.Bmp)
-
-        Else
-            ClipPictureBox.Image.Save(SaveFileDialog1.FileName, ImageFormat.Bmp)
-        End If
+        'BMP形式で保存
+        ClipPictureBox.Image.Save(SaveFileDialog1.FileName, ImageFormat.Bmp)
 
     End Sub
 #End Region

@@ -102,22 +102,10 @@ Partial Public Class Result_ReqArea
         SaveFileDialog1.Dispose()
         Dim SP As String = SaveFileDialog1.FileName
 
-        Dim data_ClipPictureBox As IDataObject, NewBmp As Image
-        ' The image reaches the file through the clipboard, so this replaces whatever the user had
-        ' copied; if no bitmap comes back, the image handed to it is saved instead.
-        Clipboard.SetDataObject(ClipPictureBox.Image, True)
-
-        data_ClipPictureBox = Clipboard.GetDataObject()
         ' The dialog has already asked before overwriting, and File.Delete does nothing when the
         ' chosen file does not exist yet.
         System.IO.File.Delete(SaveFileDialog1.FileName)
-        If data_ClipPictureBox.GetDataPresent(DataFormats.Bitmap) = True Then
-            NewBmp = CType(data_ClipPictureBox.GetData(DataFormats.Bitmap, True), Image)
-            NewBmp.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-            NewBmp.Dispose()
-        Else
-            ClipPictureBox.Image.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        End If
+        ClipPictureBox.Image.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
 
     End Sub
 

@@ -107,26 +107,11 @@ Partial Public Class Result_ReqThick
         'ファイル名抽出
         Dim fileName As String = f.FileName
 
-        ''クリップボードコピー
-        Clipboard.SetDataObject(ClipPictureBox.Image, True)
-
-        'クリップボードに張り付け
-        Dim iData As IDataObject = Clipboard.GetDataObject()
         'ファイル名抽出後ファイルは削除
         System.IO.File.Delete(f.FileName)
 
-        'データが図の場合のみ処理
-        If iData.GetDataPresent(DataFormats.Bitmap) Then
-            ' The image is read back from the clipboard as a Bitmap. If no bitmap is present,
-            ' the image handed to the clipboard is saved instead (Else below).
-            Dim orgImage As System.Drawing.Image = DirectCast(iData.GetData(DataFormats.Bitmap, True), System.Drawing.Image)
-            '（キャプチャ結果がダイアログにより削除される場合があるので、事前に一旦クリップボードに張り付けてる）
-
-            '図の保存
-            orgImage.Save(f.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        Else
-            ClipPictureBox.Image.Save(f.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        End If
+        '図の保存
+        ClipPictureBox.Image.Save(f.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
 
     End Sub
 

@@ -93,28 +93,11 @@ Partial Public Class Result_ReqThick_BM_wall
         fname = fileEx.FileName()
 
 
-        ' The image is saved by way of the clipboard, so saving also replaces the clipboard
-        ' contents; True keeps them after the program exits.
-        Clipboard.SetDataObject(Me.ClipPictureBox.Image, True)
-
-        Dim d As IDataObject = Clipboard.GetDataObject()
         ' Removes any file already at the chosen path; overwriting was confirmed by
         ' OverwritePrompt, and a missing file raises no error.
         Call System.IO.File.Delete(fileEx.FileName)
-
-
-        ' When the clipboard holds no bitmap data, the image handed to it is saved instead.
-        If d.GetDataPresent(DataFormats.Bitmap) Then
-            '実際に取り出したデータを、System.Drawing.Imageオブジェクト
-            '型として取得
-            Dim destImg2 As Image = _
-                DirectCast(d.GetData(DataFormats.Bitmap, True), Image)
-            'イメージを出力する
-            destImg2.Save(fileEx.FileName(), System.Drawing.Imaging.ImageFormat.Bmp)
-            destImg2.Dispose()
-        Else
-            Me.ClipPictureBox.Image.Save(fileEx.FileName(), System.Drawing.Imaging.ImageFormat.Bmp)
-        End If
+        'イメージを出力する
+        Me.ClipPictureBox.Image.Save(fileEx.FileName(), System.Drawing.Imaging.ImageFormat.Bmp)
 
     End Sub
 End Class

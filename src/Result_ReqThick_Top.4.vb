@@ -105,21 +105,8 @@ Partial Public Class Result_ReqThick_Top
         '計算結果を同名ファイル上書き保存
 
 
-        ' Saving replaces the clipboard contents with the result image.
-        Windows.Forms.Clipboard.SetDataObject(ClipPictureBox.Image, True)
-        'クリップボードの取得
-        Dim cbData As IDataObject = Windows.Forms.Clipboard.GetDataObject()
         System.IO.File.Delete(Dialog.FileName)
-        ' If no bitmap comes back, the image handed to the clipboard is saved instead.
-        If cbData.GetDataPresent(DataFormats.Bitmap) Then
-
-            Using img = DirectCast(cbData.GetData(DataFormats.Bitmap, True), Image)
-                img.Save(Dialog.FileName, Imaging.ImageFormat.Bmp)
-            End Using
-
-        Else
-            ClipPictureBox.Image.Save(Dialog.FileName, Imaging.ImageFormat.Bmp)
-        End If
+        ClipPictureBox.Image.Save(Dialog.FileName, Imaging.ImageFormat.Bmp)
 
     End Sub
 

@@ -93,21 +93,10 @@ Partial Public Class Result_ReqThick_rib
 
         Dim fn = sfd.FileName
 
-        '画像をクリップボードへコピー
-        Clipboard.SetDataObject(ClipPictureBox.Image, True)
-
-        'クリップボードからデータを取得する
-        Dim iData As IDataObject = Clipboard.GetDataObject()
         ' The user already confirmed overwriting, so any existing file is removed first;
         ' File.Delete does not throw when the file is absent.
         File.Delete(sfd.FileName)
-        ' When the clipboard holds no bitmap, the image handed to it is saved instead.
-        If (iData.GetDataPresent(DataFormats.Bitmap)) Then
-            Dim tmpImg As Image = iData.GetData(DataFormats.Bitmap, True)
-            tmpImg.Save(sfd.FileName, ImageFormat.Bmp)
-        Else
-            ClipPictureBox.Image.Save(sfd.FileName, ImageFormat.Bmp)
-        End If
+        ClipPictureBox.Image.Save(sfd.FileName, ImageFormat.Bmp)
 
     End Sub
 

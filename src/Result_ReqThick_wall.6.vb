@@ -133,21 +133,11 @@ Partial Public Class Result_ReqThick_wall
         Dim a1 As String
         a1 = DIALOG.FileName
 
-        ' Saving goes through the clipboard, so it replaces whatever the user had copied.
-        Clipboard.SetDataObject(Me.ClipPictureBox.Image, True)
-        Dim data As IDataObject = Clipboard.GetDataObject()
         ' Delete does not throw when the file does not exist. Overwriting was already confirmed
         ' through OverwritePrompt.
         System.IO.File.Delete(DIALOG.FileName)
 
-        ' When no bitmap data is present, the image handed to the clipboard is saved instead.
-        If data.GetDataPresent(DataFormats.Bitmap) Then
-            ' Passing True lets other image formats be converted to a bitmap.
-            Dim data1 As Image = DirectCast(data.GetData(DataFormats.Bitmap, True), Image)
-            data1.Save(DIALOG.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        Else
-            Me.ClipPictureBox.Image.Save(DIALOG.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        End If
+        Me.ClipPictureBox.Image.Save(DIALOG.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
 
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
     End Sub

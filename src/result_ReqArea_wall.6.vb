@@ -91,27 +91,11 @@ Partial Public Class Result_ReqArea_wall
         'オブジェクトが不要になったときはDisposeメソッドを呼ぶ
         cd.Dispose()
 
-        'クリップボードにコピー
-        Clipboard.SetDataObject(ClipPictureBox.Image, True)
-
-        ' The image is saved by way of the clipboard, which replaces whatever the clipboard held.
-        ' If no Bitmap format is present, the image handed to it is saved instead.
-        Dim data As IDataObject
-        Dim img As Image
-        '作り出された新しいオブジェクトを、クリップボードから取得し格納
-        data = Clipboard.GetDataObject()
         ' The overwrite was already confirmed in the dialog, so the old file is removed first.
         ' File.Delete does not throw when no file exists.
         File.Delete(cd.FileName)                 '元ファイルを削除
-        'IDataObjectがビットマップかどうか調べる
-        If data.GetDataPresent(DataFormats.Bitmap) Then
-            'Bitmap形式で取得
-            img = CType(data.GetData(DataFormats.Bitmap, True), Image)
-            'bmpファイルとして保存
-            img.Save(cd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        Else
-            ClipPictureBox.Image.Save(cd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-        End If
+        'bmpファイルとして保存
+        ClipPictureBox.Image.Save(cd.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
 
     End Sub
 #End Region

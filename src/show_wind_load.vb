@@ -1708,21 +1708,8 @@ Friend Class show_wind_load
         ' locked or read-only.
         File.Delete(sfd.FileName)
 
-        ' The image is passed through the clipboard before it is saved. Saving therefore also
-        ' replaces whatever the user had on the clipboard with this bitmap.
-        Clipboard.SetDataObject(ClipPictureBox.Image, True)
-        Dim iData As IDataObject = Clipboard.GetDataObject()
-        'Bitmapフォーマットのデータが取得できる時だけ、貼り付ける
-        If iData.GetDataPresent(DataFormats.Bitmap) Then
-            ' With autoConvert True, clipboard content is converted to a bitmap where possible. If
-            ' no bitmap format is present, the image handed to the clipboard is saved instead
-            ' (Else below).
-            Dim img As Image = CType(iData.GetData(DataFormats.Bitmap, True), Image)
-            ' The file is always written in BMP format, whatever extension the chosen name has.
-            img.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
-        Else
-            ClipPictureBox.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
-        End If
+        ' The file is always written in BMP format, whatever extension the chosen name has.
+        ClipPictureBox.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
     End Sub
 
 End Class

@@ -1824,24 +1824,8 @@ Public Class show_wind_load_wall
         ' Any existing file is removed before the image is written.
         System.IO.File.Delete(sfd.FileName)
 
-        ' The image is read back from the clipboard before saving. If the clipboard holds no
-        ' Bitmap at that point, the image handed to it is saved instead.
-        Clipboard.SetDataObject(ClipPictureBox.Image, True)
-
-        'クリップボードのデータを取得するための IDataObject 
-        Dim idat As IDataObject = Clipboard.GetDataObject
-
-        'クリップボードのデータが Bitmap 形式か取得する 
-        If idat.GetDataPresent(DataFormats.Bitmap) Then
-            'クリップボードにあるデータを取得する 
-            Dim img As Image = _
-                CType(idat.GetData(DataFormats.Bitmap, True), Image)
-
-            'ファイルに保存する 
-            img.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
-        Else
-            ClipPictureBox.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
-        End If
+        'ファイルに保存する 
+        ClipPictureBox.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
     End Sub
 
     Private Sub BackToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles BackToolStripMenuItem.Click
