@@ -6,8 +6,10 @@ Public Class FileSaveTests
         WithProgram(Sub(intro)
                         Using f As New show_wind_load
                             f.Show()
+                            Clipboard.SetText("copied by the user")
                             WhenSaveDialogShown(path)
                             f.File2ToolStripMenuItem.PerformClick()
+                            Assert.Equal("copied by the user", Clipboard.GetText())
                             Assert.True(IO.File.Exists(path))
                             Using bmp As New Bitmap(path)
                                 Assert.Equal(f.ClipPictureBox.Image.Size, bmp.Size)
