@@ -68,33 +68,6 @@ Public Class Result_AvailJudge_wallTests
     ' 印刷 start at page 2, without the heading and the first twelve rows.
     <Fact>
     Sub Print_AfterAJobStoppedAtPageOne_PrintsBothPagesAgain()
-        ShowWallResult(Of Result_AvailJudge_wall)(0, 2, Sub(f) Assert.Equal({1, 2}, {PrintJob(f, True), PrintJob(f, False)}))
+        ShowWallResult(Of Result_AvailJudge_wall)(0, 2, Sub(f) Assert.Equal({1, 2}, {PrintJob(f, f.PrintToolStripMenuItem, True), PrintJob(f, f.PrintToolStripMenuItem, False)}))
     End Sub
-
-    ''' <summary>
-    ''' 印刷 → OK as the user clicks it, with the dialog's document sent to a preview controller (no
-    ''' printer); stopFirst cancels the job after its first page. Returns the pages printed. Mono's
-    ''' print dialog form keeps its PrintDialog in the field "owner".
-    ''' </summary>
-    Private Shared Function PrintJob(f As Result_AvailJudge_wall, stopFirst As Boolean) As Integer
-        Dim pages = 0
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(
-                                       Function(x) x.Visible AndAlso x.GetType().Assembly IsNot f.GetType().Assembly)
-                                   If d Is Nothing Then Return
-                                   timer.Stop()
-                                   timer.Dispose()
-                                   Dim pd = CType(d.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d), PrintDialog).Document
-                                   pd.PrintController = New Printing.PreviewPrintController()
-                                   AddHandler pd.PrintPage, Sub(s, e)
-                                                                pages += 1
-                                                                e.Cancel = stopFirst
-                                                            End Sub
-                                   d.AcceptButton.PerformClick()
-                               End Sub
-        timer.Start()
-        f.PrintToolStripMenuItem.PerformClick()
-        Return pages
-    End Function
 End Class

@@ -19,26 +19,7 @@ Public Class Result_ReqThick_rib_wallTests
     ' count where the stopped one left off; the next 印刷 must print both pages again.
     <Fact>
     Sub Print_AfterAJobStoppedAtPageOne_PrintsBothPagesAgain()
-        ShowWallResult(Of Result_ReqThick_rib_wall)(6, 0,
-            Sub(f)
-                PrintedPages(f, f.PrintToolStripMenuItem)   ' 印刷 counts the pages (np) first
-                Dim printPage = CType([Delegate].CreateDelegate(GetType(Printing.PrintPageEventHandler), f,
-                    f.GetType().GetMethod("pd_PrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)), Printing.PrintPageEventHandler)
-                Dim pages As New List(Of Integer)
-                For Each stopAfterFirst In {True, False}
-                    Using pd As New Printing.PrintDocument With {.PrintController = New Printing.PreviewPrintController()}
-                        Dim n = 0
-                        AddHandler pd.PrintPage, printPage
-                        AddHandler pd.PrintPage, Sub(s, e)
-                                                     n += 1
-                                                     e.Cancel = stopAfterFirst
-                                                 End Sub
-                        pd.Print()
-                        pages.Add(n)
-                    End Using
-                Next
-                Assert.Equal({1, 2}, pages)
-            End Sub)
+        ShowWallResult(Of Result_ReqThick_rib_wall)(6, 0, Sub(f) Assert.Equal({1, 2}, {PrintJob(f, f.PrintToolStripMenuItem, True), PrintJob(f, f.PrintToolStripMenuItem, False)}))
     End Sub
 
     <Fact>

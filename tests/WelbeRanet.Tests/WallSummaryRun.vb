@@ -143,6 +143,33 @@ Friend Module WallSummaryRun
     End Function
 
     ''' <summary>
+    ''' 印刷 → OK as the user clicks it, with the dialog's document sent to a preview controller (no
+    ''' printer); stopFirst cancels the job after its first page. Returns the pages printed. Mono's
+    ''' print dialog form keeps its PrintDialog in the field "owner".
+    ''' </summary>
+    Function PrintJob(f As Form, print As ToolStripMenuItem, stopFirst As Boolean) As Integer
+        Dim pages = 0
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(
+                                       Function(x) x.Visible AndAlso x.GetType().Assembly IsNot f.GetType().Assembly)
+                                   If d Is Nothing Then Return
+                                   timer.Stop()
+                                   timer.Dispose()
+                                   Dim pd = CType(d.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), PrintDialog).Document
+                                   pd.PrintController = New PreviewPrintController()
+                                   AddHandler pd.PrintPage, Sub(s, e)
+                                                                pages += 1
+                                                                e.Cancel = stopFirst
+                                                            End Sub
+                                   d.AcceptButton.PerformClick()
+                               End Sub
+        timer.Start()
+        print.PerformClick()
+        Return pages
+    End Function
+
+    ''' <summary>
     ''' Each box is sized to its report; its bitmap must cover the box, with the notes drawn at the
     ''' report's foot on it.
     ''' </summary>
