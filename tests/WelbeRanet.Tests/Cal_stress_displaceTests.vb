@@ -169,25 +169,15 @@ Public Class Cal_stress_displaceTests
     End Sub
 
     ''' <summary>
-    ''' Under Mono MessageBox.Show opens a modal MessageBox+MessageBoxForm, a Form that is in
-    ''' Application.OpenForms but that WhenShown(Of T) cannot name: a timer closes it there and
-    ''' reads its text from Mono's msgbox_text field, so nothing blocks.
+    ''' A DPG side under 350 mm: the message says so, and no stress is calculated.
     ''' </summary>
     <Fact>
     Sub DpgSideUnder350_SaysSoAndCalculatesNothing()
         OnForm(Sub(f)
-                   Dim said As New List(Of String)
-                   Using timer As New Timer With {.Interval = 50}
-                       AddHandler timer.Tick, Sub()
-                                                  For Each box In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
-                                                      said.Add(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
-                                                      box.Close()
-                                                  Next
-                                              End Sub
-                       timer.Start()
-                       SetPane(f, 3, "300")
-                       Calc(f, 0, "2000")
-                   End Using
+                   Dim said = MessagesSaid(Sub()
+                                               SetPane(f, 3, "300")
+                                               Calc(f, 0, "2000")
+                                           End Sub)
                    Assert.Equal({"ガラス寸法が最小寸法(幅350mm×高350mm)より小さいです"}, said)
                    Assert.Equal("-", f.DpgValLbl1.Text)
                End Sub)

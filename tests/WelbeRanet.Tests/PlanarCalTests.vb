@@ -89,26 +89,12 @@ Public Class PlanarCalTests
     End Sub
 
     ''' <summary>
-    ''' Under Mono MessageBox.Show shows a modal MessageBox.MessageBoxForm (an internal Form that
-    ''' WhenShown(Of T) cannot name); it is in Application.OpenForms, so a timer closes it there
-    ''' and reads its text from Mono's private msgbox_text field.
+    ''' DPG without DG_file1.dat: the message says so, and the pane is not judged passed.
     ''' </summary>
     <Fact>
     Sub DpgWithoutDataFile_SaysSoAndIsNotJudgedPassed()
         WithProgram(Sub(intro)
-                        Dim said As New List(Of String)
-                        Dim timer As New Timer With {.Interval = 50}
-                        Dim closeBoxes As EventHandler =
-                            Sub(sender, e)
-                                For Each f In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
-                                    said.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
-                                    f.Close()
-                                Next
-                            End Sub
-                        AddHandler timer.Tick, closeBoxes
-                        timer.Start()
-                        CheckPane(1000, 10)
-                        timer.Dispose()
+                        Dim said = MessagesSaid(Sub() CheckPane(1000, 10))
                         Assert.Equal({"DG_file1.dat がありません"}, said)
                         Assert.Equal("×", Program.AvailJudgeDPG(0, 0, 0, 0, 0))
                     End Sub)

@@ -115,16 +115,7 @@ Friend Module WallSummaryRun
     ''' page); returns the page count.
     ''' </summary>
     Function PrintedPages(f As Form, print As ToolStripMenuItem, Optional page1 As Action(Of Bitmap) = Nothing) As Integer
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(
-                                       Function(x) x.Visible AndAlso x.GetType().Assembly IsNot f.GetType().Assembly)
-                                   If d Is Nothing Then Return
-                                   timer.Stop()
-                                   timer.Dispose()
-                                   d.Close()
-                               End Sub
-        timer.Start()
+        WhenShown(Of Form)(Sub(d) d.Close(), Function(x) x.GetType().Assembly IsNot f.GetType().Assembly)
         print.PerformClick()
         Dim printPage = CType([Delegate].CreateDelegate(GetType(PrintPageEventHandler), f,
             f.GetType().GetMethod("pd_PrintPage", BindingFlags.NonPublic Or BindingFlags.Instance)), PrintPageEventHandler)
@@ -149,22 +140,15 @@ Friend Module WallSummaryRun
     ''' </summary>
     Function PrintJob(f As Form, print As ToolStripMenuItem, stopFirst As Boolean) As Integer
         Dim pages = 0
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(
-                                       Function(x) x.Visible AndAlso x.GetType().Assembly IsNot f.GetType().Assembly)
-                                   If d Is Nothing Then Return
-                                   timer.Stop()
-                                   timer.Dispose()
-                                   Dim pd = CType(d.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), PrintDialog).Document
-                                   pd.PrintController = New PreviewPrintController()
-                                   AddHandler pd.PrintPage, Sub(s, e)
-                                                                pages += 1
-                                                                e.Cancel = stopFirst
-                                                            End Sub
-                                   d.AcceptButton.PerformClick()
-                               End Sub
-        timer.Start()
+        WhenShown(Of Form)(Sub(d)
+                               Dim pd = CType(d.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), PrintDialog).Document
+                               pd.PrintController = New PreviewPrintController()
+                               AddHandler pd.PrintPage, Sub(s, e)
+                                                            pages += 1
+                                                            e.Cancel = stopFirst
+                                                        End Sub
+                               d.AcceptButton.PerformClick()
+                           End Sub, Function(x) x.GetType().Assembly IsNot f.GetType().Assembly)
         print.PerformClick()
         Return pages
     End Function

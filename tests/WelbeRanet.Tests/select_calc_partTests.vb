@@ -25,15 +25,4 @@ Public Class select_calc_partTests
         IO.File.Delete(fileA)
         IO.File.Delete(fileB)
     End Sub
-
-    ' Mono shows the file dialogs as an internal form (CommonDialog+DialogForm): it is answered
-    ' through WhenShown by typing the path into its file name box and pressing the button.
-    Private Sub WhenFileDialogShown(button As String, path As String)
-        Dim dialogType = GetType(CommonDialog).Assembly.GetType("System.Windows.Forms.CommonDialog+DialogForm")
-        Dim answer As Action(Of Form) = Sub(d)
-                                            d.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "" Or c.Text.EndsWith(".csv")).Text = path
-                                            d.Controls.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
-                                        End Sub
-        GetType(TestUi).GetMethod("WhenShown").MakeGenericMethod(dialogType).Invoke(Nothing, {answer})
-    End Sub
 End Class

@@ -15,23 +15,15 @@ Public Class set_glass_specTests
                         Program.Cal_No = 2
                         Program.Kaidaka_No = 0
                         Program.K_Shurui(0) = 0
-                        Dim said As New List(Of String)
-                        Dim timer As New Timer With {.Interval = 50}
-                        AddHandler timer.Tick, Sub()
-                                                   For Each box In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
-                                                       said.Add(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
-                                                       box.Close()
-                                                   Next
-                                               End Sub
-                        timer.Start()
-                        Using gs As New set_glass_spec
-                            gs.Show()
-                            gs.GlassWTextBox.Text = "1500"
-                            gs.GlassHTextBox.Text = "2000"
-                            Wall_pane({2, 2, 2, 2, 2}, {2, 1, 3, 2})(gs)
-                            gs.SetGlassOKButton.PerformClick()
-                        End Using
-                        timer.Dispose()
+                        Dim said = MessagesSaid(Sub()
+                                                    Using gs As New set_glass_spec
+                                                        gs.Show()
+                                                        gs.GlassWTextBox.Text = "1500"
+                                                        gs.GlassHTextBox.Text = "2000"
+                                                        Wall_pane({2, 2, 2, 2, 2}, {2, 1, 3, 2})(gs)
+                                                        gs.SetGlassOKButton.PerformClick()
+                                                    End Using
+                                                End Sub)
                         Assert.Equal({"複層ガラスの板厚比（厚板/薄板）が2.5を超えています"}, said)
                         Assert.Equal(0S, Program.glass_chk(0, 0))
                     End Sub)
