@@ -11,26 +11,26 @@ Partial Public Class Result_ReqArea_wall
     ''' Goes to the same step as BackCalCondToolStripMenuItem_Click.
     ''' </summary>
     Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackButton.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
     Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-        Result_back1()
+        BackToCalcPart()
     End Sub
 
     Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-        Result_back2()
+        BackToWindLoad()
     End Sub
 
     Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
     ''' <summary>
     ''' Stores this form's position in WelbeRa so the next step can open at the same spot.
     ''' ShowDialog blocks until that step closes, and this form stays hidden.
     ''' </summary>
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
         My.Forms.WelbeRa.LX = Me.Location.X
         My.Forms.WelbeRa.LY = Me.Location.Y
         Me.Hide()
@@ -39,7 +39,7 @@ Partial Public Class Result_ReqArea_wall
         form.Dispose()
     End Sub
 
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
         My.Forms.WelbeRa.LX = Me.Location.X
         My.Forms.WelbeRa.LY = Me.Location.Y
         Me.Hide()
@@ -48,7 +48,7 @@ Partial Public Class Result_ReqArea_wall
         form.Dispose()
     End Sub
 
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
         My.Forms.WelbeRa.LX = Me.Location.X
         My.Forms.WelbeRa.LY = Me.Location.Y
         Me.Hide()

@@ -6,22 +6,22 @@ Partial Public Class Result_ReqThick_BM_wall
     '戻るボタンをクリック
     Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackButton.Click
         ' Same target as the calculation-condition menu item.
-        Call Result_back3()
+        Call BackToCalcCondition()
     End Sub
 
     Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-        Call Result_back1()
+        Call BackToCalcPart()
     End Sub
 
     Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-        Call Result_back2()
+        Call BackToWindLoad()
     End Sub
 
     Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BackCalCondToolStripMenuItem.Click
-        Call Result_back3()
+        Call BackToCalcCondition()
     End Sub
     '計算部位選択へ
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
         '入力点の位置を返す'
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
@@ -33,7 +33,7 @@ Partial Public Class Result_ReqThick_BM_wall
         back1.Dispose()
     End Sub
     '風荷重の計算へ
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
         '入力点の位置を返す'
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
@@ -44,7 +44,7 @@ Partial Public Class Result_ReqThick_BM_wall
         back2.Dispose()
     End Sub
     '計算条件選択へ
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
 
         '入力点の位置を返す'
         WelbeRa.LX = Me.Location.X

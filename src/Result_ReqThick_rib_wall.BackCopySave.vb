@@ -8,18 +8,18 @@ Partial Public Class Result_ReqThick_rib_wall
     Friend WithEvents ClipPictureBox As System.Windows.Forms.PictureBox
 
     Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackButton.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
     Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-        Result_back1()
+        BackToCalcPart()
     End Sub
     Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-        Result_back2()
+        BackToWindLoad()
     End Sub
     Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
         ' Records this window's position on WelbeRa before hiding, so the position can be read
         ' after this form is gone.
         My.Forms.WelbeRa.LX = Me.Location.X
@@ -30,7 +30,7 @@ Partial Public Class Result_ReqThick_rib_wall
         fm.ShowDialog()
         fm.Dispose()
     End Sub
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
         My.Forms.WelbeRa.LX = Me.Location.X
         My.Forms.WelbeRa.LY = Me.Location.Y
         Me.Hide()
@@ -38,7 +38,7 @@ Partial Public Class Result_ReqThick_rib_wall
         fm.ShowDialog()
         fm.Dispose()
     End Sub
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
         My.Forms.WelbeRa.LX = Me.Location.X
         My.Forms.WelbeRa.LY = Me.Location.Y
         Me.Hide()

@@ -11,7 +11,7 @@ Partial Public Class Result_ReqThick_wall
 
     Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackButton.Click
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
-        Call Result_back3()
+        Call BackToCalcCondition()
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
     End Sub
 
@@ -19,7 +19,7 @@ Partial Public Class Result_ReqThick_wall
     '        杠禄碍:BackCalcPartToolStripMenuItem伐栈栈栈BackCalcPartToolStripMenuItem伐栈栈
     Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
-        Call Result_back1()
+        Call BackToCalcPart()
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
     End Sub
 
@@ -27,7 +27,7 @@ Partial Public Class Result_ReqThick_wall
     '        杠禄碍:BackWindLoadToolStripMenuItem伐栈栈栈BackWindLoadToolStripMenuItem伐栈栈栈
     Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
-        Call Result_back2()
+        Call BackToWindLoad()
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
     End Sub
 
@@ -35,13 +35,13 @@ Partial Public Class Result_ReqThick_wall
     '        杠禄碍:BackCalCondToolStripMenuItem伐栈栈栈BackCalCondToolStripMenuItem伐栈栈
     Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
-        Call Result_back3()
+        Call BackToCalcCondition()
         '栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
     End Sub
 
     '栈 杠栈杠 杠憋碍:硅何画面へ戻る
     '        杠禄碍:栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
 
         'ロケーションの指定
         WelbeRa.LX = Me.Location.X
@@ -62,7 +62,7 @@ Partial Public Class Result_ReqThick_wall
 
     '栈 杠栈杠 杠憋碍:风画面へ戻る
     '        杠禄碍:栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
 
         'ロケーションの指定
         WelbeRa.LX = Me.Location.X
@@ -80,7 +80,7 @@ Partial Public Class Result_ReqThick_wall
 
     '栈 杠栈杠 杠憋碍:设计条件画面へ戻る
     '        杠禄碍:栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈栈
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
 
         'ロケーションの指定
         WelbeRa.LX = Me.Location.X
