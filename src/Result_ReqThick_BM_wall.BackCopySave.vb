@@ -89,9 +89,6 @@ Partial Public Class Result_ReqThick_BM_wall
 
         fileEx.Dispose()
 
-        Dim fname As String
-        fname = fileEx.FileName()
-
 
         ' Removes any file already at the chosen path; overwriting was confirmed by
         ' OverwritePrompt, and a missing file raises no error.

@@ -73,7 +73,6 @@ Partial Public Class Result_ReqThick_rib_wall
         End If
 
         sfd.Dispose()
-        Dim sFilePath As String = sfd.FileName
 
         ' The user already confirmed overwriting, so any existing file is removed before the new
         ' bitmap is written.

@@ -130,9 +130,6 @@ Partial Public Class Result_ReqThick_wall
         End If
         DIALOG.Dispose()
 
-        Dim a1 As String
-        a1 = DIALOG.FileName
-
         ' Delete does not throw when the file does not exist. Overwriting was already confirmed
         ' through OverwritePrompt.
         System.IO.File.Delete(DIALOG.FileName)
