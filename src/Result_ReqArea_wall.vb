@@ -14,9 +14,9 @@ Partial Public Class Result_ReqArea_wall
         'フォント設定
         Dim SizeX As Single = 1149
         Dim SizeY As Single = 36
-        Dim FontSyze As Single = 12
+        Dim FontSize As Single = 12
         Dim FontName As String = "MS UI Gothic"
-        Dim FlowFont As New Font(FontName, FontSyze)
+        Dim FlowFont As New Font(FontName, FontSize)
 
         'サイズセット
         FlowPictureBox.Size = New Size(SizeX, SizeY)
