@@ -17,8 +17,8 @@ Partial Public Class Result_ReqThick_wall
         '背景に四角を描く
         Dim regions As Region
         regions = New Region(New Rectangle(0, 0, PicBox_W, PicBox_bottom))
-        Dim transparentBrush As New SolidBrush(Color.FromArgb(255, 242, 242, 242))
-        g.FillRegion(transparentBrush, regions)
+        Dim backgroundBrush As New SolidBrush(Color.FromArgb(255, 242, 242, 242))
+        g.FillRegion(backgroundBrush, regions)
 
         ' With centred alignment on both axes, every DrawString that passes stringFormat1 treats
         ' its x and y as the centre of the text. That is why the table cells are placed at the
@@ -1509,16 +1509,16 @@ Partial Public Class Result_ReqThick_wall
         ' hold an image, since Graphics.DrawImage throws ArgumentNullException when given Nothing.
         ' Each picture is scaled into its fixed box: the wall picture to 210 × 148 and the glass
         ' picture to 180 × 240.
-        Dim RWICI_Image As System.Drawing.Image = Result_image.WallPictureBox.Image
+        Dim wallImage As System.Drawing.Image = Result_image.WallPictureBox.Image
         ' The wall picture is placed 20 px (Glass_head2_h36) right of the configuration table,
         ' level with the top of the site block. Example: with Glass_w18 = 760 it spans x 780 to
         ' 990 and y 20 to 168.
-        g.DrawImage(RWICI_Image, NextIn_x + Glass_head2_h36, Row1_Glass_h00, Img_ReqThickW3, Img_ReqThickW4)
+        g.DrawImage(wallImage, NextIn_x + Glass_head2_h36, Row1_Glass_h00, Img_ReqThickW3, Img_ReqThickW4)
 
-        Dim RGICI As System.Drawing.Image = Result_image.GlassAbbrGPictureBox.Image
+        Dim glassImage As System.Drawing.Image = Result_image.GlassAbbrGPictureBox.Image
         ' The glass picture starts level with the configuration-table header at Glass_h0 = 260 and
         ' ends at 500. This bottom is what the 500 px floor for the results table protects.
-        g.DrawImage(RGICI, NextIn_x + Glass_head2_h36, Glass_h0, Img_ReqThickW5, Img_ReqThickW6)
+        g.DrawImage(glassImage, NextIn_x + Glass_head2_h36, Glass_h0, Img_ReqThickW5, Img_ReqThickW6)
 
         ' The notes start 20 px below the last results row. Each line then takes
         ' Glass_head2_h1_ysen = 20 px. Headings are drawn at x = 10 and note bodies 70 px further
