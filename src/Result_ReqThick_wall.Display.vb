@@ -218,12 +218,9 @@ Partial Public Class Result_ReqThick_wall
         Dim H_min_HanaheiHaba As Single = 2 * WelbeRa.Hi
         If WelbeRa.Haba < H_min_HanaheiHaba Then H_min_HanaheiHaba = WelbeRa.Haba
 
-        Dim dispHi As String = Format(H_min_HanaheiHaba * 0.1, WelbeRa.Format1)
-        ' dispHaba is formatted from Hi, and dispHeiMen from Haba. The height-H row shows dispHaba
-        ' and the short-side-b row shows dispHeiMen, so the rows depend on this exact pairing
-        ' rather than on the variable names.
-        Dim dispHaba As String = Format(WelbeRa.Hi, WelbeRa.Format2)
-        Dim dispHeiMen As String = Format(WelbeRa.Haba, WelbeRa.Format2)
+        Dim dispADash As String = Format(H_min_HanaheiHaba * 0.1, WelbeRa.Format1)
+        Dim dispHi As String = Format(WelbeRa.Hi, WelbeRa.Format2)
+        Dim dispHaba As String = Format(WelbeRa.Haba, WelbeRa.Format2)
 
 
         ' The first three rows have no sub-label, so their values start in the sub-label column at
@@ -245,9 +242,9 @@ Partial Public Class Result_ReqThick_wall
             g.DrawString(WelbeRa.V0 & "  [m/sec]", New Font(StrFont, FontSize10), System.Drawing.Brushes.Black, Row1_Glass_w1, Row1_Glass_h3 + KotoTitle_ysen)
             g.DrawString(WelbeRa.Tmono_Name(WelbeRa.Tmono_No), New Font(StrFont, FontSize10), System.Drawing.Brushes.Black, Row1_Glass_w1, Row1_Glass_h4 + KotoTitle_ysen)
 
-            g.DrawString(dispHaba + "  [m]", New Font(StrFont, FontSize10), System.Drawing.Brushes.Black, Row1_Glass_w1, Row1_Glass_h5 + KotoTitle_ysen)
-            g.DrawString(dispHeiMen + "  [m]", New Font(StrFont, FontSize10), System.Drawing.Brushes.Black, Row1_Glass_w1, Row1_Glass_h6 + KotoTitle_ysen)
-            g.DrawString(dispHi + "  [m]", New Font(StrFont, FontSize10), System.Drawing.Brushes.Black, Row1_Glass_w1, Row1_Glass_h7 + KotoTitle_ysen)
+            g.DrawString(dispHi + "  [m]", New Font(StrFont, FontSize10), System.Drawing.Brushes.Black, Row1_Glass_w1, Row1_Glass_h5 + KotoTitle_ysen)
+            g.DrawString(dispHaba + "  [m]", New Font(StrFont, FontSize10), System.Drawing.Brushes.Black, Row1_Glass_w1, Row1_Glass_h6 + KotoTitle_ysen)
+            g.DrawString(dispADash + "  [m]", New Font(StrFont, FontSize10), System.Drawing.Brushes.Black, Row1_Glass_w1, Row1_Glass_h7 + KotoTitle_ysen)
 
             ' Only Sodo_No 1 is drawn at 8.5 pt; every other value uses 10 pt in the same cell.
             If WelbeRa.Sodo_No = 1 Then

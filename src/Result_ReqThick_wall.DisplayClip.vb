@@ -296,10 +296,10 @@ Partial Public Class Result_ReqThick_wall
         If WelbeRa.Haba < Hhw Then
             Hhw = WelbeRa.Haba
         End If
-        Dim Format11 As String = Format((Hhw * 0.1), WelbeRa.Format1)
+        Dim dispADash As String = Format((Hhw * 0.1), WelbeRa.Format1)
 
-        Dim Format22 As String = Format(WelbeRa.Hi, WelbeRa.Format2)
-        Dim Format222 As String = Format(WelbeRa.Haba, WelbeRa.Format2)
+        Dim dispHi As String = Format(WelbeRa.Hi, WelbeRa.Format2)
+        Dim dispHaba As String = Format(WelbeRa.Haba, WelbeRa.Format2)
 
         ' The three names are looked up by index. An index outside an array's bounds throws
         ' IndexOutOfRangeException and ends the drawing.
@@ -331,15 +331,15 @@ Partial Public Class Result_ReqThick_wall
             GraphicsStr = WelbeRa.Tmono_Name(WelbeRa.Tmono_No)
             samg.DrawString(GraphicsStr, New Font(FontName1, size_mg2), Brushes.Black, W_C2_KY, mg_x_Kaisuu_yokohaba + mg_yt)
 
-            ' Format22 and Format222 hold Hi and Haba formatted with WelbeRa.Format2; they are
+            ' dispHi and dispHaba hold Hi and Haba formatted with WelbeRa.Format2; they are
             ' computed before the branch.
-            arg8 = Format22 & "  [m]"
+            arg8 = dispHi & "  [m]"
             samg.DrawString(arg8, New Font(FontName1, size_mg2), Brushes.Black, W_C2_KY, mg_x_Kaisuu_h_01 + mg_yt)
 
-            arg8 = Format222 & "  [m]"
+            arg8 = dispHaba & "  [m]"
             samg.DrawString(arg8, New Font(FontName1, size_mg2), Brushes.Black, W_C2_KY, mg_x_Kaisuu_h_02 + mg_yt)
 
-            arg8 = Format11 & "  [m]"
+            arg8 = dispADash & "  [m]"
             samg.DrawString(arg8, New Font(FontName1, size_mg2), Brushes.Black, W_C2_KY, mg_x_Kaisuu_W_KADOMAE + mg_yt)
 
             ' Only Sodo_No 1 is drawn at 8.5 pt; every other roughness name uses 10 pt.
