@@ -279,9 +279,9 @@ Partial Public Class Result_ReqThick_rib_wall
             e.Graphics.DrawString("再現期間", New Font(MJGothic, font_M), Brushes.Black, MojiX0_K, MojiY11_K + Moji_x)
 
             Dim a_hh As Single      '隅角部のコーナーからの幅a’
-            Dim disp_HAH As String
-            Dim disp_HAHH As String
-            Dim disp_BAHH As String
+            Dim disp_a_dash As String
+            Dim disp_H As String
+            Dim disp_b As String
 
             ' a_hh is the smaller of 2 × Hi and Haba, and a tenth of it is shown as a'. For
             ' example, with Hi = 20 and Haba = 30, 2 × 20 = 40 exceeds 30, so a_hh = 30 and
@@ -293,9 +293,9 @@ Partial Public Class Result_ReqThick_rib_wall
 
             ' Only a' is scaled by 0.1 before display. H and b are shown as stored, in
             ' Format2.
-            disp_HAH = Format(a_hh * 0.1, WelbeRa.Format1)
-            disp_HAHH = Format(WelbeRa.Hi, WelbeRa.Format2)
-            disp_BAHH = Format(WelbeRa.Haba, WelbeRa.Format2)
+            disp_a_dash = Format(a_hh * 0.1, WelbeRa.Format1)
+            disp_H = Format(WelbeRa.Hi, WelbeRa.Format2)
+            disp_b = Format(WelbeRa.Haba, WelbeRa.Format2)
 
             e.Graphics.DrawString(WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No), New Font(MJGothic, font_M), Brushes.Black, MojiX0_K, MojiY1_K + Moji_x)
             e.Graphics.DrawString(WelbeRa.Siji_Houhou(WelbeRa.Siji_No), New Font(MJGothic, font_M), Brushes.Black, MojiX0_K, MojiY2_K + Moji_x)
@@ -315,9 +315,9 @@ Partial Public Class Result_ReqThick_rib_wall
 
                 e.Graphics.DrawString(WelbeRa.V0 & "  [m/sec]", New Font(MJGothic, font_M), Brushes.Black, MojiX1_K, MojiY5_K + Moji_x)
                 e.Graphics.DrawString(WelbeRa.Tmono_Name(WelbeRa.Tmono_No), New Font(MJGothic, font_M), Brushes.Black, MojiX1_K, MojiY6_K + Moji_x)
-                e.Graphics.DrawString(disp_HAHH & "  [m]", New Font(MJGothic, font_M), Brushes.Black, MojiX1_K, MojiY7_K + Moji_x)
-                e.Graphics.DrawString(disp_BAHH & "  [m]", New Font(MJGothic, font_M), Brushes.Black, MojiX1_K, MojiY8_K + Moji_x)
-                e.Graphics.DrawString(disp_HAH & "  [m]", New Font(MJGothic, font_M), Brushes.Black, MojiX1_K, MojiY9_K + Moji_x)
+                e.Graphics.DrawString(disp_H & "  [m]", New Font(MJGothic, font_M), Brushes.Black, MojiX1_K, MojiY7_K + Moji_x)
+                e.Graphics.DrawString(disp_b & "  [m]", New Font(MJGothic, font_M), Brushes.Black, MojiX1_K, MojiY8_K + Moji_x)
+                e.Graphics.DrawString(disp_a_dash & "  [m]", New Font(MJGothic, font_M), Brushes.Black, MojiX1_K, MojiY9_K + Moji_x)
                 ' Roughness category 1 is printed in font_M_M (5.248). Every other category
                 ' uses font_M.
                 If WelbeRa.Sodo_No = 1 Then
