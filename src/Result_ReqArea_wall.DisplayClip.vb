@@ -192,12 +192,12 @@ Partial Public Class Result_ReqArea_wall
         ' The value shown in the a' row is a tenth of the smaller of 2 * Hi and Haba. Example: Hi
         ' = 20 and Haba = 30 give 2 * Hi = 40, which is capped to 30, so 3.0 is shown in
         ' WelbeRa.Format1.
-        Dim Get_H_max As Single = 2 * WelbeRa.Hi
-        If Get_H_max > WelbeRa.Haba Then
-            Get_H_max = WelbeRa.Haba
+        Dim sideMin As Single = 2 * WelbeRa.Hi
+        If sideMin > WelbeRa.Haba Then
+            sideMin = WelbeRa.Haba
         End If
 
-        Dim call_b1 As String = Format(Get_H_max * 0.1, WelbeRa.Format1)
+        Dim call_a_dash1 As String = Format(sideMin * 0.1, WelbeRa.Format1)
         Dim call_hi1 As String = Format(WelbeRa.Hi, WelbeRa.Format2)
         Dim call_haba1 As String = Format(WelbeRa.Haba, WelbeRa.Format2)
 
@@ -220,7 +220,7 @@ Partial Public Class Result_ReqArea_wall
             graph1.DrawString(WelbeRa.Tmono_Name(WelbeRa.Tmono_No), New Font(Font_name_Ko, Font_size_Title), Brushes.Black, disp_value_x, disp_h6 + shift_y_sep)
             graph1.DrawString(call_hi1 + "  [m]", New Font(Font_name_Ko, Font_size_Title), Brushes.Black, disp_value_x, disp_h7 + shift_y_sep)
             graph1.DrawString(call_haba1 + "  [m]", New Font(Font_name_Ko, Font_size_Title), Brushes.Black, disp_value_x, disp_h8 + shift_y_sep)
-            graph1.DrawString(call_b1 + "  [m]", New Font(Font_name_Ko, Font_size_Title), Brushes.Black, disp_value_x, disp_h9 + shift_y_sep)
+            graph1.DrawString(call_a_dash1 + "  [m]", New Font(Font_name_Ko, Font_size_Title), Brushes.Black, disp_value_x, disp_h9 + shift_y_sep)
             ' Only roughness category 1 is drawn at the smaller Font_size_Sub. The others use the
             ' title size.
             If WelbeRa.Sodo_No = 1 Then
