@@ -129,10 +129,9 @@ Partial Public Class Result_ReqThick_rib_wall
         Dim dlg As New PrintDialog()
         'プリントダイアログを表示する
         dlg.Document = pd
-        Dim result As DialogResult = dlg.ShowDialog()
 
         '印刷ボタンが押されたとき
-        If result = DialogResult.OK Then
+        If dlg.ShowDialog() = DialogResult.OK Then
             'PrintPageイベントハンドラの起動
             pd.Print()
         End If
