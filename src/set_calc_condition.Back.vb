@@ -1,7 +1,7 @@
 Partial Public Class set_calc_condition
     Inherits System.Windows.Forms.Form
 
-    Private Sub set_calc_condition_back2()
+    Private Sub BackToWindLoad()
         '風荷重指定に戻る
 
         WelbeRa.LX = Me.Location.X
@@ -81,16 +81,16 @@ Partial Public Class set_calc_condition
         f.Dispose()
     End Sub
 
-    Private Sub CalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
+    Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
         '計算部位選択に戻る
-        set_calc_condition_back1()
+        BackToCalcPart()
     End Sub
 
     ''' <summary>
     ''' Unlike the wind-load return, this path saves no wind pressures and leaves max_kaisou
     ''' unchanged.
     ''' </summary>
-    Private Sub set_calc_condition_back1()
+    Private Sub BackToCalcPart()
         '計算部位選択に戻る
 
         WelbeRa.LX = Me.Location.X

@@ -510,10 +510,10 @@ Partial Public Class set_calc_condition
     End Sub
 
     Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-        Call set_calc_condition_back2()
+        Call BackToWindLoad()
     End Sub
 
     Private Sub SetCalcBackButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetCalcBackButton.Click
-        Call set_calc_condition_back2()
+        Call BackToWindLoad()
     End Sub
 End Class
