@@ -424,9 +424,9 @@ Partial Public Class Cal_stress_displace
         ' Hide keeps this form alive. ShowDialog blocks until Title closes, then Title is disposed
         ' while this form stays hidden.
         Me.Hide()
-        Dim Top As Title = New Title
-        Top.ShowDialog()
-        Top.Dispose()
+        Dim f As Title = New Title
+        f.ShowDialog()
+        f.Dispose()
     End Sub
 
 

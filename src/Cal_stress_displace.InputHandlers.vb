@@ -122,18 +122,18 @@ Partial Public Class Cal_stress_displace
         ' dialog starts from it. The slot indices are captured first, so the read-back below uses
         ' the same slot even if the dialog changes Kaidaka_No.
         WelbeRa.K_G_Siji(K_No, K_Shu) = EPGSupComboBox.SelectedIndex
-        Dim frmH19 As New EPG_type
-        frmH19.ShowDialog()
+        Dim Dlg As New EPG_type
+        Dlg.ShowDialog()
         ' A form shown with ShowDialog is not disposed when it closes, so it is released here.
-        frmH19.Dispose()
+        Dlg.Dispose()
         ' The read-back shows whatever support choice the dialog left in the array.
         EPGSupComboBox.SelectedIndex = WelbeRa.K_G_Siji(K_No, K_Shu)
     End Sub
 
     Private Sub SupLButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SupLButton.Click
-        Dim frmH19 As New PFG_sup_L
-        frmH19.ShowDialog()
-        frmH19.Dispose()
+        Dim Dlg As New PFG_sup_L
+        Dlg.ShowDialog()
+        Dlg.Dispose()
     End Sub
 
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RibTTextBox.KeyPress, Load2TextBox.KeyPress, Load3TextBox.KeyPress
