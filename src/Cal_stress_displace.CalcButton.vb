@@ -279,10 +279,10 @@ Partial Public Class Cal_stress_displace
         End If
 
         ' Unused layers store -1 here.
-        WelbeRa.K_G_Thick_No(i_sec, i_kai, 0) = CInt(GlassT1ComboBox.SelectedIndex)
-        WelbeRa.K_G_Thick_No(i_sec, i_kai, 1) = CInt(GlassT2ComboBox.SelectedIndex)
-        WelbeRa.K_G_Thick_No(i_sec, i_kai, 2) = CInt(GlassT3ComboBox.SelectedIndex)
-        WelbeRa.K_G_Thick_No(i_sec, i_kai, 3) = CInt(GlassT4ComboBox.SelectedIndex)
+        WelbeRa.K_G_Thick_No(i_sec, i_kai, 0) = GlassT1ComboBox.SelectedIndex
+        WelbeRa.K_G_Thick_No(i_sec, i_kai, 1) = GlassT2ComboBox.SelectedIndex
+        WelbeRa.K_G_Thick_No(i_sec, i_kai, 2) = GlassT3ComboBox.SelectedIndex
+        WelbeRa.K_G_Thick_No(i_sec, i_kai, 3) = GlassT4ComboBox.SelectedIndex
         WelbeRa.K_G_Thick(i_sec, i_kai, 0) = GlassT1ComboBox.SelectedItem
         WelbeRa.K_G_Thick(i_sec, i_kai, 1) = GlassT2ComboBox.SelectedItem
         WelbeRa.K_G_Thick(i_sec, i_kai, 2) = GlassT3ComboBox.SelectedItem
