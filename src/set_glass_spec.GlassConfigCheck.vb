@@ -301,7 +301,7 @@ Partial Public Class set_glass_spec
         WelbeRa.K_G_No_d(k_No, i, 5) = WelbeRa.K_G_No(k_No, i, 0)
 
         '場所が空気の時の為の板数カウント
-        Dim sgn As Integer
+        Dim layer_no As Integer
         ' Num_glass ends as the number of chosen layers minus one. Because the checks above keep
         ' the chosen layers contiguous, this is the number of gaps. Example: three layers chosen
         ' gives 2, one layer gives 0 and no layer gives -1. Every branch below keys on this gap
@@ -310,8 +310,8 @@ Partial Public Class set_glass_spec
         Dim k_mount As Integer
         Dim Tempo_k_mount As Integer
         Dim max_thick, min_thick As Single
-        For sgn = 0 To 5
-            If WelbeRa.K_G_No(k_No, i, sgn) <> -1 Then
+        For layer_no = 0 To 5
+            If WelbeRa.K_G_No(k_No, i, layer_no) <> -1 Then
                 WelbeRa.Num_glass(k_No, i) = WelbeRa.Num_glass(k_No, i) + 1
             End If
         Next
