@@ -340,13 +340,13 @@ Module strscal
             dc = Math.Cos(m)
         End If
     End Sub
-    Public Sub Stiff_Cal(ByRef F_lag As Short, ByRef In_P As Single, ByRef TH_ick As Single)
+    Public Sub Stiff_Cal(ByRef Siji_Flag As Short, ByRef In_P As Single, ByRef Rib_T As Single)
         Dim No_1, No_2 As Single
         '-----------------------
         '　補剛材必要板厚計算
         '　　各々の板を各々計算する
         '-----------------------
-        If TH_ick = 0 Then
+        If Rib_T = 0 Then
             ' A zero thickness returns 0 rather than dividing by zero.
             My.Forms.WelbeRa.STFN_W_temp = 0
             Exit Sub
@@ -354,20 +354,20 @@ Module strscal
         No_1 = My.Forms.WelbeRa.Size_A * 100
         No_2 = My.Forms.WelbeRa.Size_B * 100
         ' The simply supported case divides by half the fixed-edge divisor, so its result is √2
-        ' times larger. For fixed edges, a = b = 1, In_P = 10000 and TH_ick = 1:
+        ' times larger. For fixed edges, a = b = 1, In_P = 10000 and Rib_T = 1:
         ' √(20000·100/14400) ≈ 11.79, which the final ×10 makes 117.9.
-        Select Case F_lag
+        Select Case Siji_Flag
             Case Is = 0 '周辺固定
                 If (My.Forms.WelbeRa.Size_B >= My.Forms.WelbeRa.Size_A) Then
-                    My.Forms.WelbeRa.STFN_W_temp = Math.Sqrt((In_P / 10000 * (3 * No_2 * No_2 - No_1 * No_1) * (No_1) / 14400 / TH_ick))
+                    My.Forms.WelbeRa.STFN_W_temp = Math.Sqrt((In_P / 10000 * (3 * No_2 * No_2 - No_1 * No_1) * (No_1) / 14400 / Rib_T))
                 Else
-                    My.Forms.WelbeRa.STFN_W_temp = Math.Sqrt((In_P / 10000 * No_2 * No_2 * No_2 / 7200 / TH_ick))
+                    My.Forms.WelbeRa.STFN_W_temp = Math.Sqrt((In_P / 10000 * No_2 * No_2 * No_2 / 7200 / Rib_T))
                 End If
             Case Is = 1 '単純支持
                 If (My.Forms.WelbeRa.Size_B >= My.Forms.WelbeRa.Size_A) Then
-                    My.Forms.WelbeRa.STFN_W_temp = Math.Sqrt(In_P / 10000 * (3 * No_2 * No_2 - No_1 * No_1) * (No_1) / 7200 / TH_ick)
+                    My.Forms.WelbeRa.STFN_W_temp = Math.Sqrt(In_P / 10000 * (3 * No_2 * No_2 - No_1 * No_1) * (No_1) / 7200 / Rib_T)
                 Else
-                    My.Forms.WelbeRa.STFN_W_temp = Math.Sqrt(In_P / 10000 * No_2 * No_2 * No_2 / 3600 / TH_ick)
+                    My.Forms.WelbeRa.STFN_W_temp = Math.Sqrt(In_P / 10000 * No_2 * No_2 * No_2 / 3600 / Rib_T)
                 End If
         End Select
         My.Forms.WelbeRa.STFN_W_temp = My.Forms.WelbeRa.STFN_W_temp * 10
@@ -376,29 +376,29 @@ Module strscal
     ''' <summary>
     ''' Same formulas as Stiff_Cal, but the result is returned in STFN_WW instead of the form field.
     ''' </summary>
-    Public Sub copy_Stiff_Cal(ByRef F_lag As Short, ByRef In_P As Single, ByRef TH_ick As Single, ByRef STFN_WW As Single)
+    Public Sub copy_Stiff_Cal(ByRef Siji_Flag As Short, ByRef In_P As Single, ByRef Rib_T As Single, ByRef STFN_WW As Single)
         Dim No_1, No_2 As Single
         '-----------------------
         '　補剛材必要板厚計算（結果を引数に返す）
         '-----------------------
-        If TH_ick = 0 Then
+        If Rib_T = 0 Then
             STFN_WW = 0
             Exit Sub
         End If
         No_1 = My.Forms.WelbeRa.Size_A * 100
         No_2 = My.Forms.WelbeRa.Size_B * 100
-        Select Case F_lag
+        Select Case Siji_Flag
             Case Is = 0 '周辺固定
                 If (My.Forms.WelbeRa.Size_B >= My.Forms.WelbeRa.Size_A) Then
-                    STFN_WW = Math.Sqrt((In_P / 10000 * (3 * No_2 * No_2 - No_1 * No_1) * (No_1) / 14400 / TH_ick))
+                    STFN_WW = Math.Sqrt((In_P / 10000 * (3 * No_2 * No_2 - No_1 * No_1) * (No_1) / 14400 / Rib_T))
                 Else
-                    STFN_WW = Math.Sqrt((In_P / 10000 * No_2 * No_2 * No_2 / 7200 / TH_ick))
+                    STFN_WW = Math.Sqrt((In_P / 10000 * No_2 * No_2 * No_2 / 7200 / Rib_T))
                 End If
             Case Is = 1 '単純支持
                 If (My.Forms.WelbeRa.Size_B >= My.Forms.WelbeRa.Size_A) Then
-                    STFN_WW = Math.Sqrt(In_P / 10000 * (3 * No_2 * No_2 - No_1 * No_1) * (No_1) / 7200 / TH_ick)
+                    STFN_WW = Math.Sqrt(In_P / 10000 * (3 * No_2 * No_2 - No_1 * No_1) * (No_1) / 7200 / Rib_T)
                 Else
-                    STFN_WW = Math.Sqrt(In_P / 10000 * No_2 * No_2 * No_2 / 3600 / TH_ick)
+                    STFN_WW = Math.Sqrt(In_P / 10000 * No_2 * No_2 * No_2 / 3600 / Rib_T)
                 End If
         End Select
         STFN_WW = STFN_WW * 10
