@@ -81,11 +81,10 @@ Module Save_Load_Data
         Dim i As Integer
         Dim j As Integer
         Dim k As Integer
-        Dim Data2 As String = "dg"
 
         ' The literal tag "dg" must stay the first field, because InputData rejects any file whose
         ' first field is not exactly "dg".
-        w.Write(Data2)
+        w.Write("dg")
         w.Write(",")
         w.Write(My.Forms.WelbeRa.OptSelected_No)
         w.Write(",")
