@@ -227,8 +227,7 @@ Module strscal
                 a(4, 5) = l * f1 / ca
 
                 'すでに計算対象の連立線形代数方程式が求められている
-                Dim okm As Short = 4
-                Call Okmat(a, okm)  ''未知数を求めるサブルーチンを呼ぶ
+                Call Okmat(a, 4)  ''未知数を求めるサブルーチンを呼ぶ
                 am = a(1, 5)
                 bm = a(2, 5)
                 cm = a(3, 5)
@@ -417,7 +416,6 @@ Module strscal
     '   --------------------------------------------------------------------
     Public Sub Multi_Buntan_P(ByRef i As Short, ByRef k As Short, ByRef P_1 As Single, ByRef P_2 As Single)
         ' Reference L.R.Calcuation Fig.7,Table-18
-        Dim k_1 As Short
         Dim ITA_r, ALPHA_r, Size_a, Size_b, Ita_S, Ita3_s, Ita_L, Ita3_L, K_air, K_ita As Single
         Dim S_11, s_22, S_d, S_bAPRA, b_1 As Single
 
@@ -428,11 +426,9 @@ Module strscal
         ALPHA_r = My.Forms.WelbeRa.Disp_Alpha
         Size_a = My.Forms.WelbeRa.Size_A
         Size_b = My.Forms.WelbeRa.Size_B
-        k_1 = 0
-        Ita_S = My.Forms.WelbeRa.Awase_Ita(k_1) / 1000
+        Ita_S = My.Forms.WelbeRa.Awase_Ita(0) / 1000
         Ita3_s = Ita_S * Ita_S * Ita_S '小さい板の慣性能率
-        k_1 = 1
-        Ita_L = My.Forms.WelbeRa.Awase_Ita(k_1) / 1000
+        Ita_L = My.Forms.WelbeRa.Awase_Ita(1) / 1000
         Ita3_L = Ita_L * Ita_L * Ita_L '大きい板の慣性能率
         K_ita = My.Forms.WelbeRa.K_G_Air(i, k) / 1000
         K_air = K_ita / 100000  '接合面積
@@ -452,9 +448,7 @@ Module strscal
         If My.Forms.WelbeRa.Siji_No = 3 And My.Forms.WelbeRa.Planar_Area = 1 Then '注意　「 A/B」と均等に累乗根
             S_d = Math.Sqrt(0.5 / My.Forms.WelbeRa.Size_B)
         End If
-        Dim k_2 As Short
-        k_2 = 0
-        Call Solve(k_2)
+        Call Solve(0)
         S_bAPRA = 4 * My.Forms.WelbeRa.Disp_Alpha * S_d * S_d * S_d * S_d
         ' A zero denominator returns both shares as 0 instead of dividing.
         If S_bAPRA = 0 Then
