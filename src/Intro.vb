@@ -203,7 +203,7 @@ Public Class Intro
     ''' hidden rather than closed, and ShowDialog blocks here until Title closes. After that the
     ''' Title instance is disposed, and Intro stays hidden.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
+    Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
         Me.Hide()

@@ -1036,7 +1036,7 @@ Public Class Set_glass_top_height
     End Sub
 
     '数字入力と[←]キーだけ入力を受け付けます。
-    Private Sub TextBox1_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) _
+    Private Sub FlrtTextBoxes_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) _
         Handles Flr1tTextBox.KeyPress, Flr2tTextBox.KeyPress, Flr3tTextBox.KeyPress, _
         Flr4tTextBox.KeyPress, Flr5tTextBox.KeyPress
         ' The top-floor boxes accept whole floor numbers only, so no decimal point is allowed
@@ -1050,7 +1050,7 @@ Public Class Set_glass_top_height
     End Sub
 
     '数字入力と[←]と「.」キーだけ入力を受け付けます。
-    Private Sub TextBox2_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) _
+    Private Sub KaidakaTextBoxes_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) _
         Handles Kaidaka1TextBox.KeyPress, Kaidaka2TextBox.KeyPress, Kaidaka3TextBox.KeyPress, _
         Kaidaka4TextBox.KeyPress, Kaidaka5TextBox.KeyPress
         ' Heights may be fractional metres, so "." is allowed as well as digits and Backspace.
@@ -1063,7 +1063,7 @@ Public Class Set_glass_top_height
     End Sub
 
     '数字入力と[←]と「.」キーだけ入力を受け付けます。
-    Private Sub TextBox3_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) _
+    Private Sub GHfromFlrTextBoxes_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) _
         Handles GHfromFlr1TextBox.KeyPress, GHfromFlr2TextBox.KeyPress, GHfromFlr3TextBox.KeyPress, _
         GHfromFlr4TextBox.KeyPress, GHfromFlr5TextBox.KeyPress
         If IsNumeric(e.KeyChar) = True Or e.KeyChar = "." Or e.KeyChar = ChrW(Keys.Back) Then
@@ -1075,7 +1075,7 @@ Public Class Set_glass_top_height
     End Sub
 
     '数字入力と[←]と「.」キーだけ入力を受け付けます。
-    Private Sub TextBox4_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) _
+    Private Sub FlrDirTextBoxes_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) _
         Handles FlrDir1TextBox.KeyPress, FlrDir2TextBox.KeyPress, FlrDir3TextBox.KeyPress, _
         FlrDir4TextBox.KeyPress, FlrDir5TextBox.KeyPress
         If IsNumeric(e.KeyChar) = True Or e.KeyChar = "." Or e.KeyChar = ChrW(Keys.Back) Then
@@ -1089,7 +1089,7 @@ Public Class Set_glass_top_height
     ''' KeyPreview, set in Load, lets the form see keys before the focused box does. Enter is
     ''' swallowed and sent as Tab, so focus moves in TabIndex order across each row of boxes.
     ''' </summary>
-    Private Sub Form1_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
+    Private Sub Set_glass_top_height_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         'RETURNキーが押されたか調べる
         If e.KeyChar = Chr(13) Then
             'RETURNキーが押された時は、マルチラインでない

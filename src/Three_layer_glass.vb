@@ -627,12 +627,12 @@ Public Class Three_layer_glass
     ''' <summary>
     ''' KeyPreview lets the form's KeyPress and KeyDown see keys before the focused control.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Three_layer_glass_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'KeyPreviewにTrueを設定する
         Me.KeyPreview = True
     End Sub
 
-    Private Sub Form1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
+    Private Sub Three_layer_glass_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         'Enterキーの入力を無効にする
         If e.KeyChar = Chr(13) Then
             ' Enter is swallowed here; KeyDown moves focus instead.
@@ -643,7 +643,7 @@ Public Class Three_layer_glass
 
     '矢印キーでのタブ移動を可能にする
 
-    Private Sub Form1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
+    Private Sub Three_layer_glass_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
         Handles MyBase.KeyDown
         If (e.KeyCode = Keys.Enter) Or
             (e.KeyCode = Keys.Up) Or (e.KeyCode = Keys.Down) Or

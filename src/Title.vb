@@ -71,7 +71,7 @@ Public Class Title
 
     ' 2015/10/15--------------------------------------------------------
     ' Enterキーでフォーカス移動
-    Private Sub Form1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) _
+    Private Sub Title_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) _
             Handles Me.KeyPress
 
         If e.KeyChar = ChrW(13) Then

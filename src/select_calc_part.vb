@@ -274,7 +274,7 @@ Public Class select_calc_part
     ''' <summary>
     ''' Enter moves focus to the next control, like Tab.
     ''' </summary>
-    Private Sub Form1_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles MyBase.KeyPress
+    Private Sub select_calc_part_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles MyBase.KeyPress
         'Enterキーが押されたか調べる
         If e.KeyChar = ChrW(Keys.Enter) Then
             'イベントをキャンセルする

@@ -10,7 +10,7 @@ Public Class set_roof_condition
 
     Private Sub set_roof_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
-        ' Lets Form1_KeyPress see Enter pressed inside the text boxes.
+        ' Lets set_roof_condition_KeyPress see Enter pressed inside the text boxes.
         Me.KeyPreview = True
         RoofKindComboBox.Items.Clear()
         For i = 0 To WelbeRa.Yane_Cnt_Max - 1
@@ -312,7 +312,7 @@ Public Class set_roof_condition
     ''' <summary>
     ''' Only digits, a period and backspace get through, so a minus sign cannot be typed.
     ''' </summary>
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles thetaTextBox.KeyPress, Y_LTextBox.KeyPress, dTextBox.KeyPress, hTextBox.KeyPress, fTextBox.KeyPress
+    Private Sub RoofTextBoxes_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles thetaTextBox.KeyPress, Y_LTextBox.KeyPress, dTextBox.KeyPress, hTextBox.KeyPress, fTextBox.KeyPress
         '半角数字、バックスペース、ピリオド以外の時は、イベントをキャンセルする
         If IsNumeric(e.KeyChar) Or e.KeyChar = "." Or e.KeyChar = ControlChars.Back Then
         Else
@@ -321,7 +321,7 @@ Public Class set_roof_condition
         End If
     End Sub
 
-    Private Sub Form1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub set_roof_condition_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         '"Enter"キーで、"Tab"キーをシミュレーション
         If e.KeyChar = ChrW(13) Then
             e.Handled = True

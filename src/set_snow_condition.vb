@@ -37,7 +37,7 @@ Public Class set_snow_condition
 
         FormBorderStyle = FormBorderStyle.FixedSingle
 
-        ' KeyPreview lets Form1_KeyPress see Enter before the focused control does.
+        ' KeyPreview lets set_snow_condition_KeyPress see Enter before the focused control does.
         KeyPreview = True
 
         RunFlag = 0
@@ -620,7 +620,7 @@ Public Class set_snow_condition
         Y_alfaTextBox.Text = Format$(WelbeRa.s_alfa, WelbeRa.Format3)
     End Sub
 
-    Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HeightTextBox.KeyPress
+    Private Sub HeightTextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HeightTextBox.KeyPress
         ' Only digits, the decimal point and backspace are accepted, so a minus sign cannot be
         ' typed.
         If IsNumeric(e.KeyChar) = True Or
@@ -632,7 +632,7 @@ Public Class set_snow_condition
         End If
     End Sub
 
-    Private Sub TextBox2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles PerpendSnowTextBox.KeyPress
+    Private Sub PerpendSnowTextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles PerpendSnowTextBox.KeyPress
         If IsNumeric(e.KeyChar) = True Or
            e.KeyChar = "." Or e.KeyChar = ChrW(Keys.Back) Then
             '0～9、小数点、バックスペースまたは、
@@ -642,7 +642,7 @@ Public Class set_snow_condition
         End If
     End Sub
 
-    Private Sub Form1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub set_snow_condition_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         If e.KeyChar = ChrW(Keys.Enter) Then
             e.Handled = True
 

@@ -95,7 +95,7 @@ Public Class set_wind_load
     ''' </summary>
     Private Sub set_wind_load_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.FormBorderStyle = FormBorderStyle.FixedSingle
-        ' Lets the form see keys first, so Form1_KeyPress can turn Enter into Tab.
+        ' Lets the form see keys first, so set_wind_load_KeyPress can turn Enter into Tab.
         KeyPreview = True
         Dim i As Short
         Me.DesktopLocation = New Point(WelbeRa.LX, WelbeRa.LY)
@@ -1276,7 +1276,7 @@ Public Class set_wind_load
     End Sub
 
     '数値のみ入力可能
-    Private Sub TextBox1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles V0TextBox.KeyPress
+    Private Sub V0TextBox_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles V0TextBox.KeyPress
         ' The filter works per keystroke and allows any number of points. Val reads "1.2.3" as
         ' 1.2.
         If IsNumeric(e.KeyChar) Or e.KeyChar = "." Or e.KeyChar = vbBack Then
@@ -1286,28 +1286,28 @@ Public Class set_wind_load
     End Sub
 
 
-    Private Sub TextBox2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtInput0.KeyPress
+    Private Sub TxtInput0_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtInput0.KeyPress
         If IsNumeric(e.KeyChar) Or e.KeyChar = "." Or e.KeyChar = vbBack Then
         Else
             e.Handled = True
         End If
     End Sub
 
-    Private Sub TextBox3_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtInput1.KeyPress
+    Private Sub TxtInput1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtInput1.KeyPress
         If IsNumeric(e.KeyChar) Or e.KeyChar = "." Or e.KeyChar = vbBack Then
         Else
             e.Handled = True
         End If
     End Sub
 
-    Private Sub TextBox5_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtInput2.KeyPress
+    Private Sub TxtInput2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtInput2.KeyPress
         If IsNumeric(e.KeyChar) Or e.KeyChar = "." Or e.KeyChar = vbBack Then
         Else
             e.Handled = True
         End If
     End Sub
 
-    Private Sub TextBox4_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RepPerTextBox.KeyPress
+    Private Sub RepPerTextBox_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RepPerTextBox.KeyPress
         ' No decimal point is allowed, so the return period is a whole number of years.
         If IsNumeric(e.KeyChar) Or e.KeyChar = vbBack Then
         Else
@@ -1315,7 +1315,7 @@ Public Class set_wind_load
         End If
     End Sub
 
-    Private Sub Form1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub set_wind_load_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 
         If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then        'エンターキーを押したとき
             e.Handled = True        'エンターキーを無効にする
