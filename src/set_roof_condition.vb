@@ -2,7 +2,7 @@ Public Class set_roof_condition
     Dim Yane_nod As Short
     Dim Cmd_Ok_Flag As Short
     Dim Y_constd As Single
-    Dim ArchRoofFlad As Boolean
+    Dim ArchRoofFlag As Boolean
     Dim Y_Keid As Double
     Dim Rdd As Double
     Dim Rhd As Double
@@ -27,15 +27,15 @@ Public Class set_roof_condition
         RoofKindComboBox.SelectedIndex = WelbeRa.Yane_No
         thetaTextBox.Text = Format$(WelbeRa.Y_Kei, WelbeRa.Format2)
         Y_LTextBox.Text = Format$(WelbeRa.Y_L, WelbeRa.Format2)
-        ArchRoofFlad = True
+        ArchRoofFlag = True
         If WelbeRa.Yane_No = 5 Then   ' 円弧
             ' Suppress the TextChanged recalculation while d and h are filled in. It is turned
             ' back on before f is set, so the one recalculation that follows sees all three stored
             ' values.
-            ArchRoofFlad = False
+            ArchRoofFlag = False
             dTextBox.Text = WelbeRa.Rd
             hTextBox.Text = WelbeRa.Rh
-            ArchRoofFlad = True
+            ArchRoofFlag = True
             fTextBox.Text = WelbeRa.Rf
         End If
         ' Y_const 0 means the "other" structure; any other value means SRC or RC.
@@ -258,7 +258,7 @@ Public Class set_roof_condition
     ''' the slope on every edit. OK stays off until d and the derived slope are both positive.
     ''' </summary>
     Private Sub dTextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dTextBox.TextChanged
-        If ArchRoofFlad Then
+        If ArchRoofFlag Then
             WelbeRa.Din(1) = Val(dTextBox.Text)
             WelbeRa.Din(2) = Val(hTextBox.Text)
             WelbeRa.Din(3) = Val(fTextBox.Text)
@@ -275,7 +275,7 @@ Public Class set_roof_condition
         End If
     End Sub
     Private Sub hTextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hTextBox.TextChanged
-        If ArchRoofFlad Then
+        If ArchRoofFlag Then
             WelbeRa.Din(1) = Val(dTextBox.Text)
             WelbeRa.Din(2) = Val(hTextBox.Text)
             WelbeRa.Din(3) = Val(fTextBox.Text)
@@ -292,7 +292,7 @@ Public Class set_roof_condition
         End If
     End Sub
     Private Sub fTextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fTextBox.TextChanged
-        If ArchRoofFlad Then
+        If ArchRoofFlag Then
             WelbeRa.Din(1) = Val(dTextBox.Text)
             WelbeRa.Din(2) = Val(hTextBox.Text)
             WelbeRa.Din(3) = Val(fTextBox.Text)

@@ -449,7 +449,7 @@ Public Class set_snow_condition
         Call calPerpendSnow()
     End Sub
 
-    Private Sub RadioButton_CheckedChanged(sender As Object, e As EventArgs) Handles SGuard2RadioButton.CheckedChanged, SGuard1RadioButton.CheckedChanged
+    Private Sub SGuardRadioButtons_CheckedChanged(sender As Object, e As EventArgs) Handles SGuard2RadioButton.CheckedChanged, SGuard1RadioButton.CheckedChanged
         If (sender.Equals(SGuard1RadioButton) AndAlso SGuard1RadioButton.Checked) Then
             WelbeRa.S_Dome = 0
 
