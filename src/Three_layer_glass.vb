@@ -19,10 +19,10 @@ Public Class Three_layer_glass
 
         Dim KaJyu As Double
         Dim t1, t3 As Double
-        Dim TIG_iin1, K_pai1 As Double
+        Dim Seal_T_K, Gap_T_K As Double
 
-        Dim Kaidaka_Haba As Short
-        Dim Kaidaka_thickness_t1 As Integer
+        Dim Kaidaka_No As Short
+        Dim Shurui_No As Integer
 
         Dim P1_t1 As Double
         Dim P1_A_t1 As Double
@@ -80,8 +80,8 @@ Public Class Three_layer_glass
 
         ' Kaidaka_No selects the row in K_Shurui, K_G_Air_m and K_G_Size. The value read from
         ' K_Shurui is the second index of the other two.
-        Kaidaka_Haba = My.Forms.WelbeRa.Kaidaka_No
-        Kaidaka_thickness_t1 = My.Forms.WelbeRa.K_Shurui(My.Forms.WelbeRa.Kaidaka_No)
+        Kaidaka_No = My.Forms.WelbeRa.Kaidaka_No
+        Shurui_No = My.Forms.WelbeRa.K_Shurui(My.Forms.WelbeRa.Kaidaka_No)
         P1_t1 = My.Forms.WelbeRa.K_1(0)
         P1_A_t1 = My.Forms.WelbeRa.K_1(1)
         K_2 = My.Forms.WelbeRa.K_1(2)
@@ -91,13 +91,13 @@ Public Class Three_layer_glass
         Layer_t2 = My.Forms.WelbeRa.Awase_Ita(1)
         Layer_t3 = My.Forms.WelbeRa.Awase_Ita(2)
 
-        Air_t1 = My.Forms.WelbeRa.K_G_Air_m(Kaidaka_Haba, Kaidaka_thickness_t1, 0)
-        Air_t2 = My.Forms.WelbeRa.K_G_Air_m(Kaidaka_Haba, Kaidaka_thickness_t1, 1)
+        Air_t1 = My.Forms.WelbeRa.K_G_Air_m(Kaidaka_No, Shurui_No, 0)
+        Air_t2 = My.Forms.WelbeRa.K_G_Air_m(Kaidaka_No, Shurui_No, 1)
 
         ' Width and Height enter only as a short/long pair and as a product, so swapping them
         ' changes no result.
-        Width = My.Forms.WelbeRa.K_G_Size(Kaidaka_Haba, Kaidaka_thickness_t1, 1)
-        Height = My.Forms.WelbeRa.K_G_Size(Kaidaka_Haba, Kaidaka_thickness_t1, 0)
+        Width = My.Forms.WelbeRa.K_G_Size(Kaidaka_No, Shurui_No, 1)
+        Height = My.Forms.WelbeRa.K_G_Size(Kaidaka_No, Shurui_No, 0)
 
         '
         '風圧荷重
@@ -180,8 +180,8 @@ Public Class Three_layer_glass
         t1 = 20
         t3 = 20
 
-        TIG_iin1 = t1 + 273
-        K_pai1 = t3 + 273
+        Seal_T_K = t1 + 273
+        Gap_T_K = t3 + 273
         Pta1 = [ME]
         Pta2 = [ME]
         Pta3 = [ME]
@@ -226,11 +226,11 @@ Public Class Three_layer_glass
         If Math.Abs(Ptb1 - Awase_t1) <= 0.000001 Then
             ' With equal outside pressures (zero wind load), the bracket spans only the
             ' temperature ratio.
-            If K_pai1 > TIG_iin1 Then
+            If Gap_T_K > Seal_T_K Then
                 G2M = Ptb1
-                G3M = Ptb1 * K_pai1 / TIG_iin1
+                G3M = Ptb1 * Gap_T_K / Seal_T_K
             Else
-                G2M = Ptb1 * K_pai1 / TIG_iin1
+                G2M = Ptb1 * Gap_T_K / Seal_T_K
                 G3M = Ptb1
             End If
         Else
@@ -258,8 +258,8 @@ Public Class Three_layer_glass
         Bhat_t1 = Tb1_t1 * (1 / Glass_t1 ^ 3 + 1 / Glass_t2 ^ 3)
         Bhat_t2 = Tb1_t1 * (1 / Glass_t2 ^ 3 + 1 / Glass_t3 ^ 3)
 
-        My_t1 = -K_pai1 / TIG_iin1 * Pta3 * AirLayer_t1
-        My_t2 = -K_pai1 / TIG_iin1 * Ptb1 * AirLayer_t2
+        My_t1 = -Gap_T_K / Seal_T_K * Pta3 * AirLayer_t1
+        My_t2 = -Gap_T_K / Seal_T_K * Ptb1 * AirLayer_t2
 
         '初期値
         Start_T1 = (G3M + G2M) * 2 / 3
@@ -276,7 +276,7 @@ Public Class Three_layer_glass
         ' without that count as failure.
         For js = 1 To 1000
             ' Each gap keeps its gas amount: P·(d − Tb1_t1·(Pout − P)/t_out³ + Tb1_t1·(P −
-            ' Pin)/t_in³) = (K_pai1/TIG_iin1)·P0·d. Expanding gives Bhat·P² + Tb1_t2·P + My = 0.
+            ' Pin)/t_in³) = (Gap_T_K/Seal_T_K)·P0·d. Expanding gives Bhat·P² + Tb1_t2·P + My = 0.
             Tb1_t2 = AirLayer_t1 - Tb1_t1 * (Awase_t1 / Glass_t1 ^ 3 + Start_T1 / Glass_t2 ^ 3)
             ' My is negative and Bhat positive, so the roots have opposite signs and the
             ' discriminant is always positive. The + root is the only positive pressure.
@@ -363,15 +363,15 @@ Public Class Three_layer_glass
         ' Gap gas at 30 °C against 20 °C at sealing gives a ratio of 303/293 ≈ 1.034.
         t3 = 30
 
-        TIG_iin1 = t1 + 273
-        K_pai1 = t3 + 273
+        Seal_T_K = t1 + 273
+        Gap_T_K = t3 + 273
 
         If Math.Abs(Ptb1 - Awase_t1) <= 0.000001 Then
-            If K_pai1 > TIG_iin1 Then
+            If Gap_T_K > Seal_T_K Then
                 G2M = Ptb1
-                G3M = Ptb1 * K_pai1 / TIG_iin1
+                G3M = Ptb1 * Gap_T_K / Seal_T_K
             Else
-                G2M = Ptb1 * K_pai1 / TIG_iin1
+                G2M = Ptb1 * Gap_T_K / Seal_T_K
                 G3M = Ptb1
             End If
         Else
@@ -395,8 +395,8 @@ Public Class Three_layer_glass
         Bhat_t1 = Tb1_t1 * (1 / Glass_t1 ^ 3 + 1 / Glass_t2 ^ 3)
         Bhat_t2 = Tb1_t1 * (1 / Glass_t2 ^ 3 + 1 / Glass_t3 ^ 3)
 
-        My_t1 = -K_pai1 / TIG_iin1 * Pta3 * AirLayer_t1
-        My_t2 = -K_pai1 / TIG_iin1 * Ptb1 * AirLayer_t2
+        My_t1 = -Gap_T_K / Seal_T_K * Pta3 * AirLayer_t1
+        My_t2 = -Gap_T_K / Seal_T_K * Ptb1 * AirLayer_t2
 
         Start_T1 = (G3M + G2M) * 2 / 3
 
