@@ -1702,7 +1702,6 @@ Friend Class show_wind_load
         End If
         sfd.Dispose()
 
-        Dim PathSaveForm As String = sfd.FileName
         ' The existing file is removed first, because OverwritePrompt has already asked the user
         ' to confirm. File.Delete does nothing when the file is absent, but throws if the file is
         ' locked or read-only.

@@ -1820,7 +1820,6 @@ Public Class show_wind_load_wall
 
         sfd.Dispose()
 
-        Dim FileNameD = sfd.FileName
         ' Any existing file is removed before the image is written.
         System.IO.File.Delete(sfd.FileName)
 
