@@ -1674,7 +1674,7 @@ Friend Class show_wind_load
     ''' Puts the white export copy on the clipboard. Passing True keeps the data available after the
     ''' application exits.
     ''' </summary>
-    Private Sub ClipToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles ClipToolStripMenuItem.Click
+    Private Sub ClipToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClipToolStripMenuItem.Click
         Clipboard.SetDataObject(ClipPictureBox.Image, True)
     End Sub
 
