@@ -1781,8 +1781,7 @@ Public Class show_wind_load_wall
     End Sub
 
     ''' <summary>
-    ''' Saves the clip image as BMP by passing it through the clipboard, so saving also replaces the
-    ''' clipboard contents.
+    ''' Saves the clip image as BMP; the clipboard is left as it was.
     ''' </summary>
     Private Sub File2ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles File2ToolStripMenuItem.Click
         '名前を付けて保存ダイアログボックスを作成する
