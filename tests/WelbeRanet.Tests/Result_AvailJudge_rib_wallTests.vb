@@ -6,7 +6,7 @@ Public Class Result_AvailJudge_rib_wallTests
                 AssertRowsFromCalculation(RowCount(f, "cj"), f.AvailJudgePictureBox)
                 For r = 1 To Rows
                     Assert.Equal(Program.AvailJudge(0, (r - 1) \ 2, (r - 1) Mod 2, 0), Program.dispW_AvailJudge_wall(r, 0))
-                    Assert.Equal(15.0!, CSng(Program.dispR_STFN_Thick(r)))
+                    Assert.Equal(15.0!, Program.dispR_STFN_Thick(r))
                 Next
             End Sub)
     End Sub
