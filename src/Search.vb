@@ -45,7 +45,6 @@ Public Class Search
 
     Private Sub SearchWord()
 
-        Dim Tmp As String
         Dim SW As String
 
         ResultSearchListBox.Items.Clear()
@@ -60,8 +59,7 @@ Public Class Search
                 If Me.SearchWordTextBox.Text = "" Then
                     Exit For
                 End If
-                Tmp = WelbeRa.Ken_Name(i)
-                If Tmp.Contains(SW) Then
+                If WelbeRa.Ken_Name(i).Contains(SW) Then
                     NumSearch = NumSearch + 1
                     Me.ResultSearchListBox.Items.Add(WelbeRa.Ken_Name(i))
                 End If
@@ -74,8 +72,7 @@ Public Class Search
                 If Me.SearchWordTextBox.Text = "" Then
                     Exit For
                 End If
-                Tmp = WelbeRa.Shi_Name(i)
-                If Tmp.Contains(SW) Then
+                If WelbeRa.Shi_Name(i).Contains(SW) Then
                     NumSearch += 1
                     Me.ResultSearchListBox.Items.Add(WelbeRa.Shi_Name(i))
                 End If
@@ -88,8 +85,7 @@ Public Class Search
                 If Me.SearchWordTextBox.Text = "" Then
                     Exit For
                 End If
-                Tmp = WelbeRa.S_Shi_Name(i)
-                If Tmp.Contains(SW) Then
+                If WelbeRa.S_Shi_Name(i).Contains(SW) Then
                     NumSearch += 1
                     Me.ResultSearchListBox.Items.Add(WelbeRa.S_Shi_Name(i))
                 End If
