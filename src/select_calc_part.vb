@@ -55,14 +55,14 @@ Public Class select_calc_part
         ' previous tip so the shapes interlock.
         Dim X(7) As Single
 
-        X(0) = CSng((IMG_W / 4 * 0) - (IMG_H / 4))
-        X(1) = CSng((IMG_W / 4 * 0) + (IMG_H / 4))
-        X(2) = CSng((IMG_W / 4 * 1) - (IMG_H / 4))
-        X(3) = CSng((IMG_W / 4 * 1) + (IMG_H / 4))
-        X(4) = CSng((IMG_W / 4 * 2) - (IMG_H / 4))
-        X(5) = CSng((IMG_W / 4 * 2) + (IMG_H / 4))
-        X(6) = CSng((IMG_W / 4 * 3) - (IMG_H / 4))
-        X(7) = CSng((IMG_W / 4 * 3) + (IMG_H / 4))
+        X(0) = (IMG_W / 4 * 0) - (IMG_H / 4)
+        X(1) = (IMG_W / 4 * 0) + (IMG_H / 4)
+        X(2) = (IMG_W / 4 * 1) - (IMG_H / 4)
+        X(3) = (IMG_W / 4 * 1) + (IMG_H / 4)
+        X(4) = (IMG_W / 4 * 2) - (IMG_H / 4)
+        X(5) = (IMG_W / 4 * 2) + (IMG_H / 4)
+        X(6) = (IMG_W / 4 * 3) - (IMG_H / 4)
+        X(7) = (IMG_W / 4 * 3) + (IMG_H / 4)
 
         ' The bottom edge is 35, not 36, so the outline stays inside the bitmap.
         Dim Yh As Single = IMG_H - 1
