@@ -12,7 +12,7 @@ Public Class set_wind_load
     ''' Holds the previous city name taken from WelbeRa.disp_city, not an index.
     ''' CmbShi_SelectedIndexChanged compares names.
     ''' </summary>
-    Private shi_no_d As String
+    Private disp_city_d As String
 
     ' 基本機能 ----------------------------------------------------------------------------
     Private Sub Set_Flow_Image()
@@ -328,7 +328,7 @@ Public Class set_wind_load
     End Sub
 
     Private Sub CmbShi_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbShi.SelectedIndexChanged
-        shi_no_d = WelbeRa.disp_city
+        disp_city_d = WelbeRa.disp_city
         V0TextBox.Text = WelbeRa.Shi_V0(CmbShi.SelectedIndex)
         WelbeRa.disp_city = CmbShi.SelectedItem
         ' Any city change resets S_Shi_No to 0.
@@ -336,7 +336,7 @@ Public Class set_wind_load
 
         If WelbeRa.OptSelected_No = 3 Then
             ' Compares names. Selecting the same city again re-enables Next for option 3.
-            If WelbeRa.disp_city <> shi_no_d Then
+            If WelbeRa.disp_city <> disp_city_d Then
                 SetWLNextButton.Enabled = False
             Else
                 SetWLNextButton.Enabled = True
