@@ -136,7 +136,7 @@ Partial Public Class Cal_stress_displace
         Dlg.Dispose()
     End Sub
 
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RibTTextBox.KeyPress, Load2TextBox.KeyPress, Load3TextBox.KeyPress
+    Private Sub DecimalTextBoxes_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RibTTextBox.KeyPress, Load2TextBox.KeyPress, Load3TextBox.KeyPress
         ' These fields accept digits, a decimal point and backspace (&H8), so fractional values
         ' can be typed and deleted.
         If IsNumeric(e.KeyChar) Or e.KeyChar = "." Or e.KeyChar = Chr(&H8) Then
@@ -145,7 +145,7 @@ Partial Public Class Cal_stress_displace
         End If
     End Sub
 
-    Private Sub TextBox2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GlsWTextBox.KeyPress, GlsHTextBox.KeyPress, PFGLenTextBox.KeyPress, Load1TextBox.KeyPress, GapT1TextBox.KeyPress, GapT2TextBox.KeyPress, GapT3TextBox.KeyPress
+    Private Sub WholeNumberTextBoxes_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GlsWTextBox.KeyPress, GlsHTextBox.KeyPress, PFGLenTextBox.KeyPress, Load1TextBox.KeyPress, GapT1TextBox.KeyPress, GapT2TextBox.KeyPress, GapT3TextBox.KeyPress
         ' These fields accept only digits and backspace, so only whole numbers can be typed.
         If IsNumeric(e.KeyChar) Or e.KeyChar = Chr(&H8) Then
         Else
@@ -158,7 +158,7 @@ Partial Public Class Cal_stress_displace
     ''' Enter is swallowed and sent on as Tab, so pressing Enter moves focus to the next field
     ''' instead of reaching the focused control.
     ''' </summary>
-    Private Sub Form1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub Cal_stress_displace_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If e.KeyChar = ChrW(&HD) Then
             e.Handled = True
             SendKeys.Send(vbTab)

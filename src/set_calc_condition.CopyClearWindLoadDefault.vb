@@ -261,7 +261,7 @@ Partial Public Class set_calc_condition
     ''' One handler serves all five load boxes. Only digits and Backspace get through, so a decimal
     ''' point or minus sign cannot be typed.
     ''' </summary>
-    Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles WindLDir1TextBox.KeyPress, WindLDir2TextBox.KeyPress, WindLDir3TextBox.KeyPress, WindLDir4TextBox.KeyPress, WindLDir5TextBox.KeyPress
+    Private Sub WindLDirTextBoxes_KeyPress(sender As Object, e As KeyPressEventArgs) Handles WindLDir1TextBox.KeyPress, WindLDir2TextBox.KeyPress, WindLDir3TextBox.KeyPress, WindLDir4TextBox.KeyPress, WindLDir5TextBox.KeyPress
         If IsNumeric(e.KeyChar) Or e.KeyChar = ControlChars.Back Then
 
         Else
@@ -274,7 +274,7 @@ Partial Public Class set_calc_condition
     ''' <summary>
     ''' The form sees keys typed in child controls only when its KeyPreview is True.
     ''' </summary>
-    Private Sub Form1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub set_calc_condition_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         If e.KeyChar = ControlChars.Cr Then
             ' Swallows the Enter so it is not passed on to the control. The Tab that follows moves
             ' focus along the tab order.

@@ -324,7 +324,7 @@ Partial Public Class set_glass_spec
     ''' Digits and Backspace pass. Every other key, including "." and "-", is dropped by setting
     ''' Handled. Only whole non-negative numbers can be typed.
     ''' </summary>
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GlassHTextBox.KeyPress, GlassWTextBox.KeyPress, RibThickTextBox.KeyPress, SupLenTextBox.KeyPress '入力文字を制限する（数値入力のみ）
+    Private Sub SizeTextBoxes_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GlassHTextBox.KeyPress, GlassWTextBox.KeyPress, RibThickTextBox.KeyPress, SupLenTextBox.KeyPress '入力文字を制限する（数値入力のみ）
 
         If IsNumeric(e.KeyChar) _
         Or e.KeyChar = ControlChars.Back Then
@@ -341,7 +341,7 @@ Partial Public Class set_glass_spec
     ''' Same filter as above, but "." is also allowed, so gap thicknesses can take decimals such as
     ''' "0.2".
     ''' </summary>
-    Private Sub TextBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GapThickTextBox1.KeyPress, GapThickTextBox2.KeyPress, GapThickTextBox3.KeyPress, GapThickTextBox4.KeyPress, GapThickTextBox5.KeyPress
+    Private Sub GapThickTextBoxes_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GapThickTextBox1.KeyPress, GapThickTextBox2.KeyPress, GapThickTextBox3.KeyPress, GapThickTextBox4.KeyPress, GapThickTextBox5.KeyPress
 
         If IsNumeric(e.KeyChar) _
         Or e.KeyChar = "." _
@@ -354,7 +354,7 @@ Partial Public Class set_glass_spec
         End If
     End Sub
 
-    Private Sub Form1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub set_glass_spec_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
 
         ' Enter is swallowed and replaced by a Tab, so focus moves to the next control in tab
         ' order instead of triggering a default button.
