@@ -3,22 +3,22 @@ Partial Public Class Result_AvailJudge
 
     Private Sub BackButton_Click(sender As Object, e As EventArgs) Handles BackButton.Click
         ' The back button returns to the same screen as the calculation-condition menu item.
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
     Private Sub BackCalcPartToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-        Result_back1()
+        BackToCalcPart()
     End Sub
 
     Private Sub BackWindLoadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-        Result_back2()
+        BackToWindLoad()
     End Sub
 
     Private Sub BackCalCondToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalCondToolStripMenuItem.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
         ' 座標を取得
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
@@ -31,7 +31,7 @@ Partial Public Class Result_AvailJudge
         f2.Dispose()
     End Sub
 
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
         ' 座標を取得
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
@@ -41,7 +41,7 @@ Partial Public Class Result_AvailJudge
         f2.Dispose()
     End Sub
 
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
         ' 座標を取得
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y

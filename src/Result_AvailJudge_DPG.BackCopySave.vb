@@ -3,22 +3,22 @@ Partial Public Class Result_AvailJudge_DPG
     Inherits System.Windows.Forms.Form
 
     Private Sub BackButton_Click(sender As Object, e As EventArgs) Handles BackButton.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
     Private Sub BackCalcPartToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-        Result_back1()
+        BackToCalcPart()
     End Sub
 
     Private Sub BackWindLoadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-        Result_back2()
+        BackToWindLoad()
     End Sub
 
     Private Sub BackCalCondToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalCondToolStripMenuItem.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
         Me.Hide()
@@ -27,7 +27,7 @@ Partial Public Class Result_AvailJudge_DPG
         f.Dispose()
     End Sub
 
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
         Me.Hide()
@@ -40,7 +40,7 @@ Partial Public Class Result_AvailJudge_DPG
     ''' ShowDialog blocks until the chosen step closes. This form stays hidden meanwhile and is not
     ''' shown again here.
     ''' </summary>
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
         Me.Hide()

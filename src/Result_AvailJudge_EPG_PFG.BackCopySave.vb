@@ -8,26 +8,26 @@ Partial Public Class Result_AvailJudge_EPG_PFG
 	''' The Back button opens the same screen as the calculation conditions menu item.
 	''' </summary>
 	Private Sub BackButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BackButton.Click
-		Call Result_back3()
+		Call BackToCalcCondition()
 	End Sub
 	
 	
 	Private Sub BackCalcPartToolStripMenuItem_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-		Call Result_back1()
+		Call BackToCalcPart()
 	End Sub
 	
 	Private Sub BackWindLoadToolStripMenuItem_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-		Call Result_back2()
+		Call BackToWindLoad()
 	End Sub
 	
 	Private Sub BackCalCondToolStripMenuItem_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
-		Call Result_back3()
+		Call BackToCalcCondition()
 	End Sub
 	
 	
 	
 	
-	Private Sub Result_back1()
+	Private Sub BackToCalcPart()
 		'部計算DG
 		
 		'起動時画面位置を入力
@@ -48,7 +48,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG
 		
 	End Sub
 	
-	Private Sub Result_back2()
+	Private Sub BackToWindLoad()
 		
 		'荷重の設定DG
 		
@@ -68,7 +68,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG
 		
 	End Sub
 	
-	Private Sub Result_back3()
+	Private Sub BackToCalcCondition()
 		
 		'外力の設定DG
 		

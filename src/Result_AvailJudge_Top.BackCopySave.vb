@@ -3,23 +3,23 @@ Partial Public Class Result_AvailJudge_Top
 
 	Private Sub BackButton_Click(sender As Object, e As EventArgs) Handles BackButton.Click
 		' The Back button opens the same screen as the load/section menu item.
-		Result_back3()
+		BackToCalcCondition()
 	End Sub
 
 	Private Sub BackCalcPartToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-		Result_back1()
+		BackToCalcPart()
 	End Sub
 
 	Private Sub BackWindLoadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-		Result_back2()
+		BackToWindLoad()
 	End Sub
 
 	Private Sub BackCalCondToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalCondToolStripMenuItem.Click
-		Result_back3()
+		BackToCalcCondition()
 	End Sub
 
 	'計算部位の設定にフォームを戻す 
-	Private Sub Result_back1()
+	Private Sub BackToCalcPart()
 		' The position is stored before hiding, while Me.Location still holds this form's place.
 		My.Forms.WelbeRa.LX = Me.Location.X
 		My.Forms.WelbeRa.LY = Me.Location.Y
@@ -32,7 +32,7 @@ Partial Public Class Result_AvailJudge_Top
 	End Sub
 
 	'風関連の設定にフォームを戻す 
-	Private Sub Result_back2()
+	Private Sub BackToWindLoad()
 		My.Forms.WelbeRa.LX = Me.Location.X
 		My.Forms.WelbeRa.LY = Me.Location.Y
 
@@ -43,7 +43,7 @@ Partial Public Class Result_AvailJudge_Top
 	End Sub
 
 	'荷重・断面の設定にフォームを戻す 
-	Private Sub Result_back3()
+	Private Sub BackToCalcCondition()
 		My.Forms.WelbeRa.LX = Me.Location.X
 		My.Forms.WelbeRa.LY = Me.Location.Y
 

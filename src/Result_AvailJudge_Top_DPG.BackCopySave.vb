@@ -2,23 +2,23 @@ Partial Public Class Result_AvailJudge_Top_DPG
     Inherits System.Windows.Forms.Form
 
     Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackButton.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
     Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-        Result_back1()
+        BackToCalcPart()
     End Sub
 
     Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-        Result_back2()
+        BackToWindLoad()
     End Sub
 
     Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
     '　ここの辺から
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
 
         '位置を記録
         WelbeRa.LX = Me.Location.X
@@ -36,7 +36,7 @@ Partial Public Class Result_AvailJudge_Top_DPG
     End Sub
 
     '　ここの辺から
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
 
         '位置を記録
         WelbeRa.LX = Me.Location.X
@@ -52,7 +52,7 @@ Partial Public Class Result_AvailJudge_Top_DPG
     End Sub
 
     '　ここの辺から
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
 
         '位置を記録
         WelbeRa.LX = Me.Location.X

@@ -4,19 +4,19 @@ Partial Public Class Result_AvailJudge_Top_EPG_PFG
     'Form上で"戻る"ボタンを押す
     Private Sub BackButton_Click(sender As Object, e As EventArgs) Handles BackButton.Click
         ' The button goes back to the calculation conditions, like the menu item below.
-        Result_back3()
+        BackToCalcCondition()
     End Sub
     'Formの上部メニューで"戻る"を選択
     Private Sub BackCalcPartToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-        Result_back1()
+        BackToCalcPart()
     End Sub
     Private Sub BackWindLoadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-        Result_back2()
+        BackToWindLoad()
     End Sub
     Private Sub BackCalCondToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalCondToolStripMenuItem.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
         Me.Hide()
@@ -25,7 +25,7 @@ Partial Public Class Result_AvailJudge_Top_EPG_PFG
         calc_part.ShowDialog()
         calc_part.Dispose()
     End Sub
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
         Me.Hide()
@@ -33,7 +33,7 @@ Partial Public Class Result_AvailJudge_Top_EPG_PFG
         wind.ShowDialog()
         wind.Dispose()
     End Sub
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
         Me.Hide()
