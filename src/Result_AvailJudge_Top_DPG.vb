@@ -214,7 +214,7 @@ Partial Public Class Result_AvailJudge_Top_DPG
     Friend WithEvents CloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ClipPictureBox As System.Windows.Forms.PictureBox
 
-    Private Sub Result_AvailJudge_Top_EPG_PFG_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Result_AvailJudge_Top_DPG_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.FormBorderStyle = FormBorderStyle.FixedSingle    '画面の大きさを変えられないようにする
         Me.DesktopLocation = New Point(WelbeRa.LX, WelbeRa.LY) '2014/06/18
 
