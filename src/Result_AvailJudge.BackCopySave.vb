@@ -57,8 +57,6 @@ Partial Public Class Result_AvailJudge
     End Sub
 
     Private Sub FileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FileToolStripMenuItem.Click
-        Dim dres As DialogResult
-
         'SaveFileDialogクラスのインスタンスを作成
         Dim saveDl As New SaveFileDialog()
 
@@ -76,9 +74,8 @@ Partial Public Class Result_AvailJudge
         saveDl.OverwritePrompt = True   'ファイルが存在する場合の警告
         saveDl.CheckPathExists = True   'パスの存在チェック
         saveDl.AddExtension = True      '拡張子自動付与
-        dres = saveDl.ShowDialog
         ' Any result other than OK, such as Cancel or closing the dialog, leaves without saving.
-        If dres = Windows.Forms.DialogResult.OK Then
+        If saveDl.ShowDialog = Windows.Forms.DialogResult.OK Then
             'OKボタンがクリックされた時
         Else
             saveDl.Dispose()

@@ -89,8 +89,6 @@ Partial Public Class Result_AvailJudge_DPG
         End If
         sfd.Dispose()
 
-        Dim fn As String = sfd.FileName
-
         ' Any existing file at the chosen path is deleted before saving; the user has already
         ' confirmed the overwrite through OverwritePrompt.
         File.Delete(sfd.FileName)

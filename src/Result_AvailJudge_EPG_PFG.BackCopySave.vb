@@ -140,10 +140,6 @@ Partial Public Class Result_AvailJudge_EPG_PFG
 		SaveFileDialog1.Dispose()
 		
 		'++++++++++++++++++++++++++++++++++(2) 同名のファイルがあった場合には削除
-		Dim strFilePath As String
-		
-		strFilePath = SaveFileDialog1.FileName
-		
 		'++++++++++++++++++++++++++++++++++(2A)
 		System.IO.File.Delete(SaveFileDialog1.FileName)
 		

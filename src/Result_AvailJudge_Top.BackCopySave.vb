@@ -107,8 +107,6 @@ Partial Public Class Result_AvailJudge_Top
 		'後始末    
 		sfd.Dispose()
 
-		Dim fname As String = sfd.FileName
-
 		'PictureBoxの画像をbmpとして保存する
 		' The user already confirmed any overwrite through OverwritePrompt, and File.Delete does
 		' nothing when the file does not exist.

@@ -98,8 +98,6 @@ Partial Public Class Result_AvailJudge_Top_DPG
 
         sfd.Dispose()
 
-        Dim file_name0 As String = sfd.FileName
-
         ' OverwritePrompt has already confirmed any replacement, so an existing file at the chosen
         ' path is removed before the new bitmap is written. File.Delete does nothing if the file
         ' is absent.
