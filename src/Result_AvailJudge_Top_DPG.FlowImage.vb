@@ -21,9 +21,9 @@ Partial Public Class Result_AvailJudge_Top_DPG
         Dim pic_width As Single = 1069
         Dim pic_height As Single = 36
 
-        Dim FontHeight As Single = 12
-        Dim FontSubject As String = "MS UI Gothic" 'フォント
-        Dim fnt As New Font(FontSubject, FontHeight)
+        Dim FontSize As Single = 12
+        Dim FontName As String = "MS UI Gothic" 'フォント
+        Dim fnt As New Font(FontName, FontSize)
 
         FlowPictureBox.Size = New Size(pic_width, pic_height)
 
