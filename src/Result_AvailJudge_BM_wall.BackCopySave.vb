@@ -6,23 +6,23 @@ Partial Public Class Result_AvailJudge_BM_wall
     Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackButton.Click
 
         ' The back button returns to the calculation condition step, the same as its menu item.
-        Result_back3()
+        BackToCalcCondition()
     End Sub
     Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
 
-        Result_back1()
+        BackToCalcPart()
     End Sub
     Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
 
-        Result_back2()
+        BackToWindLoad()
     End Sub
 
     Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
 
-        Result_back3()
+        BackToCalcCondition()
 
     End Sub
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
 
 
         'フォームの位置を記憶する
@@ -38,7 +38,7 @@ Partial Public Class Result_AvailJudge_BM_wall
 
     End Sub
 
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
 
         'フォームの位置を記憶する
         WelbeRa.LX = Me.Location.X
@@ -51,7 +51,7 @@ Partial Public Class Result_AvailJudge_BM_wall
         f.Dispose()
 
     End Sub
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
 
         'フォームの位置を記憶する
         WelbeRa.LX = Me.Location.X

@@ -5,22 +5,22 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
     ' データボタン、その他メニュー関連
     Private Sub BackButton_Click(sender As System.Object, e As System.EventArgs) Handles BackButton.Click
-        Result_back3()
+        BackToCalcCondition()
 
     End Sub
     Private Sub BackCalcPartToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-        Result_back1()
+        BackToCalcPart()
 
     End Sub
     Private Sub BackWindLoadToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-        Result_back2()
+        BackToWindLoad()
 
     End Sub
     Private Sub BackCalCondToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
-        Result_back3()
+        BackToCalcCondition()
 
     End Sub
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
         ' The position is kept so the previous screen can open at the same place.
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
@@ -30,7 +30,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
         select_calc_part.ShowDialog()
         select_calc_part.Dispose()    'フォームを破棄
     End Sub
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
         Me.Hide()
@@ -38,7 +38,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
         set_wind_load.ShowDialog()
         set_wind_load.Dispose()    'フォームを破棄
     End Sub
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
         Me.Hide()

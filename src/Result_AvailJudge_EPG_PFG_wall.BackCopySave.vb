@@ -10,25 +10,25 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
 
     Private Sub BackButton_Click(ByVal sender As System.Object, _
                                          ByVal e As System.EventArgs) Handles BackButton.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
     Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, _
                                                  ByVal e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-        Result_back1()
+        BackToCalcPart()
     End Sub
 
     Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, _
                                                  ByVal e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-        Result_back2()
+        BackToWindLoad()
     End Sub
 
     Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, _
                                                  ByVal e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
 
         ' The position is taken before Hide, while this form is still on screen.
         WelbeRa.LX = Me.Location.X
@@ -43,7 +43,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
 
     End Sub
 
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
 
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
@@ -55,7 +55,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
 
     End Sub
 
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
 
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y

@@ -9,33 +9,33 @@ Partial Public Class Result_AvailJudge_rib_wall
     ''' </summary>
     Private Sub BackButton_Click(sender As Object, e As EventArgs) Handles BackButton.Click
 
-        Call Result_back3()
+        Call BackToCalcCondition()
 
     End Sub
 
 
     Private Sub BackCalcPartToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalcPartToolStripMenuItem.Click
 
-        Call Result_back1()
+        Call BackToCalcPart()
 
     End Sub
 
 
     Private Sub BackWindLoadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackWindLoadToolStripMenuItem.Click
 
-        Call Result_back2()
+        Call BackToWindLoad()
 
     End Sub
 
 
     Private Sub BackCalCondToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalCondToolStripMenuItem.Click
 
-        Call Result_back3()
+        Call BackToCalcCondition()
 
     End Sub
 
 
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
 
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
@@ -53,7 +53,7 @@ Partial Public Class Result_AvailJudge_rib_wall
     End Sub
 
 
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
 
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
@@ -69,7 +69,7 @@ Partial Public Class Result_AvailJudge_rib_wall
     End Sub
 
 
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
 
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y

@@ -9,22 +9,22 @@ Partial Public Class Result_AvailJudge_wall
     ''' The back button returns to calculation conditions, the same as that menu item.
     ''' </summary>
     Private Sub BackButton_Click(sender As Object, e As EventArgs) Handles BackButton.Click
-        Call Result_back3()
+        Call BackToCalcCondition()
     End Sub
 
     Private Sub BackCalcPartToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-        Call Result_back1()
+        Call BackToCalcPart()
     End Sub
 
     Private Sub BackWindLoadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-        Call Result_back2()
+        Call BackToWindLoad()
     End Sub
 
     Private Sub BackCalCondToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalCondToolStripMenuItem.Click
-        Call Result_back3()
+        Call BackToCalcCondition()
     End Sub
 
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
         'フォームの位置座標を入力
         WelbeRa.LX = Location.X
         WelbeRa.LY = Location.Y
@@ -35,7 +35,7 @@ Partial Public Class Result_AvailJudge_wall
         Next_form.Dispose()
     End Sub
 
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
         'フォームの位置座標を入力
         WelbeRa.LX = Location.X
         WelbeRa.LY = Location.Y
@@ -45,7 +45,7 @@ Partial Public Class Result_AvailJudge_wall
         Next_form.Dispose()
     End Sub
 
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
         'フォームの位置座標を入力
         WelbeRa.LX = Location.X
         WelbeRa.LY = Location.Y
