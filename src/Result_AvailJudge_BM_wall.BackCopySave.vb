@@ -113,8 +113,6 @@ Partial Public Class Result_AvailJudge_BM_wall
         sfd.Dispose()
 
 
-        Dim result11 As String = sfd.FileName
-
         ' The user already confirmed overwriting, so any existing file is removed before saving.
         ' File.Delete does not throw when the file is absent.
         System.IO.File.Delete(sfd.FileName)

@@ -75,9 +75,6 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
         SaveFileDialog1.Dispose()
 
-        Dim FileName As String
-        FileName = SaveFileDialog1.FileName
-
         ' Any existing file at the chosen path is removed first; the user already confirmed
         ' overwriting in the dialog, and File.Delete does nothing if the file is absent.
         System.IO.File.Delete(SaveFileDialog1.FileName)

@@ -121,9 +121,6 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
 
         sf.Dispose()
 
-        Dim txtFilePath As String
-        txtFilePath = sf.FileName
-
         '削除する
         System.IO.File.Delete(sf.FileName)
         ' The data is always written in BMP format, even when another extension was typed

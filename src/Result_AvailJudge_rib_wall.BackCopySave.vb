@@ -126,8 +126,6 @@ Partial Public Class Result_AvailJudge_rib_wall
         End If
         sfd.Dispose()
 
-        Dim file_full_name As String = sfd.FileName
-
         ' The overwrite was already confirmed in the dialog, so any existing file is removed
         ' before the bitmap is written; a missing file is not an error here.
         System.IO.File.Delete(sfd.FileName)

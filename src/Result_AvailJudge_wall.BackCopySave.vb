@@ -94,8 +94,6 @@ Partial Public Class Result_AvailJudge_wall
 
         SaveFileDialog1.Dispose()
 
-        Dim filePath As String = SaveFileDialog1.FileName
-
         'ファイル名のフルパスが必要
         IO.File.Delete(SaveFileDialog1.FileName)
         'BMP形式で保存
