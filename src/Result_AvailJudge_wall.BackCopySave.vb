@@ -63,9 +63,6 @@ Partial Public Class Result_AvailJudge_wall
         Clipboard.SetDataObject(ClipPictureBox.Image, True)
     End Sub
 
-    ''' <summary>
-    ''' Saving goes through the clipboard, so it replaces whatever the clipboard held.
-    ''' </summary>
     Private Sub FileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FileToolStripMenuItem.Click
         Dim SaveFileDialog1 As New SaveFileDialog()
 
