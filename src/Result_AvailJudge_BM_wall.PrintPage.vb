@@ -226,14 +226,14 @@ Partial Public Class Result_AvailJudge_BM_wall
             e.Graphics.DrawString("地表面粗度区分", New Font(BaseFontName, BaseFontSize), Brushes.Black, x_moku_2, y72 + Pic_y)
             e.Graphics.DrawString("再現期間", New Font(BaseFontName, BaseFontSize), Brushes.Black, x_moku_2, y73 + Pic_y)
 
-            Dim H0_NEW As Single
-            Dim disp_h0, disp_H, disp_B As String
-            ' a' is one tenth of the smaller of 2H and b. With Hi = 20 and Haba = 30, H0_NEW =
+            Dim min_2H_b As Single
+            Dim disp_a_dash, disp_H, disp_B As String
+            ' a' is one tenth of the smaller of 2H and b. With Hi = 20 and Haba = 30, min_2H_b =
             ' min(40, 30) = 30, and the printed value is 3 in Format1.
-            H0_NEW = 2 * WelbeRa.Hi
-            If WelbeRa.Haba < H0_NEW Then H0_NEW = WelbeRa.Haba
+            min_2H_b = 2 * WelbeRa.Hi
+            If WelbeRa.Haba < min_2H_b Then min_2H_b = WelbeRa.Haba
 
-            disp_h0 = Format(H0_NEW * 0.1, WelbeRa.Format1)
+            disp_a_dash = Format(min_2H_b * 0.1, WelbeRa.Format1)
             disp_H = Format(WelbeRa.Hi, WelbeRa.Format2)
             disp_B = Format(WelbeRa.Haba, WelbeRa.Format2)
 
@@ -259,7 +259,7 @@ Partial Public Class Result_AvailJudge_BM_wall
                 '建物の短辺長さの出力
                 e.Graphics.DrawString(disp_B & "  " & "[m]", New Font(BaseFontName, BaseFontSize), Brushes.Black, x_moku_3, y02 + Pic_y)
                 '隅角部のコーナーからの幅a'の出力
-                e.Graphics.DrawString(disp_h0 & "  " & "[m]", New Font(BaseFontName, BaseFontSize), Brushes.Black, x_moku_3, y71 + Pic_y)
+                e.Graphics.DrawString(disp_a_dash & "  " & "[m]", New Font(BaseFontName, BaseFontSize), Brushes.Black, x_moku_3, y71 + Pic_y)
                 '地表面粗度区分の出力
                 If WelbeRa.Sodo_No = 1 Then
                     e.Graphics.DrawString(WelbeRa.Sodo_Name(WelbeRa.Sodo_No), New Font(BaseFontName, SmallFontSize), Brushes.Black, x_moku_3, y72 + Pic_y)

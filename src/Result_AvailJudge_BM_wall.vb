@@ -204,10 +204,10 @@ Partial Public Class Result_AvailJudge_BM_wall
 
         ' The width shown as a' is 0.1 × min(2 × Hi, Haba), where Hi is shown as H and Haba as
         ' b. Example: Hi = 20 and Haba = 30 give 2H = 40, min = 30, a' = 3.0.
-        Dim buff_height As Single = 2 * WelbeRa.Hi
-        If WelbeRa.Haba < buff_height Then buff_height = WelbeRa.Haba
+        Dim min_2H_b As Single = 2 * WelbeRa.Hi
+        If WelbeRa.Haba < min_2H_b Then min_2H_b = WelbeRa.Haba
 
-        Dim strA As String = Format(buff_height * 0.1, WelbeRa.Format1)
+        Dim strA As String = Format(min_2H_b * 0.1, WelbeRa.Format1)
         Dim strN As String = Format(WelbeRa.Hi, WelbeRa.Format2)
         Dim strD As String = Format(WelbeRa.Haba, WelbeRa.Format2)
 

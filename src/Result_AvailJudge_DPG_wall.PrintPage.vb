@@ -250,14 +250,14 @@ Partial Public Class Result_AvailJudge_DPG_wall
             e.Graphics.DrawString("地表面粗度区分", New System.Drawing.Font(m, j), System.Drawing.Brushes.Black, X2, y11 + Picture_Y)
             e.Graphics.DrawString("再現期間", New System.Drawing.Font(m, j), System.Drawing.Brushes.Black, X2, y12 + Picture_Y)
 
-            Dim dispW_GLs_Area_sum_max As Single
+            Dim min_2H_b As Single
             ' The value printed as a' is 10% of the smaller of 2 × Hi and Haba. For example, Hi 20
             ' and Haba 30 give min(40, 30) × 0.1 = 3.0, formatted with Format1.
-            dispW_GLs_Area_sum_max = 2 * WelbeRa.Hi
-            If WelbeRa.Haba < dispW_GLs_Area_sum_max Then
-                dispW_GLs_Area_sum_max = WelbeRa.Haba
+            min_2H_b = 2 * WelbeRa.Hi
+            If WelbeRa.Haba < min_2H_b Then
+                min_2H_b = WelbeRa.Haba
             End If
-            Dim disp_min10_a As String = Format(dispW_GLs_Area_sum_max * 0.1, WelbeRa.Format1)
+            Dim disp_a_dash As String = Format(min_2H_b * 0.1, WelbeRa.Format1)
             Dim disp_H As String = Format(WelbeRa.Hi, WelbeRa.Format2)
             Dim disp_B As String = Format(WelbeRa.Haba, WelbeRa.Format2)
 
@@ -279,7 +279,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
                 e.Graphics.DrawString(WelbeRa.Tmono_Name(WelbeRa.Tmono_No), New System.Drawing.Font(m, j), System.Drawing.Brushes.Black, X3, y7 + Picture_Y)
                 e.Graphics.DrawString(disp_H & "  [m]", New System.Drawing.Font(m, j), System.Drawing.Brushes.Black, X3, y8 + Picture_Y)
                 e.Graphics.DrawString(disp_B & "  [m]", New System.Drawing.Font(m, j), System.Drawing.Brushes.Black, X3, y9 + Picture_Y)
-                e.Graphics.DrawString(disp_min10_a & "  [m]", New System.Drawing.Font(m, j), System.Drawing.Brushes.Black, X3, y10 + Picture_Y)
+                e.Graphics.DrawString(disp_a_dash & "  [m]", New System.Drawing.Font(m, j), System.Drawing.Brushes.Black, X3, y10 + Picture_Y)
 
                 ' Roughness category 1 uses the smaller font k, so that its name fits the column.
                 If WelbeRa.Sodo_No = 1 Then

@@ -236,12 +236,12 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
         g.DrawString("再現期間", New Font(font_style, Font_size_A3), Brushes.Black, xx1, x11K + dy1A)
         '###########################################################################################
 
-        Dim OneTen As Single = 2 * WelbeRa.Hi
-        If WelbeRa.Haba < OneTen Then
-            OneTen = WelbeRa.Haba
+        Dim min_2H_b As Single = 2 * WelbeRa.Hi
+        If WelbeRa.Haba < min_2H_b Then
+            min_2H_b = WelbeRa.Haba
         End If
 
-        Dim OneTen_t As String = Format(OneTen * 0.1, WelbeRa.Format1)
+        Dim a_dash_t As String = Format(min_2H_b * 0.1, WelbeRa.Format1)
         Dim Hi_t As String = Format(WelbeRa.Hi, WelbeRa.Format2)
         Dim Haba_t As String = Format(WelbeRa.Haba, WelbeRa.Format2)
 
@@ -265,7 +265,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
             g.DrawString(WelbeRa.Tmono_Name(WelbeRa.Tmono_No), New Font(font_style, Font_size_A3), Brushes.Black, xx1A, x11F + dy1A)  'Result
             g.DrawString(Hi_t & "  [m]", New Font(font_style, Font_size_A3), Brushes.Black, xx1A, x11G + dy1A)  'Result
             g.DrawString(Haba_t & "  [m]", New Font(font_style, Font_size_A3), Brushes.Black, xx1A, x11H + dy1A)  'Result
-            g.DrawString(OneTen_t & "  [m]", New Font(font_style, Font_size_A3), Brushes.Black, xx1A, x11I + dy1A)  'Result
+            g.DrawString(a_dash_t & "  [m]", New Font(font_style, Font_size_A3), Brushes.Black, xx1A, x11I + dy1A)  'Result
             ' Sodo_No 1 alone is drawn at Font_size_A4_larger (8.5) instead of 10.
             If WelbeRa.Sodo_No = 1 Then
                 g.DrawString(WelbeRa.Sodo_Name(WelbeRa.Sodo_No), New Font(font_style, Font_size_A4_larger), Brushes.Black, xx1A, x11J + dy1A)  'Result

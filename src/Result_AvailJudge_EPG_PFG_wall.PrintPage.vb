@@ -246,15 +246,15 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
             e.Graphics.DrawString("地表面粗度区分", New System.Drawing.Font(font, gaku_fu_siz), System.Drawing.Brushes.Black, x_title_size_07, y_title_size_0817_ + Hyoujun_waku_delta)
             e.Graphics.DrawString("再現期間", New System.Drawing.Font(font, gaku_fu_siz), System.Drawing.Brushes.Black, x_title_size_07, y_title_size_0818_ + Hyoujun_waku_delta)
 
-            ' hhh is the width a' printed below, one tenth of the smaller of Haba and 2 * Hi.
+            ' min_2H_b is the width a' printed below, one tenth of the smaller of Haba and 2 * Hi.
             ' Example: Hi = 20 and Haba = 30 gives 2 * 20 = 40, the smaller value is 30, and 3.0
             ' is printed through Format1.
-            Dim hhh As Single = 2 * WelbeRa.Hi
-            If (WelbeRa.Haba < hhh) Then
-                hhh = WelbeRa.Haba
+            Dim min_2H_b As Single = 2 * WelbeRa.Hi
+            If (WelbeRa.Haba < min_2H_b) Then
+                min_2H_b = WelbeRa.Haba
             End If
 
-            Dim disp_Home As String = Format(hhh * 0.1, WelbeRa.Format1)
+            Dim disp_a_dash As String = Format(min_2H_b * 0.1, WelbeRa.Format1)
             Dim disp_Hi As String = Format(WelbeRa.Hi, WelbeRa.Format2)
             Dim disp_Haba As String = Format(WelbeRa.Haba, WelbeRa.Format2)
 
@@ -278,7 +278,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
                 e.Graphics.DrawString(WelbeRa.Tmono_Name(WelbeRa.Tmono_No), New System.Drawing.Font(font, gaku_fu_siz), System.Drawing.Brushes.Black, x_title_size_08, y_title_size_0813_ + Hyoujun_waku_delta)
                 e.Graphics.DrawString(disp_Hi + "  [m]", New System.Drawing.Font(font, gaku_fu_siz), System.Drawing.Brushes.Black, x_title_size_08, y_title_size_0814_ + Hyoujun_waku_delta)
                 e.Graphics.DrawString(disp_Haba + "  [m]", New System.Drawing.Font(font, gaku_fu_siz), System.Drawing.Brushes.Black, x_title_size_08, y_title_size_0815_ + Hyoujun_waku_delta)
-                e.Graphics.DrawString(disp_Home + "  [m]", New System.Drawing.Font(font, gaku_fu_siz), System.Drawing.Brushes.Black, x_title_size_08, y_title_size_0816_ + Hyoujun_waku_delta)
+                e.Graphics.DrawString(disp_a_dash + "  [m]", New System.Drawing.Font(font, gaku_fu_siz), System.Drawing.Brushes.Black, x_title_size_08, y_title_size_0816_ + Hyoujun_waku_delta)
 
                 ' Only Sodo_No = 1 uses the smaller Font_size (5.248 instead of 6.4).
                 If WelbeRa.Sodo_No = 1 Then
@@ -924,9 +924,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
         e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.5F), z_title_size_029, y_title_size_010, z_title_size_029, lengh_title_Y2)
 
         If p = 1 Then
-            ' Here hhh is the right edge of the glass table. It is separate from the a' value of
-            ' the same name above, which is scoped to its own If block.
-            Dim hhh As Single = z_title_size_096_
+            Dim glass_table_right As Single = z_title_size_096_
             '--------------------------------------------
             If WelbeRa.Siji_No = 0 Then
                 ' The support figure is drawn only for Siji_No = 0. Its top aligns with
@@ -938,8 +936,8 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
             ' The wall figure sits at the condition-block top right of the glass table, and the
             ' legend starts at the glass-table header row. Each picture box read here must hold an
             ' image when page 1 prints, as DrawImage does not accept Nothing.
-            e.Graphics.DrawImage(Result_image.WallPictureBox.Image, hhh + y_title_size_096, y_title_size_07_, x_title_size_08_1, x_title_size_08_2)
-            e.Graphics.DrawImage(Result_image.GlassAbbrWPictureBox.Image, hhh + y_title_size_096, y_title_size_0834, x_title_size_08_3, x_title_size_08_4)
+            e.Graphics.DrawImage(Result_image.WallPictureBox.Image, glass_table_right + y_title_size_096, y_title_size_07_, x_title_size_08_1, x_title_size_08_2)
+            e.Graphics.DrawImage(Result_image.GlassAbbrWPictureBox.Image, glass_table_right + y_title_size_096, y_title_size_0834, x_title_size_08_3, x_title_size_08_4)
         End If
 
         If p = 1 Then

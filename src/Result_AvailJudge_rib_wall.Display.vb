@@ -187,13 +187,13 @@ Partial Class Result_AvailJudge_rib_wall
         g.DrawString("隅角部のコーナーからの幅a'", New Font(Font_s, Font_s1), Brushes.Black, Ls1, Ls9_line_X + InputLineY)
         g.DrawString("地表面粗度区分", New Font(Font_s, Font_s1), Brushes.Black, Ls1, Ls10_line_X + InputLineY)
         g.DrawString("再現期間", New Font(Font_s, Font_s1), Brushes.Black, Ls1, Ls11_line_X + InputLineY)
-        ' a' is the smaller of 2H and b. With H = 10 and b = 30, a128 becomes 20 and the sheet
+        ' a' is the smaller of 2H and b. With H = 10 and b = 30, min_2H_b becomes 20 and the sheet
         ' shows 20 × 0.1 = 2 in Format1.
-        Dim a128 As Single = 2.0! * WelbeRa.Hi 'a'
-        If WelbeRa.Haba < a128 Then
-            a128 = WelbeRa.Haba
+        Dim min_2H_b As Single = 2.0! * WelbeRa.Hi 'a'
+        If WelbeRa.Haba < min_2H_b Then
+            min_2H_b = WelbeRa.Haba
         End If
-        Dim Cd_dsp1 As String = Format(a128 * 0.1, WelbeRa.Format1)
+        Dim a_dash_dsp As String = Format(min_2H_b * 0.1, WelbeRa.Format1)
         Dim hi_dsp As String = Format(WelbeRa.Hi, WelbeRa.Format2) 'H
         Dim haba_dsp As String = Format(WelbeRa.Haba, WelbeRa.Format2) 'b
 
@@ -215,7 +215,7 @@ Partial Class Result_AvailJudge_rib_wall
             g.DrawString(WelbeRa.Tmono_Name(WelbeRa.Tmono_No), New Font(Font_s, Font_s1), Brushes.Black, Ls2, Ls6_line_X + InputLineY)
             g.DrawString(hi_dsp & "  [m]", New Font(Font_s, Font_s1), Brushes.Black, Ls2, Ls7_line_X + InputLineY)
             g.DrawString(haba_dsp & "  [m]", New Font(Font_s, Font_s1), Brushes.Black, Ls2, Ls8_line_X + InputLineY)
-            g.DrawString(Cd_dsp1 & "  [m]", New Font(Font_s, Font_s1), Brushes.Black, Ls2, Ls9_line_X + InputLineY)
+            g.DrawString(a_dash_dsp & "  [m]", New Font(Font_s, Font_s1), Brushes.Black, Ls2, Ls9_line_X + InputLineY)
 
             If WelbeRa.Sodo_No = 1 Then
                 g.DrawString(WelbeRa.Sodo_Name(WelbeRa.Sodo_No), New Font(Font_s, Font_s2), Brushes.Black, Ls2, Ls10_line_X + InputLineY)
