@@ -698,15 +698,15 @@ Partial Class Result_AvailJudge_rib_wall
         ' The TLG image appears only for support method 0, beside the header block at X13 + 20
         ' and level with the first header row.
         If WelbeRa.Siji_No = 0 Then
-            Dim imgigogo2 As Image = Result_image.TLGPictureBox.Image
+            Dim imgTLG As Image = Result_image.TLGPictureBox.Image
 
-            g.DrawImage(imgigogo2, Inputc_EachWallX13 + Inputc_STFN_x0, Ls1_line_X, Tile_s1, Tile_s1_h)
+            g.DrawImage(imgTLG, Inputc_EachWallX13 + Inputc_STFN_x0, Ls1_line_X, Tile_s1, Tile_s1_h)
         End If
         ' Result_image's picture boxes must already hold images, because DrawImage throws on
         ' Nothing. The glass abbreviation image below starts level with the glass table's
         ' first header row.
-        Dim imgigogo As Image = Result_image.WallPictureBox.Image
-        g.DrawImage(imgigogo, MaxMTMX + Inputc_STFN_x0, Ls1_line_X, Tile_s2, Tile_s2_h)
+        Dim imgWall As Image = Result_image.WallPictureBox.Image
+        g.DrawImage(imgWall, MaxMTMX + Inputc_STFN_x0, Ls1_line_X, Tile_s2, Tile_s2_h)
 
         Dim imgglass As Image = Result_image.GlassAbbrGPictureBox.Image
 
