@@ -888,10 +888,8 @@ Partial Public Class Result_AvailJudge_BM_wall
 
         ' Notes start Note_gap_y (20) below the load table. Note_text_x (70) leaves room for
         ' the section headings.
-        Dim y_Note_exp As Single = Note_gap_y + end_B_row_y_fuatsu
-
         Dim NoteX As Single = title_x + Note_title_x
-        Dim NoteY As Single = y_Note_exp
+        Dim NoteY As Single = Note_gap_y + end_B_row_y_fuatsu
         Dim i_Note As Integer = 0
 
         ' A heading is drawn on the same line as its first note and does not advance i_Note;

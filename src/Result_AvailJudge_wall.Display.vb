@@ -1323,8 +1323,7 @@ Partial Public Class Result_AvailJudge_wall
 
         ' The row count is the same cj as in the glass table, and a row here matches the row
         ' with the same index there. d7_top stays 0 when cj is below 1.
-        Dim count3 As Integer = cj
-        For count5 = 1 To count3
+        For count5 = 1 To cj
 
             ' Row n is centered at Table_left_3rd_y + (n − 0.5) × 40; with the heading ending
             ' at 450, row 1 is centered at 470.
