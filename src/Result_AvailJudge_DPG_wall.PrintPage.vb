@@ -5,17 +5,17 @@ Imports System.Drawing.Printing
 Partial Public Class Result_AvailJudge_DPG_wall
 	Inherits System.Windows.Forms.Form
     ''' <summary>
-    ''' Print handler called once per page of the report. The static counter h tracks which page is
+    ''' Print handler called once per page of the report. The static counter Page tracks which page is
     ''' being drawn. Page 1 carries the project header, the drawings and the notes. Every page
     ''' carries the two tables for its own share of rows. Coordinates are page units scaled by d.
     ''' </summary>
     Private Sub pd_PrintPage(sender As Object, e As PrintPageEventArgs)
 
         ' Page number of the current call. Being Static, it keeps its value between calls;
-        ' PrintForm sets print_restart before each job, so h starts every job at page 1.
-        Static h As Integer = 1
+        ' PrintForm sets print_restart before each job, so Page starts every job at page 1.
+        Static Page As Integer = 1
         If print_restart Then
-            h = 1
+            Page = 1
             print_restart = False
         End If
         Dim x1, dy, y1, y2, y3, x_W, y_H, y1_bai As Single
@@ -201,7 +201,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
         Picture_xx(3) = 70 * d
 
         '仮定義
-        If h = 1 Then
+        If Page = 1 Then
             dy = dy
             Picture_Y = Picture_Y
         Else
@@ -231,7 +231,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
         X4 = X3 + y1_bai
 
         '出力頁
-        If h = 1 Then
+        If Page = 1 Then
 
             ' The building name is appended directly after the title with no separator.
             e.Graphics.DrawString("板ガラスの耐風圧検討" & WelbeRa.Bldg_name, New System.Drawing.Font(m, j), System.Drawing.Brushes.Black, x1, y1 + Picture_Y)
@@ -401,12 +401,12 @@ Partial Public Class Result_AvailJudge_DPG_wall
         e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.5), X6, y17, X23, y17)
 
         'ここからの描画を
-        ns = c1 + c2 * (h - 2) + 1
-        ne = c1 + c2 * (h - 1)
+        ns = c1 + c2 * (Page - 2) + 1
+        ne = c1 + c2 * (Page - 1)
 
         ' On page 1 the formula would give c1 − c2 + 1, so the start is forced to 1. Page 1
         ' therefore holds c1 rows and later pages hold c2 rows.
-        If h = 1 Then
+        If Page = 1 Then
             ns = 1
         End If
 
@@ -486,7 +486,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
         ' On page 1 the second table starts at least at y = 400. The glass drawing at Retu_No_sub
         ' (211.4) is 154 tall and ends near 365.4.
-        If h = 1 Then
+        If Page = 1 Then
             If y19 < 400 Then
                 y19 = 400
             End If
@@ -730,7 +730,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
         e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.5), Y2_X20, Retu_No_sub_2, Y2_X20, y25)
 
         '２. 外観図
-        If h = 1 Then
+        If Page = 1 Then
             Dim x_wk As Single = X24
 
             Dim imw As System.Drawing.Image
@@ -757,7 +757,7 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
         '注記
         '======================================
-        If h = 1 Then
+        If Page = 1 Then
             '======================================
             Dim y_jun As Single = Picture_xx(1) + y25
             Dim x_jun_retu As Single = x1 + Picture_xx(0)
@@ -800,13 +800,13 @@ Partial Public Class Result_AvailJudge_DPG_wall
 
         '改ページ
         '======================================
-        If h < np Then
+        If Page < np Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
-            h = 0
+            Page = 0
         End If
 
-        h = h + 1
+        Page = Page + 1
     End Sub
 End Class

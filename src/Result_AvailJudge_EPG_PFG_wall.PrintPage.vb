@@ -4,17 +4,17 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
     '印刷----------------------------------------------------
     Private Sub pd_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
 
-        ' p is Static, so it survives between PrintPage calls and serves as the 1-based page
-        ' counter for the whole job. PrintForm sets print_restart before each job, so p starts
+        ' Page is Static, so it survives between PrintPage calls and serves as the 1-based page
+        ' counter for the whole job. PrintForm sets print_restart before each job, so Page starts
         ' every job at page 1.
-        Static p As Integer = 1
+        Static Page As Integer = 1
         ' ns, ne and nnn are Static too, but each is recomputed on every call before it is read,
-        ' so only p carries state from one page to the next.
+        ' so only Page carries state from one page to the next.
         Static ns As Integer
         Static ne As Integer
         Static nnn As Integer
         If print_restart Then
-            p = 1
+            Page = 1
             print_restart = False
         End If
 
@@ -196,7 +196,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
         ' drop become 0. Every y_title_size_07_ to y_title_size_0819_ then collapses to b_1st, and
         ' the glass table starts near the top margin. The If branch keeps the page-1 values
         ' unchanged.
-        If p = 1 Then
+        If Page = 1 Then
             Hyoujun_waku_delta_L = Hyoujun_waku_delta_L
             Hyoujun_waku_delta = Hyoujun_waku_delta
         Else
@@ -226,7 +226,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
         Dim x_title_size_09 As Single = x_title_size_08 + Hyoujun_waku_size2
 
         '----------------------------------------
-        If p = 1 Then
+        If Page = 1 Then
             'タイトル
             e.Graphics.DrawString("板ガラスの耐風圧検討" + WelbeRa.Bldg_name, New System.Drawing.Font(font, gaku_fu_siz), System.Drawing.Brushes.Black, a_1st, b_1st + Hyoujun_waku_delta)
 
@@ -436,12 +436,12 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
         ' Row range for pages after the first. Page 1 holds c1 rows and each later page holds c2
         ' rows. Example with c1 = 10 and c2 = 15: page 2 shows rows 11 to 25, and page 3 shows
         ' rows 26 to 40.
-        ns = c1 + c2 * (p - 2) + 1
-        ' For p = 1 this gives ne = c1, while the formula above would give ns = c1 - c2 + 1. That
+        ns = c1 + c2 * (Page - 2) + 1
+        ' For Page = 1 this gives ne = c1, while the formula above would give ns = c1 - c2 + 1. That
         ' is why ns is forced to 1 below.
-        ne = c1 + c2 * (p - 1)
+        ne = c1 + c2 * (Page - 1)
 
-        If p = 1 Then
+        If Page = 1 Then
             ns = 1
         End If
         ' The last page is cut at cj. If ns is already past cj, ns > ne and both row loops
@@ -669,7 +669,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
         e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.5F), z_title_size_096_, y_title_size_0834, z_title_size_096_, lengh_title_Y)
 
 
-        If p = 1 Then
+        If Page = 1 Then
             ' On page 1 the load table may not start above y = 400. The layer legend figure is
             ' drawn at y_title_size_0834 = 211.4 with height 154, so it ends near 365.4. This
             ' floor is applied after the glass table's vertical rules are drawn, so it moves only
@@ -923,7 +923,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
 
         e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.5F), z_title_size_029, y_title_size_010, z_title_size_029, lengh_title_Y2)
 
-        If p = 1 Then
+        If Page = 1 Then
             Dim glass_table_right As Single = z_title_size_096_
             '--------------------------------------------
             If WelbeRa.Siji_No = 0 Then
@@ -940,7 +940,7 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
             e.Graphics.DrawImage(Result_image.GlassAbbrWPictureBox.Image, glass_table_right + y_title_size_096, y_title_size_0834, x_title_size_08_3, x_title_size_08_4)
         End If
 
-        If p = 1 Then
+        If Page = 1 Then
 
             ' Notes start 12.8 below the last load row. i_ii counts printed lines, so each heading
             ' follows the previous group at a 12.8 pitch.
@@ -978,16 +978,16 @@ Partial Public Class Result_AvailJudge_EPG_PFG_wall
         System.GC.WaitForPendingFinalizers()
 
         ' np is the total page count. HasMorePages True makes the printing system call this
-        ' handler again for the next page, with p one higher.
-        If p < np Then
+        ' handler again for the next page, with Page one higher.
+        If Page < np Then
             e.HasMorePages = True
 
         Else
             e.HasMorePages = False
-            ' Set to 0 so the increment below leaves p = 1 for the next print job.
-            p = 0
+            ' Set to 0 so the increment below leaves Page = 1 for the next print job.
+            Page = 0
         End If
-        p += 1
+        Page += 1
 
 
     End Sub

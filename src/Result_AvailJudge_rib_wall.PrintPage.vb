@@ -8,12 +8,12 @@ Partial Class Result_AvailJudge_rib_wall
     ''' </summary>
     Private Sub pd_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
 
-        ' Static keeps Flag_2 between PrintPage calls, so it is the number of the page being
-        ' drawn, starting at 1. PrintForm sets print_restart before each job, so Flag_2 starts
+        ' Static keeps Page between PrintPage calls, so it is the number of the page being
+        ' drawn, starting at 1. PrintForm sets print_restart before each job, so Page starts
         ' every job at page 1, also after a job that stopped before its last page.
-        Static Flag_2 As Integer = 1    'ページ数のカウント用
+        Static Page As Integer = 1    'ページ数のカウント用
         If print_restart Then
-            Flag_2 = 1
+            Page = 1
             print_restart = False
         End If
 
@@ -174,7 +174,7 @@ Partial Class Result_AvailJudge_rib_wall
         Note_indent = 70 * K_Ppic
 
         '2ページ目以降は上の表を描かない
-        If Flag_2 <> 1 Then
+        If Page <> 1 Then
             ' Zeroing W2 makes X1_2 through X1_13 all equal y0. The glass table then starts at Xn1
             ' = 28.8 + 12.8 = 41.6 instead of 28.8 + 12 * 12.8 + 12.8 = 195.2 on page 1.
             W2 = 0
@@ -203,7 +203,7 @@ Partial Class Result_AvailJudge_rib_wall
         Dim h As Single
         Dim Str1, Str2, Str3 As String
 
-        If Flag_2 = 1 Then
+        If Page = 1 Then
             ' These calls pass no StringFormat, so the point is the text's top-left corner. W3 =
             ' 3.2 drops each text just below its row line. The tables further down use
             ' stringFormat1 and pass cell centres instead.
@@ -385,9 +385,9 @@ Partial Class Result_AvailJudge_rib_wall
         '==========================================================================
         '　　表の行を描く　ここから
         '==========================================================================
-        ns = c1 + c2 * (Flag_2 - 2) + 1
-        ne = c1 + c2 * (Flag_2 - 1)    '2ページ目以降
-        If Flag_2 = 1 Then ns = 1
+        ns = c1 + c2 * (Page - 2) + 1
+        ne = c1 + c2 * (Page - 1)    '2ページ目以降
+        If Page = 1 Then ns = 1
 
         ' ne is clamped so the last page stops at row cj. ns is not checked, so when ns > ne
         ' neither row loop below runs.
@@ -760,7 +760,7 @@ Partial Class Result_AvailJudge_rib_wall
         '==========================================================================
         '　　　図を印刷する
         '==========================================================================
-        If Flag_2 = 1 Then
+        If Page = 1 Then
             ' The wall and glass-abbreviation images go K_R_CS to the right of whichever table
             ' reaches further right, so they sit clear of both tables.
             Dim Ximg As Single = Xm19    '表の右端
@@ -784,7 +784,7 @@ Partial Class Result_AvailJudge_rib_wall
         '==========================================================================
         '　　　計算結果の下に表示する注釈
         '==========================================================================
-        If Flag_2 = 1 Then
+        If Page = 1 Then
             ' Notes are printed on page 1 only, one every abc_a2 = 12.8. sho counts the lines, and
             ' each heading shares the line of its first note.
             Dim y_my As Single = Note_y_gap + Yr_kk
@@ -820,17 +820,17 @@ Partial Class Result_AvailJudge_rib_wall
         '==========================================================================
         '　次ページありの場合の処理
         '==========================================================================
-        If Flag_2 < np Then
+        If Page < np Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
-            ' Setting 0 here and adding 1 just after leaves Flag_2 at 1, so the next print job
+            ' Setting 0 here and adding 1 just after leaves Page at 1, so the next print job
             ' starts again at page 1.
-            Flag_2 = 0
+            Page = 0
         End If
         ' This runs after the HasMorePages test on every page, so that test always compares the
         ' number of the page just drawn.
-        Flag_2 = Flag_2 + 1
+        Page = Page + 1
     End Sub
 
 End Class

@@ -5,16 +5,16 @@ Partial Public Class Result_AvailJudge_wall
     ''' Draws one printed page per call. Page 1 carries the project and wind header block, the three
     ''' reference drawings and the notes. Every page carries rows ns to ne in both the glass make-up
     ''' table and the load check table. The only state that carries between calls is the Static page
-    ''' counter v and the row-range fields.
+    ''' counter Page and the row-range fields.
     ''' </summary>
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
 
-        ' v is the page number of the page being drawn, starting at 1. Because it is Static it
+        ' Page is the page number of the page being drawn, starting at 1. Because it is Static it
         ' keeps its value between calls and between print jobs. PrintForm sets print_restart
-        ' before each job, so v starts every job at page 1.
-        Static v As Integer = 1
+        ' before each job, so Page starts every job at page 1.
+        Static Page As Integer = 1
         If print_restart Then
-            v = 1
+            Page = 1
             print_restart = False
         End If
 
@@ -203,7 +203,7 @@ Partial Public Class Result_AvailJudge_wall
         ' top margin. Example: page 1 has msg1_y12 = 45 + 12 × 12.8 = 198.6 and Tbl1_y0 = 211.4;
         ' later pages have msg1_y12 = 45 and Tbl1_y0 = 57.8. The self-assignments in the first
         ' branch keep the page 1 values.
-        If v = 1 Then
+        If Page = 1 Then
             Y_mass = Y_mass
             Y_start = Y_start
         Else
@@ -240,7 +240,7 @@ Partial Public Class Result_AvailJudge_wall
         Dim Str_a, Str_H, Str_b As String
         ' The header block is drawn on page 1 only. Text is drawn at its rule plus Y_start so each
         ' label sits just below its rule; the rules themselves use no Y_start.
-        If v = 1 Then
+        If Page = 1 Then
             ' The building name is appended directly to the title text, with no separator.
             e.Graphics.DrawString("板ガラスの耐風圧検討" & My.Forms.WelbeRa.Bldg_name, New Font(GaiyouWeb, font1), Brushes.Black, XXX, YYY + Y_start)
             e.Graphics.DrawString("検討部位", New Font(GaiyouWeb, font1), Brushes.Black, XXX, msg1_y1 + Y_start)
@@ -412,13 +412,13 @@ Partial Public Class Result_AvailJudge_wall
             e.Graphics.DrawLine(Pen_05, Tbl1_x3, Tbl1_y1, Tbl1_x6, Tbl1_y1)  '横線
             e.Graphics.DrawLine(Pen_05, Tbl1_x6, Tbl1_y2, Tbl1_x17, Tbl1_y2) '横線
             e.Graphics.DrawLine(Pen_05, Tbl1_x1, Tbl1_y3, Tbl1_x17, Tbl1_y3) '横線
-            ' Page v prints data rows ns to ne. Page 1 ends at row c1, and each later page covers
-            ' the next c2 rows, so page v starts at c1 + c2 × (v - 2) + 1. Example with c1 = 5 and
+            ' Each page prints data rows ns to ne. Page 1 ends at row c1, and each later page covers
+            ' the next c2 rows, so a page starts at c1 + c2 × (Page - 2) + 1. Example with c1 = 5 and
             ' c2 = 8: page 2 prints rows 6 to 13 and page 3 prints rows 14 to 21.
-            ns = c1 + c2 * (v - 2) + 1 : ne = c1 + c2 * (v - 1)
-            ' For v = 1 the general formula gives c1 - c2 + 1, which is 1 only when c1 equals c2.
+            ns = c1 + c2 * (Page - 2) + 1 : ne = c1 + c2 * (Page - 1)
+            ' For Page = 1 the general formula gives c1 - c2 + 1, which is 1 only when c1 equals c2.
             ' Page 1 is therefore forced to start at row 1.
-            If v = 1 Then ns = 1
+            If Page = 1 Then ns = 1
             ' The last page stops at row cj even if it has room for more rows. Example: with c1 =
             ' 5, c2 = 8 and cj = 17, page 3 prints rows 14 to 17. If ns ends up above ne, the loop
             ' below runs zero times.
@@ -764,8 +764,8 @@ Partial Public Class Result_AvailJudge_wall
             e.Graphics.DrawLine(Pen_05, Tbl1_x1, Tbl1_y3, Tbl1_x13, Tbl1_y3) '横線
             ' This is the same row range as in the three-group layout. Table 2 further down reuses
             ' ns and ne from whichever branch ran.
-            ns = c1 + c2 * (v - 2) + 1 : ne = c1 + c2 * (v - 1)
-            If v = 1 Then ns = 1
+            ns = c1 + c2 * (Page - 2) + 1 : ne = c1 + c2 * (Page - 1)
+            If Page = 1 Then ns = 1
             If ne >= cj Then ne = cj
             For i As Integer = ns To ne
                 nnn = i - ns + 1
@@ -1089,7 +1089,7 @@ Partial Public Class Result_AvailJudge_wall
 
         Dim hb1 As Single
         ' This loop does no range calculation of its own. It depends on ns and ne having already
-        ' been set for page v in the table 1 block above, so both tables always show the same rows
+        ' been set for this page in the table 1 block above, so both tables always show the same rows
         ' on a page. ns and ne are not local, so running this before the table 1 block would reuse
         ' values left by the previous call.
         For i As Integer = ns To ne
@@ -1154,7 +1154,7 @@ Partial Public Class Result_AvailJudge_wall
         e.Graphics.DrawLine(Pen_05, Tbl2_x16, Tbl2_y0, Tbl2_x16, hb1) '縦線一番右
 
         ' The three reference drawings are printed on page 1 only.
-        If v = 1 Then
+        If Page = 1 Then
             '写真貼付位置の決定
             Dim bunnsyo As Single = Tbl1_x18
             ' The drawings go Pic_x_gap (12.8) to the right of whichever table reaches further:
@@ -1177,7 +1177,7 @@ Partial Public Class Result_AvailJudge_wall
         End If
 
         '注意事項ここから----------------------------//
-        If v = 1 Then
+        If Page = 1 Then
             ' The notes start Note_gap_y below the last table 2 row of page 1.
             Dim Msg_Y As Single = Note_gap_y + hb1
             Dim Msg_X As Single = XXX + Note_start_x
@@ -1216,21 +1216,21 @@ Partial Public Class Result_AvailJudge_wall
             i_Y = i_Y + 1
         End If
 
-        ' HasMorePages asks for one more call, which draws page v + 1. The job ends on the call
-        ' where v reaches np. Every row up to cj is printed only if np is at least the number of
+        ' HasMorePages asks for one more call, which draws the next page. The job ends on the call
+        ' where Page reaches np. Every row up to cj is printed only if np is at least the number of
         ' pages the row range below needs.
-        If v < np Then
+        If Page < np Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
-            ' v is set to 0 so the increment below leaves it at 1. The next print job then starts
+            ' Page is set to 0 so the increment below leaves it at 1. The next print job then starts
             ' again with page 1 and its header block, drawings and notes.
-            v = 0
+            Page = 0
         End If
 
         ' Advances to the page number of the next call. After the last page this turns the 0 set
         ' above back into 1.
-        v = v + 1
+        Page = Page + 1
         '注意事項ここまで----------------------------//
 
         Pen_1.Dispose()
