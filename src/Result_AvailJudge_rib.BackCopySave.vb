@@ -5,22 +5,22 @@ Partial Public Class Result_AvailJudge_rib
     ''' The Back button returns to the calculation condition step, the same as its menu item.
     ''' </summary>
     Private Sub BackButton_Click(sender As System.Object, e As System.EventArgs) Handles BackButton.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
     Private Sub BackCalcPartToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-        Result_back1()
+        BackToCalcPart()
     End Sub
 
     Private Sub BackWindLoadToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-        Result_back2()
+        BackToWindLoad()
     End Sub
 
     Private Sub BackCalCondToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
         Me.Hide()
@@ -30,7 +30,7 @@ Partial Public Class Result_AvailJudge_rib
         F4.Dispose()
     End Sub
 
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
         Me.Hide()
@@ -39,7 +39,7 @@ Partial Public Class Result_AvailJudge_rib
         F5.Dispose()
     End Sub
 
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
         Me.Hide()

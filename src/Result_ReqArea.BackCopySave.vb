@@ -4,22 +4,22 @@ Partial Public Class Result_ReqArea
     '前のページへ戻る ボタンをクリックした時の処理
     Private Sub BackButton_Click(sender As Object, e As EventArgs) Handles BackButton.Click
         ' This goes to the same screen as the calculation-condition menu item.
-        Call Result_back3()
+        Call BackToCalcCondition()
     End Sub
 
     Private Sub BackCalcPartToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-        Call Result_back1()
+        Call BackToCalcPart()
     End Sub
 
     Private Sub BackWindLoadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-        Call Result_back2()
+        Call BackToWindLoad()
     End Sub
 
     Private Sub BackCalCondToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalCondToolStripMenuItem.Click
-        Call Result_back3()
+        Call BackToCalcCondition()
     End Sub
 
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
 
         'ユーザーが移動した位置を記録しておく
         WelbeRa.LX = Me.Location.X
@@ -37,7 +37,7 @@ Partial Public Class Result_ReqArea
         fm.Dispose()   '使用しているリソースを解放
     End Sub
 
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
 
         'ユーザーが移動した位置を記録しておく
         WelbeRa.LX = Me.Location.X
@@ -53,7 +53,7 @@ Partial Public Class Result_ReqArea
         fm.Dispose()   '使用しているリソースを解放
     End Sub
 
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
 
         'ユーザーが移動した位置を記録しておく
         WelbeRa.LX = Me.Location.X

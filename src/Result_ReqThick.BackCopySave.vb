@@ -5,29 +5,29 @@ Partial Public Class Result_ReqThick
 
     '構造条件の設定(Set_Calc_Condition)に戻る
     Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackButton.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
     '必要板厚計算 計算部位の選択(Select_Calc_Part)へ戻る
     Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-        Result_back1()
+        BackToCalcPart()
     End Sub
 
     '必要板厚計算 荷重状態の設定(Set_Wind_Load)へ戻る
     Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-        Result_back2()
+        BackToWindLoad()
     End Sub
 
     '必要板厚計算 構造条件の設定(Set_Calc_Condition)へ戻る
     Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
     ''' <summary>
     ''' Stores the form position in WelbeRa.LX and WelbeRa.LY before hiding. ShowDialog blocks until
     ''' the earlier step closes, and this form is not shown again here.
     ''' </summary>
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
         Me.Hide()
@@ -37,7 +37,7 @@ Partial Public Class Result_ReqThick
         f2.Dispose()
     End Sub
 
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
         Me.Hide()
@@ -47,7 +47,7 @@ Partial Public Class Result_ReqThick
         f3.Dispose()
     End Sub
 
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
         Me.Hide()

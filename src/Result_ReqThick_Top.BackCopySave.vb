@@ -6,22 +6,22 @@ Partial Public Class Result_ReqThick_Top
     ''' below.
     ''' </summary>
     Private Sub BackButton_Click(sender As Object, e As EventArgs) Handles BackButton.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
     Private Sub BackCalcPartToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-        Result_back1()
+        BackToCalcPart()
     End Sub
 
     Private Sub BackWindLoadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-        Result_back2()
+        BackToWindLoad()
     End Sub
 
     Private Sub BackCalCondToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackCalCondToolStripMenuItem.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
 
         ' Record this window's position in WelbeRa.LX/LY before it is hidden.
         WelbeRa.LX = Me.Location.X
@@ -38,7 +38,7 @@ Partial Public Class Result_ReqThick_Top
 
     End Sub
 
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
 
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
@@ -53,7 +53,7 @@ Partial Public Class Result_ReqThick_Top
 
     End Sub
 
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
 
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y

@@ -7,22 +7,22 @@ Partial Public Class Result_ReqThick_rib
     Inherits System.Windows.Forms.Form
 
     Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackButton.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
     Private Sub BackCalcPartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalcPartToolStripMenuItem.Click
-        Result_back1()
+        BackToCalcPart()
     End Sub
 
     Private Sub BackWindLoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackWindLoadToolStripMenuItem.Click
-        Result_back2()
+        BackToWindLoad()
     End Sub
 
     Private Sub BackCalCondToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackCalCondToolStripMenuItem.Click
-        Result_back3()
+        BackToCalcCondition()
     End Sub
 
-    Private Sub Result_back1()
+    Private Sub BackToCalcPart()
 
         ' The current position is stored in WelbeRa before this form is hidden.
         WelbeRa.LX = Me.Location.X
@@ -36,7 +36,7 @@ Partial Public Class Result_ReqThick_rib
 
     End Sub
 
-    Private Sub Result_back2()
+    Private Sub BackToWindLoad()
 
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
@@ -48,7 +48,7 @@ Partial Public Class Result_ReqThick_rib
 
     End Sub
 
-    Private Sub Result_back3()
+    Private Sub BackToCalcCondition()
 
         WelbeRa.LX = Me.Location.X
         WelbeRa.LY = Me.Location.Y
