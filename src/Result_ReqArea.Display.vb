@@ -156,9 +156,9 @@ Partial Public Class Result_ReqArea
         myGraphics.DrawString("再現期間", New Font(print_str_font, txm_m), Brushes.Black, clm11, rw25 + lm1)
         ' The same OptSelected_No also decides which load columns, pictures and notes appear
         ' further down.
-        myGraphics.DrawString(CStr(WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No)), New Font(print_str_font, txm_m), Brushes.Black, clm11, rw15 + lm1)
-        myGraphics.DrawString(CStr(WelbeRa.Siji_Houhou(WelbeRa.Siji_No)), New Font(print_str_font, txm_m), Brushes.Black, clm11, rw16 + lm1)
-        myGraphics.DrawString(CStr(WelbeRa.Cal_Name(WelbeRa.Cal_No)), New Font(print_str_font, txm_m), Brushes.Black, clm11, rw17 + lm1)
+        myGraphics.DrawString(WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No), New Font(print_str_font, txm_m), Brushes.Black, clm11, rw15 + lm1)
+        myGraphics.DrawString(WelbeRa.Siji_Houhou(WelbeRa.Siji_No), New Font(print_str_font, txm_m), Brushes.Black, clm11, rw16 + lm1)
+        myGraphics.DrawString(WelbeRa.Cal_Name(WelbeRa.Cal_No), New Font(print_str_font, txm_m), Brushes.Black, clm11, rw17 + lm1)
 
         ' Hi and Haba go through Format2. V0 is joined below as it is, with its default
         ' conversion.
@@ -175,22 +175,22 @@ Partial Public Class Result_ReqArea
         End If
 
         myGraphics.DrawString(WelbeRa.V0 & "  [m/sec]", New Font(print_str_font, txm_m), Brushes.Black, clm12, rw19 + lm1)
-        myGraphics.DrawString(CStr(WelbeRa.Tmono_Name(WelbeRa.Tmono_No)), New Font(print_str_font, txm_m), Brushes.Black, clm12, rw20 + lm1)
+        myGraphics.DrawString(WelbeRa.Tmono_Name(WelbeRa.Tmono_No), New Font(print_str_font, txm_m), Brushes.Black, clm12, rw20 + lm1)
         myGraphics.DrawString(strHi & "  [m]", New Font(print_str_font, txm_m), Brushes.Black, clm12, rw21 + lm1)
         myGraphics.DrawString(strHaba & "  [m]", New Font(print_str_font, txm_m), Brushes.Black, clm12, rw22 + lm1)
         myGraphics.DrawString("", New Font(print_str_font, txm_m), Brushes.Black, clm12, rw23 + lm1)
 
         ' Only Sodo_No 1 is drawn at 8.5 point (txm_m1); every other entry uses 10.
         If WelbeRa.Sodo_No = 1 Then
-            myGraphics.DrawString(CStr(WelbeRa.Sodo_Name(WelbeRa.Sodo_No)), New Font(print_str_font, txm_m1), Brushes.Black, clm12, rw24 + lm1)
+            myGraphics.DrawString(WelbeRa.Sodo_Name(WelbeRa.Sodo_No), New Font(print_str_font, txm_m1), Brushes.Black, clm12, rw24 + lm1)
         Else
-            myGraphics.DrawString(CStr(WelbeRa.Sodo_Name(WelbeRa.Sodo_No)), New Font(print_str_font, txm_m), Brushes.Black, clm12, rw24 + lm1)
+            myGraphics.DrawString(WelbeRa.Sodo_Name(WelbeRa.Sodo_No), New Font(print_str_font, txm_m), Brushes.Black, clm12, rw24 + lm1)
         End If
 
         ' With RepPer_Flag True the period comes from Sai_Name(Sai_No). Otherwise sai_dir is
         ' printed as it is.
         If WelbeRa.RepPer_Flag = True Then
-            myGraphics.DrawString(CStr(WelbeRa.Sai_Name(WelbeRa.Sai_No)), New Font(print_str_font, txm_m), Brushes.Black, clm12, rw25 + lm1)
+            myGraphics.DrawString(WelbeRa.Sai_Name(WelbeRa.Sai_No), New Font(print_str_font, txm_m), Brushes.Black, clm12, rw25 + lm1)
         Else
             myGraphics.DrawString(CStr(WelbeRa.sai_dir), New Font(print_str_font, txm_m), Brushes.Black, clm12, rw25 + lm1)
         End If
@@ -1215,13 +1215,13 @@ Partial Public Class Result_ReqArea
 
                 ' The coefficients are read as prepared text. The positive row takes SC, S1 and S2
                 ' and the negative row HC, H1 and H2, matching the zone order of the load tables.
-                myGraphics.DrawString(CStr(WelbeRa.SC_CGpeak_txt), New Font(print_str_font, txm_m), Brushes.Black, (clm43 + clm44) / 2, (rw102 + rw103) / 2, stringFormat1)
+                myGraphics.DrawString(WelbeRa.SC_CGpeak_txt, New Font(print_str_font, txm_m), Brushes.Black, (clm43 + clm44) / 2, (rw102 + rw103) / 2, stringFormat1)
                 myGraphics.DrawString(CStr(WelbeRa.S1_CGpeak_txt), New Font(print_str_font, txm_m), Brushes.Black, (clm44 + clm45) / 2, (rw102 + rw103) / 2, stringFormat1)
                 If WelbeRa.OptSelected_No = 2 Then '開放ではない部位
                     myGraphics.DrawString(CStr(WelbeRa.S2_CGpeak_txt), New Font(print_str_font, txm_m), Brushes.Black, (clm45 + clm46) / 2, (rw102 + rw103) / 2, stringFormat1)
                 End If
 
-                myGraphics.DrawString(CStr(WelbeRa.HC_CGpeak_txt), New Font(print_str_font, txm_m), Brushes.Black, (clm43 + clm44) / 2, (rw103 + rw104) / 2, stringFormat1)
+                myGraphics.DrawString(WelbeRa.HC_CGpeak_txt, New Font(print_str_font, txm_m), Brushes.Black, (clm43 + clm44) / 2, (rw103 + rw104) / 2, stringFormat1)
                 myGraphics.DrawString(CStr(WelbeRa.H1_CGpeak_txt), New Font(print_str_font, txm_m), Brushes.Black, (clm44 + clm45) / 2, (rw103 + rw104) / 2, stringFormat1)
                 If WelbeRa.OptSelected_No = 2 Then '開放ではない部位
                     myGraphics.DrawString(CStr(WelbeRa.H2_CGpeak_txt), New Font(print_str_font, txm_m), Brushes.Black, (clm45 + clm46) / 2, (rw103 + rw104) / 2, stringFormat1)
@@ -1273,34 +1273,34 @@ Partial Public Class Result_ReqArea
 
         Dim i1 As Integer = 0
         myGraphics.DrawString("計算方法", New Font(print_str_font, txm_m2), Brushes.Black, clm47, rw105 + i1 * clm_conditions)
-        myGraphics.DrawString(CStr(WelbeRa.Notes(1)), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
+        myGraphics.DrawString(WelbeRa.Notes(1), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
 
         i1 += 1
         ' Notes are printed in the order of these calls, not by index: 1, 0, 4, 9, 10, then the
         ' cautions.
-        myGraphics.DrawString(CStr(WelbeRa.Notes(0)), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
+        myGraphics.DrawString(WelbeRa.Notes(0), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
         i1 += 1
-        myGraphics.DrawString(CStr(WelbeRa.Notes(4)), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
+        myGraphics.DrawString(WelbeRa.Notes(4), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
         i1 += 1
-        myGraphics.DrawString(CStr(WelbeRa.Notes(9)), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
+        myGraphics.DrawString(WelbeRa.Notes(9), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
         i1 += 1
-        myGraphics.DrawString(CStr(WelbeRa.Notes(10)), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
+        myGraphics.DrawString(WelbeRa.Notes(10), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
         i1 += 1
         ' The label shares its line with the first caution note, so i1 is not advanced here.
         myGraphics.DrawString("ご注意", New Font(print_str_font, txm_m2), Brushes.Black, clm47, rw105 + i1 * clm_conditions)
         ' Notes 20 and 21 appear only for option 2. They push notes 17 to 19 down two lines and
         ' make the sheet 40 px taller.
         If WelbeRa.OptSelected_No = 2 Then
-            myGraphics.DrawString(CStr(WelbeRa.Notes(20)), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
+            myGraphics.DrawString(WelbeRa.Notes(20), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
             i1 += 1
-            myGraphics.DrawString(CStr(WelbeRa.Notes(21)), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
+            myGraphics.DrawString(WelbeRa.Notes(21), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
             i1 += 1
         End If
-        myGraphics.DrawString(CStr(WelbeRa.Notes(17)), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
+        myGraphics.DrawString(WelbeRa.Notes(17), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
         i1 += 1
-        myGraphics.DrawString(CStr(WelbeRa.Notes(18)), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
+        myGraphics.DrawString(WelbeRa.Notes(18), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
         i1 += 1
-        myGraphics.DrawString(CStr(WelbeRa.Notes(19)), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
+        myGraphics.DrawString(WelbeRa.Notes(19), New Font(print_str_font, txm_m2), Brushes.Black, clm47 + pitch_conditions, rw105 + i1 * clm_conditions)
         i1 += 1
 
 

@@ -57,7 +57,7 @@ Partial Public Class Result_ReqThick_rib
         ' Labels are centred between the left notch and the right tip, e.g. (9 + 276.25) / 2 =
         ' 142.625 across and 17.5 down.
         Dim flowFont As New Font(Fstyle, Fsize)
-        g.DrawString("検討部位(" + WelbeRa.OptSelected_Name(CInt(WelbeRa.OptSelected_No)) + ")", flowFont, Brushes.Gray, (Flow_X2 + Flow_X4) / 2, (0 + Flow_Yst) / 2, sf)
+        g.DrawString("検討部位(" + WelbeRa.OptSelected_Name(WelbeRa.OptSelected_No) + ")", flowFont, Brushes.Gray, (Flow_X2 + Flow_X4) / 2, (0 + Flow_Yst) / 2, sf)
         g.DrawString("設計風圧力", flowFont, Brushes.Gray, (Flow_X4 + Flow_X6) / 2, (0 + Flow_Yst) / 2, sf)
         g.DrawString("許容風圧力・許容応力", flowFont, Brushes.Gray, (Flow_X6 + Flow_X8) / 2, (0 + Flow_Yst) / 2, sf)
         ' Black text, unlike the gray of the others, marks the result step.
