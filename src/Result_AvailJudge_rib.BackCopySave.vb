@@ -84,7 +84,6 @@ Partial Public Class Result_AvailJudge_rib
             Exit Sub
         End If
         FD.Dispose()
-        Dim strFileName As String = FD.FileName
 
         ' Removes any existing file, which the overwrite prompt has already let the user confirm;
         ' File.Delete does nothing if the file is absent.

@@ -100,7 +100,6 @@ Partial Public Class Result_ReqArea
         End If
 
         SaveFileDialog1.Dispose()
-        Dim SP As String = SaveFileDialog1.FileName
 
         ' The dialog has already asked before overwriting, and File.Delete does nothing when the
         ' chosen file does not exist yet.

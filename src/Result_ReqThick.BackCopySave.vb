@@ -104,9 +104,6 @@ Partial Public Class Result_ReqThick
         ' Cancel leaves any existing file untouched; only OK reaches the delete.
         If btnDR <> DialogResult.OK Then Exit Sub
 
-        'ファイル名抽出
-        Dim fileName As String = f.FileName
-
         'ファイル名抽出後ファイルは削除
         System.IO.File.Delete(f.FileName)
 

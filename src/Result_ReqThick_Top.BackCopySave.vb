@@ -100,8 +100,6 @@ Partial Public Class Result_ReqThick_Top
 
         Dialog.Dispose()
 
-        Dim saveFileName As String
-        saveFileName = Dialog.FileName
         '計算結果を同名ファイル上書き保存
 
 

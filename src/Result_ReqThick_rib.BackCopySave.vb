@@ -91,8 +91,6 @@ Partial Public Class Result_ReqThick_rib
         End If
         sfd.Dispose()
 
-        Dim fn = sfd.FileName
-
         ' The user already confirmed overwriting, so any existing file is removed first;
         ' File.Delete does not throw when the file is absent.
         File.Delete(sfd.FileName)
