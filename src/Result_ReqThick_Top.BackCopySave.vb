@@ -45,11 +45,11 @@ Partial Public Class Result_ReqThick_Top
 
         Me.Hide()
 
-        Dim selectForm As New set_wind_load
+        Dim windLoadForm As New set_wind_load
 
-        selectForm.ShowDialog()
+        windLoadForm.ShowDialog()
 
-        selectForm.Dispose()
+        windLoadForm.Dispose()
 
     End Sub
 
@@ -60,11 +60,11 @@ Partial Public Class Result_ReqThick_Top
 
         Me.Hide()
 
-        Dim selectForm As New set_calc_condition
+        Dim conditionForm As New set_calc_condition
 
-        selectForm.ShowDialog()
+        conditionForm.ShowDialog()
 
-        selectForm.Dispose()
+        conditionForm.Dispose()
 
     End Sub
 

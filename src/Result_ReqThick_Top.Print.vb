@@ -15,10 +15,10 @@ Partial Class Result_ReqThick_Top
     Public Sub PrintForm()
         Dim printDoco As New System.Drawing.Printing.PrintDocument
         AddHandler printDoco.PrintPage, AddressOf Me.pd_PrintPage
-        Dim pPrvw As New PrintDialog
-        pPrvw.Document = printDoco
+        Dim dlg As New PrintDialog
+        dlg.Document = printDoco
         ' Cancelling the printer dialog prints nothing.
-        If pPrvw.ShowDialog = DialogResult.OK Then
+        If dlg.ShowDialog = DialogResult.OK Then
             printDoco.Print()
         End If
 
