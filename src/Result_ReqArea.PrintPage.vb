@@ -170,8 +170,8 @@ Partial Public Class Result_ReqArea
         e.Graphics.DrawString(WelbeRa.Cal_Name(WelbeRa.Cal_No), New Font(flTogether, FontSize_H), Brushes.Black, Col_X1, Line_Y3 + Size_scan_note)
 
         '---
-        Dim a1 As String = Format(WelbeRa.Hi, WelbeRa.Format2)
-        Dim b1 As String = Format(WelbeRa.Haba, WelbeRa.Format2)
+        Dim Hi_str As String = Format(WelbeRa.Hi, WelbeRa.Format2)
+        Dim Haba_str As String = Format(WelbeRa.Haba, WelbeRa.Format2)
 
         ' When V0_set_Flag is False only a dash is printed for the site. The wind speed on the
         ' next row is still printed from V0.
@@ -183,8 +183,8 @@ Partial Public Class Result_ReqArea
 
         e.Graphics.DrawString(WelbeRa.V0 & "  [m/sec]", New Font(flTogether, FontSize_H), Brushes.Black, Col_X2, Line_Y5 + Size_scan_note)
         e.Graphics.DrawString(WelbeRa.Tmono_Name(WelbeRa.Tmono_No), New Font(flTogether, FontSize_H), Brushes.Black, Col_X2, Line_Y6 + Size_scan_note)
-        e.Graphics.DrawString(a1 & "  [m]", New Font(flTogether, FontSize_H), Brushes.Black, Col_X2, Line_Y7 + Size_scan_note)
-        e.Graphics.DrawString(b1 & "  [m]", New Font(flTogether, FontSize_H), Brushes.Black, Col_X2, Line_Y8 + Size_scan_note)
+        e.Graphics.DrawString(Hi_str & "  [m]", New Font(flTogether, FontSize_H), Brushes.Black, Col_X2, Line_Y7 + Size_scan_note)
+        e.Graphics.DrawString(Haba_str & "  [m]", New Font(flTogether, FontSize_H), Brushes.Black, Col_X2, Line_Y8 + Size_scan_note)
         e.Graphics.DrawString("", New Font(flTogether, FontSize_H), Brushes.Black, Col_X2, Line_Y9 + Size_scan_note)
 
         ' Only roughness index 1 is drawn in FontSize_M (8.2 before scaling). Every other
