@@ -43,7 +43,7 @@ Partial Public Class Result_AvailJudge_rib
         Dim pl_y As Single = -3.0
 
         Dim Size_width As Single = 20.0
-        Dim Size_height As Single = 1030.0
+        Dim Clip_width As Single = 1030.0
 
         '横方向
         Dim Str_box_left As Single = 10.0
@@ -1558,11 +1558,11 @@ Partial Public Class Result_AvailJudge_rib
 
         Dim S_Print As Single = ((pos_y_note1 + Note_c * Note_s1))
 
-        ' Width comes from Size_height (1030) and height from the bottom of the last note row. For
+        ' Width comes from Clip_width (1030) and height from the bottom of the last note row. For
         ' option 1 the notes take 11 rows, so S_Print = 1240 + 11 × 20 = 1460. Option 2 adds two
         ' rows, giving 1500. The widest content is the option 2 peak table ending at x 980, which
         ' sits inside the 1030 width.
-        ClipPictureBox.Size = New Size(CInt(Size_height), CInt(S_Print))
+        ClipPictureBox.Size = New Size(CInt(Clip_width), CInt(S_Print))
         ' Disposing the Graphics releases only the drawing surface; the bitmap stays valid. It is
         ' handed to the box on the next line, so it has to stay alive while the box shows it.
         prdGrf.Dispose()
