@@ -11,8 +11,7 @@ Partial Public Class Result_AvailJudge_rib
     Private Sub Result_AvailJudge_rib_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle '画面サイズ
 
-        Dim title_pos As New Point(WelbeRa.LX, WelbeRa.LY)
-        Me.DesktopLocation = title_pos
+        Me.DesktopLocation = New Point(WelbeRa.LX, WelbeRa.LY)
 
         Set_Flow_Image()
 
