@@ -1308,13 +1308,13 @@ Partial Public Class Result_ReqArea
         ' and i1 ends at 10 with the two option-2 cautions or at 8 without them, giving 1440 or
         ' 1400. A line added after the last one without advancing i1 starts at the box's bottom
         ' edge and is not seen.
-        Dim pl_m_rate As Single = rw105 + i1 * clm_conditions
+        Dim sheet_h As Single = rw105 + i1 * clm_conditions
 
         ' The box gets its final size only after everything is drawn, but the bitmap was sized
         ' from the box as it was on entry. Whatever falls outside that entry size is clipped from
         ' this bitmap. The new size is 1030 by 1440 when OptSelected_No is 2 and 1030 by 1400
         ' otherwise, and it reaches the bitmap only on a later call.
-        ReqAreaPictureBox.Size = New Size(CInt(pw_A4), CInt(pl_m_rate))
+        ReqAreaPictureBox.Size = New Size(CInt(pw_A4), CInt(sheet_h))
 
 
         ' The Graphics is released once drawing is done. The bitmap is kept alive because the box
