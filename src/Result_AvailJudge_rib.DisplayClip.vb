@@ -1538,7 +1538,7 @@ Partial Public Class Result_AvailJudge_rib
         ' Note_c is not advanced after this label, so it shares its row with the next note text.
         prdGrf.DrawString("ご注意", New Font(str_style, str_size3), Brushes.Black, pos_x_note1, pos_y_note1 + Note_c * Note_s1)
         ' Two extra note rows are inserted only for option 2. They push everything after them down
-        ' by 40 and make S_Print 40 larger.
+        ' by 40 and make Clip_height 40 larger.
         If WelbeRa.OptSelected_No = 2 Then
             prdGrf.DrawString(WelbeRa.Notes(21 - 1), New Font(str_style, str_size3), Brushes.Black, pos_x_note1 + Note_s2, pos_y_note1 + Note_c * Note_s1)
             Note_c = Note_c + 1
@@ -1556,13 +1556,13 @@ Partial Public Class Result_AvailJudge_rib
         prdGrf.DrawString(WelbeRa.Notes(29 - 1), New Font(str_style, str_size3), Brushes.Black, pos_x_note1 + Note_s2, pos_y_note1 + Note_c * Note_s1)
         Note_c = Note_c + 1
 
-        Dim S_Print As Single = ((pos_y_note1 + Note_c * Note_s1))
+        Dim Clip_height As Single = ((pos_y_note1 + Note_c * Note_s1))
 
         ' Width comes from Clip_width (1030) and height from the bottom of the last note row. For
-        ' option 1 the notes take 11 rows, so S_Print = 1240 + 11 × 20 = 1460. Option 2 adds two
+        ' option 1 the notes take 11 rows, so Clip_height = 1240 + 11 × 20 = 1460. Option 2 adds two
         ' rows, giving 1500. The widest content is the option 2 peak table ending at x 980, which
         ' sits inside the 1030 width.
-        ClipPictureBox.Size = New Size(CInt(Clip_width), CInt(S_Print))
+        ClipPictureBox.Size = New Size(CInt(Clip_width), CInt(Clip_height))
         ' Disposing the Graphics releases only the drawing surface; the bitmap stays valid. It is
         ' handed to the box on the next line, so it has to stay alive while the box shows it.
         prdGrf.Dispose()
