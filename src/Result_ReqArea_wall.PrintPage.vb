@@ -10,12 +10,12 @@ Partial Public Class Result_ReqArea_wall
     ''' </summary>
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
 
-        ' p is Static, so it keeps its value between PrintPage calls and counts pages across the
+        ' Page is Static, so it keeps its value between PrintPage calls and counts pages across the
         ' whole job. Every page-1-only branch below depends on it. PrintForm sets print_restart
-        ' before each job, so p starts every job at page 1.
-        Static p As Integer = 1
+        ' before each job, so Page starts every job at page 1.
+        Static Page As Integer = 1
         If print_restart Then
-            p = 1
+            Page = 1
             print_restart = False
         End If
 
@@ -233,7 +233,7 @@ Partial Public Class Result_ReqArea_wall
         ' Table 1 appears only on page 1. On later pages its row and text heights are zeroed,
         ' which collapses every ha_ row position to Print_Y, so Table 2 starts right under the top
         ' margin instead of below an empty block.
-        If (p = 1) Then
+        If (Page = 1) Then
             PrintTbl1_row_h = PrintTbl1_row_h
             PrintTbl1_txt_h = PrintTbl1_txt_h
         Else
@@ -260,7 +260,7 @@ Partial Public Class Result_ReqArea_wall
         ha_x2 = ha_x1 + PrintTbl1_c2_w
         ha_x3 = ha_x2 + PrintTbl1_c3_w
 
-        If (p = 1) Then
+        If (Page = 1) Then
 
             ' Table 1 strings use no StringFormat, so x and y give the top-left corner.
             ' PrintTbl1_txt_h (3.2) drops the text just below each row line. The building name is
@@ -419,11 +419,11 @@ Partial Public Class Result_ReqArea_wall
         e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.5), Tbl2_X1, Tbl2_Y3, Tbl2_X13, Tbl2_Y3)
 
         '計算表項目
-        ns = c1 + (c2 * (p - 2)) + 1
-        ne = c1 + (c2 * (p - 1))
-        ' For p = 1 the formula above gives c1 − c2 + 1, which is not row 1 unless c2 equals c1,
+        ns = c1 + (c2 * (Page - 2)) + 1
+        ne = c1 + (c2 * (Page - 1))
+        ' For Page = 1 the formula above gives c1 − c2 + 1, which is not row 1 unless c2 equals c1,
         ' so the start is forced to 1.
-        If (p = 1) Then
+        If (Page = 1) Then
             ns = 1
         End If
 
@@ -736,7 +736,7 @@ Partial Public Class Result_ReqArea_wall
         e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.5), Tbl3_X8, Tbl3_Y0, Tbl3_X8, En_Y_Table3)
 
         '最後
-        If (p = 1) Then
+        If (Page = 1) Then
             ' Y_H is used as an x position: the larger of the right edge of Table 2 (including
             ' column 18) and of Table 3. With Wind_load_set_Flag False and column 18 at zero,
             ' Tbl2_X18 = 50 + 384 = 434 and Tbl3_X8 = 344.4, so the pictures start at 434 + 32 =
@@ -765,7 +765,7 @@ Partial Public Class Result_ReqArea_wall
         ' The notes appear on page 1 only. They start 12.8 below Table 3, one line every 12.8,
         ' with the text indented 44.8 from the headings. Each heading shares a line with the first
         ' note of its group, and the Notes indexes are fixed.
-        If (p = 1) Then
+        If (Page = 1) Then
             Dim Notes_Y As Single = Notes_Y_sft + En_Y_Table3
             Dim Notes_X As Single = Print_X + Notes_X_sft
             Dim ha_Notes As Integer
@@ -790,15 +790,15 @@ Partial Public Class Result_ReqArea_wall
 
         End If
 
-        ' HasMorePages asks the print system for another call. On the final page p is set to 0, so
+        ' HasMorePages asks the print system for another call. On the final page the counter is set to 0, so
         ' the increment below leaves it at 1 and the next print job starts again at page 1.
-        If (p < np) Then
+        If (Page < np) Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
-            p = 0
+            Page = 0
         End If
-        p = p + 1
+        Page = Page + 1
 
     End Sub
 End Class
