@@ -1027,20 +1027,21 @@ Partial Public Class set_glass_spec
         If WelbeRa.TIG_Flag(k_No, i) = 1 Then
 
             ' With TIG_Flag set, the per-gap widths are read again from the boxes and K_G_Air_m is
-            ' repacked from them.
-            If GapKind1ComboBox.SelectedIndex = 2 Then
+            ' repacked from them. For Siji_No 0 an air box is enabled only with Cal_No 2 or
+            ' OptSelected_No 3; a disabled box is empty, so its gap keeps its Tempo value.
+            If GapKind1ComboBox.SelectedIndex = 2 And GapThickTextBox1.Enabled Then
                 WelbeRa.Tempo_K_G_Air_m(k_No, i, 0) = GapThickTextBox1.Text
             End If
-            If GapKind2ComboBox.SelectedIndex = 2 Then
+            If GapKind2ComboBox.SelectedIndex = 2 And GapThickTextBox2.Enabled Then
                 WelbeRa.Tempo_K_G_Air_m(k_No, i, 1) = GapThickTextBox2.Text
             End If
-            If GapKind3ComboBox.SelectedIndex = 2 Then
+            If GapKind3ComboBox.SelectedIndex = 2 And GapThickTextBox3.Enabled Then
                 WelbeRa.Tempo_K_G_Air_m(k_No, i, 2) = GapThickTextBox3.Text
             End If
-            If GapKind4ComboBox.SelectedIndex = 2 Then
+            If GapKind4ComboBox.SelectedIndex = 2 And GapThickTextBox4.Enabled Then
                 WelbeRa.Tempo_K_G_Air_m(k_No, i, 3) = GapThickTextBox4.Text
             End If
-            If GapKind5ComboBox.SelectedIndex = 2 Then
+            If GapKind5ComboBox.SelectedIndex = 2 And GapThickTextBox5.Enabled Then
                 WelbeRa.Tempo_K_G_Air_m(k_No, i, 4) = GapThickTextBox5.Text
             End If
 
