@@ -1047,7 +1047,7 @@ Module EpgPfg_C
                 End If
                 WelbeRa.Vl(k_no) = X_Value * Mod_Ela * Thick4 / (12 * (1 - WelbeRa.Po * WelbeRa.Po) * Short4) * 10000 * WelbeRa.G_Tani
             Next k_no
-            If WelbeRa.Input_No = 2 Then WelbeRa.VL_Max(2) = WelbeRa.Vl(4)
+            If WelbeRa.Input_No = 2 Then WelbeRa.VL_Max(2) = WelbeRa.Vl(5)
         End If
     End Sub
 
