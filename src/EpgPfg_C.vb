@@ -768,12 +768,12 @@ Module EpgPfg_C
                                 WelbeRa.disp_SHG_ST(k, Case_No, g_no, Nar_Pitch) = Format$(WelbeRa.SHG_ST_EP(Case_No, g_no, Nar_Pitch, 0) / 1000000.0F, WelbeRa.Format1)
                                 WelbeRa.disp_SHG_SYT(k, Case_No, g_no, Nar_Pitch) = Format$(WelbeRa.SHG_SYT_EP(Case_No, g_no, Nar_Pitch, 0) / 1000000.0F, WelbeRa.Format1)
                             Next g_no
-                            WelbeRa.disp_SHG_DISPT(k, Case_No, 0, Nar_Pitch) = Format$(WelbeRa.SHG_DISPT(Case_No, 0, Nar_Pitch), WelbeRa.Format1)
                         Next t_no
-                        ' The larger of the two layers' deflections is kept in slot 0.
+                        ' The larger of the two layers' deflections is kept in slot 0 and shown.
                         If WelbeRa.SHG_DISPT(Case_No, 0, Nar_Pitch) < WelbeRa.SHG_DISPT(Case_No, 1, Nar_Pitch) Then
                             WelbeRa.SHG_DISPT(Case_No, 0, Nar_Pitch) = WelbeRa.SHG_DISPT(Case_No, 1, Nar_Pitch)
                         End If
+                        WelbeRa.disp_SHG_DISPT(k, Case_No, 0, Nar_Pitch) = Format$(WelbeRa.SHG_DISPT(Case_No, 0, Nar_Pitch), WelbeRa.Format1)
                 End Select
                 ' From here, slot 0 of SHG_PT holds the sum of both layers for display rather than
                 ' layer 0's own load.

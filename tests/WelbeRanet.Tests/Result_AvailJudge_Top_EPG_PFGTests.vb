@@ -50,4 +50,26 @@ Public Class Result_AvailJudge_Top_EPG_PFGTests
                                        End Sub)
     End Sub
 
+    <Fact>
+    Sub AvailJudgeTopEpg_ShowsTheInsulatedPanesLargerLayerDeflection()
+        ' Pane 2 of float 6 + air + tempered 5, 1500 × 1140: under case 0 the thinner inner sheet
+        ' bends beyond the limit, the outer one within it.
+        Result_AvailJudge_TopTests.RunTopLight(Of Result_AvailJudge_Top_EPG_PFG)(
+            Function(c) c.SuppMethod4RadioButton, Function(c) c.CalCont2RadioButton,
+            Sub(gs, pane)
+                EpgPanes(gs, pane)
+                gs.GlassHTextBox.Text = "1140"
+                If pane = 1 Then gs.GlassThickComboBox1.SelectedIndex = 5
+            End Sub,
+            Sub(f)
+                Dim P = Program
+                For c = 0 To 4
+                    For n = 0 To If(c = 0, 2, 0) Step 2
+                        Dim over As Boolean = P.disp_SHG_DISPT(1, c, 0, n) > P.Disp_KY_EPG_PFG(0, 0, 1, 0)
+                        Assert.NotEqual(If(over, "○", "△"), P.disp_K_G_KahiT(1, c, 0, n))
+                    Next
+                Next
+            End Sub, plus:=True)
+    End Sub
+
 End Class
