@@ -775,9 +775,9 @@ Module EpgPfg_C
                         End If
                         WelbeRa.disp_SHG_DISPT(k, Case_No, 0, Nar_Pitch) = Format$(WelbeRa.SHG_DISPT(Case_No, 0, Nar_Pitch), WelbeRa.Format1)
                 End Select
-                ' From here, slot 0 of SHG_PT holds the sum of both layers for display rather than
-                ' layer 0's own load.
-                If WelbeRa.Num_glass(i_no, k) >= 1 Then
+                ' From here, for composition 2, slot 0 of SHG_PT holds the sum of both layers for
+                ' display rather than layer 0's own load.
+                If WelbeRa.K_G_kousei(i_no, k) = 2 Then
                     WelbeRa.SHG_PT(Case_No, 0, Nar_Pitch) = WelbeRa.SHG_PT(Case_No, 0, Nar_Pitch) + WelbeRa.SHG_PT(Case_No, 1, Nar_Pitch)
                     WelbeRa.disp_SHG_PT(k, Case_No, 0, Nar_Pitch) = Format$(WelbeRa.SHG_PT(Case_No, 0, Nar_Pitch), WelbeRa.Format0)
                 End If

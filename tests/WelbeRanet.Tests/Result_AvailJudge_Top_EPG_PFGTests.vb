@@ -72,4 +72,23 @@ Public Class Result_AvailJudge_Top_EPG_PFGTests
             End Sub, plus:=True)
     End Sub
 
+    <Fact>
+    Sub AvailJudgeTopEpg_LaminatedPaneAfterAnInsulatedOne_ShowsItsOwnLoad()
+        ' The same two sheets, insulated in pane 1 and laminated in pane 2, carry the same load.
+        Result_AvailJudge_TopTests.RunTopLight(Of Result_AvailJudge_Top_EPG_PFG)(
+            Function(c) c.SuppMethod4RadioButton, Function(c) c.CalCont2RadioButton,
+            Sub(gs, pane)
+                EpgPanes(gs, 1)
+                If pane = 1 Then gs.GapKind1ComboBox.SelectedIndex = 1
+            End Sub,
+            Sub(f)
+                Dim P = Program
+                For c = 0 To 4
+                    For n = 0 To If(c = 0, 2, 0) Step 2
+                        Assert.Equal(P.disp_SHG_PT(0, c, 0, n), P.disp_SHG_PT(1, c, 0, n))
+                    Next
+                Next
+            End Sub, plus:=True)
+    End Sub
+
 End Class
