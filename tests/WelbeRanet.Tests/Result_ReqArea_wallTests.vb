@@ -29,9 +29,7 @@ Public Class Result_ReqArea_wallTests
 
     <Fact>
     Sub Calculate_ThreePanesWithTwoAirGaps_DrawsNothingRightOfTheGlassTable()
-        ' A three-pane glass with air gaps (A) on both sides is set under ガラス使用可否判定, which
-        ' allows it, copied, and pasted as glass 2 under 使用可能面積.
-        ShowWallResult(Of Result_ReqArea_wall)(0, 2,
+        ShowCopiedGlass({2, 2},
             Sub(f)
                 Assert.Equal(3, RowCount(f, "ca"))
                 For r = 1 To 3
@@ -41,21 +39,45 @@ Public Class Result_ReqArea_wallTests
                 ' The glass table's right border is at x 610 and its three rows span y 320 to 470;
                 ' the section picture starts further right. Text of the second gap or third pane
                 ' there would lie across the border.
-                For Each img As Bitmap In {f.ReqAreaPictureBox.Image, f.ClipPictureBox.Image}
-                    For x = 614 To 700
-                        For y = 322 To 468
-                            Assert.True(img.GetPixel(x, y).R > 128, "ink at " & x & "," & y)
-                        Next
-                    Next
+                AssertNoInk({f.ReqAreaPictureBox.Image, f.ClipPictureBox.Image}, 614, 700, 322, 468)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Calculate_FourPanesWithTwoAirGaps_DrawsNothingRightOfTheGlassTable()
+        ShowCopiedGlass({2, 2, 1},
+            Sub(f)
+                Assert.Equal(3, RowCount(f, "ca"))
+                For r = 1 To 3
+                    Assert.Equal(3, Program.disp_Num_glass(r))
+                    Assert.Equal("A", Program.dispW_G_G_gap(r, 0))
+                    Assert.Equal("A", Program.dispW_G_G_gap(r, 1))
+                    Assert.Equal("L", Program.dispW_G_G_gap(r, 2))
                 Next
-            End Sub, floors:=3,
+                ' The printed page's glass table has its right border at x 434 and its rows span y
+                ' 250 to 346. Panes or gaps drawn on the border would lie across it.
+                AssertNoInk({f.ReqAreaPictureBox.Image, f.ClipPictureBox.Image}, 614, 700, 322, 468)
+                PrintedPages(f, f.PrintToolStripMenuItem, Sub(page) AssertNoInk({page}, 437, 520, 252, 344))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Glass 1 with the given gap kinds (every pane like the first, air widths 12) is set under
+    ''' ガラス使用可否判定, which allows it, copied, and pasted as glass 2 under 使用可能面積.
+    ''' </summary>
+    Private Sub ShowCopiedGlass(gapKinds As Integer(), act As Action(Of Result_ReqArea_wall))
+        ShowWallResult(Of Result_ReqArea_wall)(0, 2, act, floors:=3,
             glass:={Sub(g)
-                        g.KindComboBox2.SelectedIndex = g.KindComboBox1.SelectedIndex
-                        g.KindComboBox3.SelectedIndex = g.KindComboBox1.SelectedIndex
-                        g.GlassThickComboBox2.SelectedIndex = g.GlassThickComboBox1.SelectedIndex
-                        g.GlassThickComboBox3.SelectedIndex = g.GlassThickComboBox1.SelectedIndex
-                        g.GapKind1ComboBox.SelectedIndex = 2
-                        g.GapKind2ComboBox.SelectedIndex = 2
+                        Dim kinds = {g.KindComboBox2, g.KindComboBox3, g.KindComboBox4}
+                        Dim thicks = {g.GlassThickComboBox2, g.GlassThickComboBox3, g.GlassThickComboBox4}
+                        Dim gaps = {g.GapKind1ComboBox, g.GapKind2ComboBox, g.GapKind3ComboBox}
+                        For n = 0 To gapKinds.Length - 1
+                            kinds(n).SelectedIndex = g.KindComboBox1.SelectedIndex
+                            thicks(n).SelectedIndex = g.GlassThickComboBox1.SelectedIndex
+                        Next
+                        For n = 0 To gapKinds.Length - 1
+                            gaps(n).SelectedIndex = gapKinds(n)
+                        Next
                         g.GapThickTextBox1.Text = "12"
                         g.GapThickTextBox2.Text = "12"
                     End Sub},
@@ -68,57 +90,13 @@ Public Class Result_ReqArea_wallTests
                    End Sub)
     End Sub
 
-    <Fact>
-    Sub Calculate_FourPanesWithTwoAirGaps_DrawsNothingRightOfTheGlassTable()
-        ' A four-pane glass with air gaps (A) first and second and an interlayer (L) third is set
-        ' under ガラス使用可否判定, copied, and pasted as glass 2 under 使用可能面積.
-        ShowWallResult(Of Result_ReqArea_wall)(0, 2,
-            Sub(f)
-                Assert.Equal(3, RowCount(f, "ca"))
-                For r = 1 To 3
-                    Assert.Equal(3, Program.disp_Num_glass(r))
-                    Assert.Equal("A", Program.dispW_G_G_gap(r, 0))
-                    Assert.Equal("A", Program.dispW_G_G_gap(r, 1))
-                    Assert.Equal("L", Program.dispW_G_G_gap(r, 2))
+    Private Sub AssertNoInk(images As Image(), x1 As Integer, x2 As Integer, y1 As Integer, y2 As Integer)
+        For Each img As Bitmap In images
+            For x = x1 To x2
+                For y = y1 To y2
+                    Assert.True(img.GetPixel(x, y).R > 128, "ink at " & x & "," & y)
                 Next
-                ' The glass table's right border is at x 610 on the screen and clip copy, and at x
-                ' 434 on the printed page, whose rows span y 250 to 346. Panes or gaps drawn on
-                ' the border would lie across it.
-                For Each img As Bitmap In {f.ReqAreaPictureBox.Image, f.ClipPictureBox.Image}
-                    For x = 614 To 700
-                        For y = 322 To 468
-                            Assert.True(img.GetPixel(x, y).R > 128, "ink at " & x & "," & y)
-                        Next
-                    Next
-                Next
-                PrintedPages(f, f.PrintToolStripMenuItem,
-                             Sub(page)
-                                 For x = 437 To 520
-                                     For y = 252 To 344
-                                         Assert.True(page.GetPixel(x, y).R > 128, "printed ink at " & x & "," & y)
-                                     Next
-                                 Next
-                             End Sub)
-            End Sub, floors:=3,
-            glass:={Sub(g)
-                        g.KindComboBox2.SelectedIndex = g.KindComboBox1.SelectedIndex
-                        g.KindComboBox3.SelectedIndex = g.KindComboBox1.SelectedIndex
-                        g.KindComboBox4.SelectedIndex = g.KindComboBox1.SelectedIndex
-                        g.GlassThickComboBox2.SelectedIndex = g.GlassThickComboBox1.SelectedIndex
-                        g.GlassThickComboBox3.SelectedIndex = g.GlassThickComboBox1.SelectedIndex
-                        g.GlassThickComboBox4.SelectedIndex = g.GlassThickComboBox1.SelectedIndex
-                        g.GapKind1ComboBox.SelectedIndex = 2
-                        g.GapKind2ComboBox.SelectedIndex = 2
-                        g.GapKind3ComboBox.SelectedIndex = 1
-                        g.GapThickTextBox1.Text = "12"
-                        g.GapThickTextBox2.Text = "12"
-                    End Sub},
-            setUp:=Sub(scc)
-                       scc.CopyButton.PerformClick()
-                       scc.GlassSpec11Button.PerformClick()
-                       scc.CalCont1RadioButton.Checked = True
-                       scc.GlassSpec12Button.PerformClick()
-                       scc.CopyOKButton.PerformClick()
-                   End Sub)
+            Next
+        Next
     End Sub
 End Class
