@@ -476,38 +476,37 @@ Partial Public Class Result_AvailJudge_rib_wall
 
             '4枚
             If WelbeRa.disp_Num_glass(i) = 3 Then
-                ' With four panes, an "A" in the first gap sends it to the Col10–Col11 slot. The
-                ' second gap then decides whether the remaining panes spread to Col11–Col18 or
-                ' pack into Col11–Col16.
+                ' Four panes fill the seven slots Col7 to Col14 in order, whatever the gap
+                ' letters: Col14 to Col18 coincide here, so nothing is placed past Col14.
                 If WelbeRa.dispW_G_G_gap(i, 0) = "A" Then
                     g.DrawString(WelbeRa.dispW_G_name2(i, 0, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col7_B1 + Col8_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
                     g.DrawString(WelbeRa.dispW_G_name2(i, 0, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col7_B1 + Col8_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
                     g.DrawString(WelbeRa.dispW_G_NomThick(i, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col7_B1 + Col8_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                    g.DrawString(WelbeRa.dispW_G_G_gap(i, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col10_B1 + Col11_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                    g.DrawString(WelbeRa.dispW_G_G_gap(i, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col8_B1 + Col9_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
                     If WelbeRa.dispW_G_G_gap(i, 1) = "A" Then
-                        g.DrawString(WelbeRa.dispW_G_name2(i, 1, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(i, 1, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_NomThick(i, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_G_gap(i, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col14_B1 + Col15_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(i, 2, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col15_B1 + Col16_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(i, 2, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col15_B1 + Col16_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_NomThick(i, 2), New Font(Font_2ndr, Font_L), Brushes.Black, (Col15_B1 + Col16_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_G_gap(i, 2), New Font(Font_2ndr, Font_L), Brushes.Black, (Col16_B1 + Col17_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(i, 3, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col17_B1 + Col18_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(i, 3, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col17_B1 + Col18_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_NomThick(i, 3), New Font(Font_2ndr, Font_L), Brushes.Black, (Col17_B1 + Col18_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(i, 1, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col9_B1 + Col10_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(i, 1, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col9_B1 + Col10_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_NomThick(i, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col9_B1 + Col10_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_G_gap(i, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col10_B1 + Col11_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(i, 2, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(i, 2, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_NomThick(i, 2), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_G_gap(i, 2), New Font(Font_2ndr, Font_L), Brushes.Black, (Col12_B1 + Col13_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(i, 3, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col13_B1 + Col14_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(i, 3, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col13_B1 + Col14_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_NomThick(i, 3), New Font(Font_2ndr, Font_L), Brushes.Black, (Col13_B1 + Col14_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
                     Else
-                        g.DrawString(WelbeRa.dispW_G_name2(i, 1, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(i, 1, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_NomThick(i, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_G_gap(i, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col12_B1 + Col13_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(i, 2, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col13_B1 + Col14_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(i, 2, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col13_B1 + Col14_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_NomThick(i, 2), New Font(Font_2ndr, Font_L), Brushes.Black, (Col13_B1 + Col14_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_G_gap(i, 2), New Font(Font_2ndr, Font_L), Brushes.Black, (Col14_B1 + Col15_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(i, 3, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col15_B1 + Col16_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(i, 3, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col15_B1 + Col16_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_NomThick(i, 3), New Font(Font_2ndr, Font_L), Brushes.Black, (Col15_B1 + Col16_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(i, 1, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col9_B1 + Col10_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(i, 1, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col9_B1 + Col10_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_NomThick(i, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col9_B1 + Col10_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_G_gap(i, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col10_B1 + Col11_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(i, 2, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(i, 2, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_NomThick(i, 2), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_G_gap(i, 2), New Font(Font_2ndr, Font_L), Brushes.Black, (Col12_B1 + Col13_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(i, 3, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col13_B1 + Col14_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(i, 3, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col13_B1 + Col14_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_NomThick(i, 3), New Font(Font_2ndr, Font_L), Brushes.Black, (Col13_B1 + Col14_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
                     End If
                 Else
                     g.DrawString(WelbeRa.dispW_G_name2(i, 0, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col7_B1 + Col8_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
@@ -518,16 +517,14 @@ Partial Public Class Result_AvailJudge_rib_wall
                     g.DrawString(WelbeRa.dispW_G_name2(i, 1, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col9_B1 + Col10_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
                     g.DrawString(WelbeRa.dispW_G_NomThick(i, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col9_B1 + Col10_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
                     g.DrawString(WelbeRa.dispW_G_G_gap(i, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col10_B1 + Col11_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                    ' Here the first two gaps were already packed, so only the third gap decides
-                    ' whether the last pane lands in Col15–Col16 (after an "A") or in Col13–Col14.
                     If WelbeRa.dispW_G_G_gap(i, 2) = "A" Then
                         g.DrawString(WelbeRa.dispW_G_name2(i, 2, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
                         g.DrawString(WelbeRa.dispW_G_name2(i, 2, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
                         g.DrawString(WelbeRa.dispW_G_NomThick(i, 2), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_G_gap(i, 2), New Font(Font_2ndr, Font_L), Brushes.Black, (Col14_B1 + Col15_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(i, 3, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col15_B1 + Col16_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(i, 3, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col15_B1 + Col16_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_NomThick(i, 3), New Font(Font_2ndr, Font_L), Brushes.Black, (Col15_B1 + Col16_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_G_gap(i, 2), New Font(Font_2ndr, Font_L), Brushes.Black, (Col12_B1 + Col13_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(i, 3, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col13_B1 + Col14_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(i, 3, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col13_B1 + Col14_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_NomThick(i, 3), New Font(Font_2ndr, Font_L), Brushes.Black, (Col13_B1 + Col14_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 + 2 / 3 * Row_H_B1) / 2, stringFormat1)
                     Else
                         g.DrawString(WelbeRa.dispW_G_name2(i, 2, 0), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 2 / 3 * Row_H_B1) / 2, stringFormat1)
                         g.DrawString(WelbeRa.dispW_G_name2(i, 2, 1), New Font(Font_2ndr, Font_L), Brushes.Black, (Col11_B1 + Col12_B1) / 2, (Row3_B1 + (i - 1) * Row_H_B1 + Row3_B1 + i * Row_H_B1 - 0 / 3 * Row_H_B1) / 2, stringFormat1)
