@@ -528,9 +528,8 @@ Partial Public Class Result_AvailJudge_BM_wall
 
             If WelbeRa.disp_Num_glass(iRow) = 3 Then
 
-                ' Four panes follow the same scheme. An "A" in gap 0 sends it to the separator
-                ' column. A further "A" in gap 1 places gap 1 to pane 3 in B_col13 to B_col17;
-                ' otherwise they run in sequence from B_col11 to B_col15.
+                ' Four panes run in sequence from B_col6 to B_col13 whatever the gap letters:
+                ' B_col14 to B_col17 fall on B_col13 here, so nothing is placed past it.
                 If WelbeRa.dispW_G_G_gap(iRow, 0) = "A" Then
 
 
@@ -538,48 +537,48 @@ Partial Public Class Result_AvailJudge_BM_wall
                     g.DrawString(WelbeRa.dispW_G_name2(iRow, 0, 1), New Font(FontName, FontA), Brushes.Black, (B_col6 + B_col7) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 0 * paper_cont_y) / 2), stringFormat1)
                     g.DrawString(WelbeRa.dispW_G_NomThick(iRow, 0), New Font(FontName, FontA), Brushes.Black, (B_col6 + B_col7) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
 
-                    g.DrawString(WelbeRa.dispW_G_G_gap(iRow, 0), New Font(FontName, FontA), Brushes.Black, (B_col9 + B_col10) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
-                    g.DrawString(WelbeRa.dispW_G_G_gapL(iRow, 0), New Font(FontName, FontA), Brushes.Black, (B_col9 + B_col10) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                    g.DrawString(WelbeRa.dispW_G_G_gap(iRow, 0), New Font(FontName, FontA), Brushes.Black, (B_col7 + B_col8) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                    g.DrawString(WelbeRa.dispW_G_G_gapL(iRow, 0), New Font(FontName, FontA), Brushes.Black, (B_col7 + B_col8) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
 
                     If WelbeRa.dispW_G_G_gap(iRow, 1) = "A" Then
 
-                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 1, 0), New Font(FontName, FontA), Brushes.Black, (B_col10 + B_col11) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 1, 1), New Font(FontName, FontA), Brushes.Black, (B_col10 + B_col11) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 0 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_NomThick(iRow, 1), New Font(FontName, FontA), Brushes.Black, (B_col10 + B_col11) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 1, 0), New Font(FontName, FontA), Brushes.Black, (B_col8 + B_col9) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 1, 1), New Font(FontName, FontA), Brushes.Black, (B_col8 + B_col9) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 0 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_NomThick(iRow, 1), New Font(FontName, FontA), Brushes.Black, (B_col8 + B_col9) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
 
-                        g.DrawString(WelbeRa.dispW_G_G_gap(iRow, 1), New Font(FontName, FontA), Brushes.Black, (B_col13 + B_col14) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_G_gapL(iRow, 1), New Font(FontName, FontA), Brushes.Black, (B_col13 + B_col14) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_G_gap(iRow, 1), New Font(FontName, FontA), Brushes.Black, (B_col9 + B_col10) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_G_gapL(iRow, 1), New Font(FontName, FontA), Brushes.Black, (B_col9 + B_col10) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
 
-                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 2, 0), New Font(FontName, FontA), Brushes.Black, (B_col14 + B_col15) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 2, 1), New Font(FontName, FontA), Brushes.Black, (B_col14 + B_col15) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 0 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_NomThick(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col14 + B_col15) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 2, 0), New Font(FontName, FontA), Brushes.Black, (B_col10 + B_col11) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 2, 1), New Font(FontName, FontA), Brushes.Black, (B_col10 + B_col11) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 0 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_NomThick(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col10 + B_col11) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
 
-                        g.DrawString(WelbeRa.dispW_G_G_gap(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col15 + B_col16) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_G_gapL(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col15 + B_col16) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_G_gap(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col11 + B_col12) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_G_gapL(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col11 + B_col12) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
 
-                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 3, 0), New Font(FontName, FontA), Brushes.Black, (B_col16 + B_col17) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 3, 1), New Font(FontName, FontA), Brushes.Black, (B_col16 + B_col17) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 0 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_NomThick(iRow, 3), New Font(FontName, FontA), Brushes.Black, (B_col16 + B_col17) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 3, 0), New Font(FontName, FontA), Brushes.Black, (B_col12 + B_col13) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 3, 1), New Font(FontName, FontA), Brushes.Black, (B_col12 + B_col13) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 0 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_NomThick(iRow, 3), New Font(FontName, FontA), Brushes.Black, (B_col12 + B_col13) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
 
                     Else
 
-                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 1, 0), New Font(FontName, FontA), Brushes.Black, (B_col10 + B_col11) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 1, 1), New Font(FontName, FontA), Brushes.Black, (B_col10 + B_col11) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 0 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_NomThick(iRow, 1), New Font(FontName, FontA), Brushes.Black, (B_col10 + B_col11) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 1, 0), New Font(FontName, FontA), Brushes.Black, (B_col8 + B_col9) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 1, 1), New Font(FontName, FontA), Brushes.Black, (B_col8 + B_col9) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 0 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_NomThick(iRow, 1), New Font(FontName, FontA), Brushes.Black, (B_col8 + B_col9) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
 
-                        g.DrawString(WelbeRa.dispW_G_G_gap(iRow, 1), New Font(FontName, FontA), Brushes.Black, (B_col11 + B_col12) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_G_gapL(iRow, 1), New Font(FontName, FontA), Brushes.Black, (B_col11 + B_col12) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_G_gap(iRow, 1), New Font(FontName, FontA), Brushes.Black, (B_col9 + B_col10) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_G_gapL(iRow, 1), New Font(FontName, FontA), Brushes.Black, (B_col9 + B_col10) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
 
-                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 2, 0), New Font(FontName, FontA), Brushes.Black, (B_col12 + B_col13) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 2, 1), New Font(FontName, FontA), Brushes.Black, (B_col12 + B_col13) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 0 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_NomThick(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col12 + B_col13) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 2, 0), New Font(FontName, FontA), Brushes.Black, (B_col10 + B_col11) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 2, 1), New Font(FontName, FontA), Brushes.Black, (B_col10 + B_col11) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 0 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_NomThick(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col10 + B_col11) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
 
-                        g.DrawString(WelbeRa.dispW_G_G_gap(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col13 + B_col14) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_G_gapL(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col13 + B_col14) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_G_gap(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col11 + B_col12) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_G_gapL(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col11 + B_col12) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
 
-                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 3, 0), New Font(FontName, FontA), Brushes.Black, (B_col14 + B_col15) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 3, 1), New Font(FontName, FontA), Brushes.Black, (B_col14 + B_col15) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 0 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_NomThick(iRow, 3), New Font(FontName, FontA), Brushes.Black, (B_col14 + B_col15) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 3, 0), New Font(FontName, FontA), Brushes.Black, (B_col12 + B_col13) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 3, 1), New Font(FontName, FontA), Brushes.Black, (B_col12 + B_col13) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 0 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_NomThick(iRow, 3), New Font(FontName, FontA), Brushes.Black, (B_col12 + B_col13) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
 
                     End If
 
@@ -600,20 +599,19 @@ Partial Public Class Result_AvailJudge_BM_wall
                     g.DrawString(WelbeRa.dispW_G_G_gapL(iRow, 1), New Font(FontName, FontA), Brushes.Black, (B_col9 + B_col10) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
 
                     ' Here gap 0 was not "A", so panes 0 and 1 and gaps 0 and 1 are packed
-                    ' into B_col6–B_col10. An "A" in gap 2 then sends it to B_col13–14 and
-                    ' pane 3 to B_col14–15; otherwise they follow at B_col11–13.
+                    ' into B_col6–B_col10, and gap 2 and pane 3 follow at B_col11–13.
                     If WelbeRa.dispW_G_G_gap(iRow, 2) = "A" Then
 
                         g.DrawString(WelbeRa.dispW_G_name2(iRow, 2, 0), New Font(FontName, FontA), Brushes.Black, (B_col10 + B_col11) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
                         g.DrawString(WelbeRa.dispW_G_name2(iRow, 2, 1), New Font(FontName, FontA), Brushes.Black, (B_col10 + B_col11) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 0 * paper_cont_y) / 2), stringFormat1)
                         g.DrawString(WelbeRa.dispW_G_NomThick(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col10 + B_col11) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
 
-                        g.DrawString(WelbeRa.dispW_G_G_gap(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col13 + B_col14) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_G_gapL(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col13 + B_col14) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_G_gap(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col11 + B_col12) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_G_gapL(iRow, 2), New Font(FontName, FontA), Brushes.Black, (B_col11 + B_col12) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
 
-                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 3, 0), New Font(FontName, FontA), Brushes.Black, (B_col14 + B_col15) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 3, 1), New Font(FontName, FontA), Brushes.Black, (B_col14 + B_col15) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 0 * paper_cont_y) / 2), stringFormat1)
-                        g.DrawString(WelbeRa.dispW_G_NomThick(iRow, 3), New Font(FontName, FontA), Brushes.Black, (B_col14 + B_col15) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 3, 0), New Font(FontName, FontA), Brushes.Black, (B_col12 + B_col13) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 2 / 3 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_name2(iRow, 3, 1), New Font(FontName, FontA), Brushes.Black, (B_col12 + B_col13) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y - 0 * paper_cont_y) / 2), stringFormat1)
+                        g.DrawString(WelbeRa.dispW_G_NomThick(iRow, 3), New Font(FontName, FontA), Brushes.Black, (B_col12 + B_col13) / 2, CSng((B_row3 + (iRow - 1) * paper_cont_y + B_row3 + iRow * paper_cont_y + 2 / 3 * paper_cont_y) / 2), stringFormat1)
 
                     Else
 
