@@ -22,18 +22,7 @@ Public Class Result_AvailJudge_BM_wallTests
 
     <Fact>
     Sub FourPanesWithAirGaps_StayInsideTheGlassTable()
-        ' Two floors, panes float 3 ×4 with gaps L-A-A and A-A-L: rows 1 to 4, each laid out pane,
-        ' gap, pane, gap, pane, gap, pane between the glass table's rules, none on its right rule.
-        ShowWallResult(Of Result_AvailJudge_BM_wall)(7, 2,
-            Sub(f)
-                Assert.Equal(4, RowCount(f, "cj"))
-                ' Screen and clipboard copy: rows of 50 from y 320; printed page 1: rows of 32 from y 249.8.
-                Assert.Equal(0, InkRightOfTable(CType(f.AvailJudgePictureBox.Image, Bitmap), 323, 517))
-                Assert.Equal(0, InkRightOfTable(CType(f.ClipPictureBox.Image, Bitmap), 323, 517))
-                Dim printedInk = -1
-                PrintedPages(f, f.PrintToolStripMenuItem, Sub(page) printedInk = InkRightOfTable(page, 252, 376))
-                Assert.Equal(0, printedInk)
-            End Sub, floors:=2, glass:={Wall_pane({2, 2, 2, 2}, {1, 2, 2}), Wall_pane({2, 2, 2, 2}, {2, 2, 1})})
+        FourPanesStayInsideTheGlassTable(Of Result_AvailJudge_BM_wall)(7, Function(f) {f.AvailJudgePictureBox, f.ClipPictureBox, f.PrintToolStripMenuItem})
     End Sub
 
     ''' <summary>

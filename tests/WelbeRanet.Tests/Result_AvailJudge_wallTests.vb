@@ -40,23 +40,32 @@ Friend Module AvailJudgeWallRun
         Next
         Return ink
     End Function
+
+    ''' <summary>
+    ''' Two floors, panes float 3 ×4 with gaps L-A-A and A-A-L under the given support: rows 1 to 4,
+    ''' each laid out pane, gap, pane, gap, pane, gap, pane between the table's rules. parts gives the
+    ''' report picture, the clipboard copy and the print command. Screen and clipboard copy: rows of
+    ''' 50 from y 320; printed page 1: rows of 32 from y 249.8.
+    ''' </summary>
+    Sub FourPanesStayInsideTheGlassTable(Of T As Form)(suppMethod As Integer, parts As Func(Of T, Object()))
+        ShowWallResult(Of T)(suppMethod, 2,
+            Sub(f)
+                Dim p = parts(f)
+                Assert.Equal(4, RowCount(f, "cj"))
+                Assert.Equal(0, InkRightOfTable(CType(p(0).Image, Bitmap), 323, 517))
+                Assert.Equal(0, InkRightOfTable(CType(p(1).Image, Bitmap), 323, 517))
+                Dim printedInk = -1
+                PrintedPages(f, p(2), Sub(page) printedInk = InkRightOfTable(page, 252, 376))
+                Assert.Equal(0, printedInk)
+            End Sub, floors:=2, glass:={Wall_pane({2, 2, 2, 2}, {1, 2, 2}), Wall_pane({2, 2, 2, 2}, {2, 2, 1})})
+    End Sub
 End Module
 
 Public Class Result_AvailJudge_wallTests
     <Fact>
     Sub FourPanesWithAirThirdGap_StayInsideTheGlassTable()
-        ' 3辺支持, two floors, panes float 3 ×4 with gaps L-A-A and A-A-L: rows 1 to 4, each
-        ' laid out pane, gap, pane, gap, pane, gap, pane between the table's rules.
-        ShowWallResult(Of Result_AvailJudge_wall)(1, 2,
-            Sub(f)
-                Assert.Equal(4, RowCount(f, "cj"))
-                ' Screen and clipboard copy: rows of 50 from y 320; printed page 1: rows of 32 from y 249.8.
-                Assert.Equal(0, InkRightOfTable(CType(f.AvailJudgePictureBox.Image, Bitmap), 323, 517))
-                Assert.Equal(0, InkRightOfTable(CType(f.ClipPictureBox.Image, Bitmap), 323, 517))
-                Dim printedInk = -1
-                PrintedPages(f, f.PrintToolStripMenuItem, Sub(page) printedInk = InkRightOfTable(page, 252, 376))
-                Assert.Equal(0, printedInk)
-            End Sub, floors:=2, glass:={Wall_pane({2, 2, 2, 2}, {1, 2, 2}), Wall_pane({2, 2, 2, 2}, {2, 2, 1})})
+        ' 3辺支持.
+        FourPanesStayInsideTheGlassTable(Of Result_AvailJudge_wall)(1, Function(f) {f.AvailJudgePictureBox, f.ClipPictureBox, f.PrintToolStripMenuItem})
     End Sub
 
     <Fact>
