@@ -6,6 +6,17 @@ Public Class Result_AvailJudge_Top_EPG_PFGTests
         gs.SupTypeComboBox.SelectedIndex = 0
     End Sub
 
+    ''' <summary>Pane 2 is marked ○ in a case only where its shown deflection is within the limit.</summary>
+    Shared Sub MarksFollowTheShownDeflection(f As Result_AvailJudge_Top_EPG_PFG)
+        Dim P = Program
+        For c = 0 To 4
+            For n = 0 To If(c = 0, 2, 0) Step 2
+                Dim over As Boolean = P.disp_SHG_DISPT(1, c, 0, n) > P.Disp_KY_EPG_PFG(0, 0, 1, 0)
+                Assert.NotEqual(If(over, "○", "△"), P.disp_K_G_KahiT(1, c, 0, n))
+            Next
+        Next
+    End Sub
+
     <Fact>
     Sub AvailJudgeTopEpg_ShowsEachPanesCasesAsCalculated()
         Result_AvailJudge_TopTests.RunTopLight(Of Result_AvailJudge_Top_EPG_PFG)(
@@ -36,15 +47,7 @@ Public Class Result_AvailJudge_Top_EPG_PFGTests
                 EpgPanes(gs, pane)
                 gs.GlassHTextBox.Text = "3000"
             End Sub,
-            Sub(f)
-                Dim P = Program
-                For c = 0 To 4
-                    For n = 0 To If(c = 0, 2, 0) Step 2
-                        Dim over As Boolean = P.disp_SHG_DISPT(1, c, 0, n) > P.Disp_KY_EPG_PFG(0, 0, 1, 0)
-                        Assert.NotEqual(If(over, "○", "△"), P.disp_K_G_KahiT(1, c, 0, n))
-                    Next
-                Next
-            End Sub, plus:=True, snow:=Sub(s)
+            AddressOf MarksFollowTheShownDeflection, plus:=True, snow:=Sub(s)
                                            s.SetsndInpRadioButton.Checked = True
                                            s.calcsndTextBox.Text = "0"
                                        End Sub)
@@ -61,15 +64,7 @@ Public Class Result_AvailJudge_Top_EPG_PFGTests
                 gs.GlassHTextBox.Text = "1140"
                 If pane = 1 Then gs.GlassThickComboBox1.SelectedIndex = 5
             End Sub,
-            Sub(f)
-                Dim P = Program
-                For c = 0 To 4
-                    For n = 0 To If(c = 0, 2, 0) Step 2
-                        Dim over As Boolean = P.disp_SHG_DISPT(1, c, 0, n) > P.Disp_KY_EPG_PFG(0, 0, 1, 0)
-                        Assert.NotEqual(If(over, "○", "△"), P.disp_K_G_KahiT(1, c, 0, n))
-                    Next
-                Next
-            End Sub, plus:=True)
+            AddressOf MarksFollowTheShownDeflection, plus:=True)
     End Sub
 
     <Fact>
