@@ -36,26 +36,27 @@ Public Class Result_ReqArea_wallTests
                     Assert.Equal("A", Program.dispW_G_G_gap(r, 0))
                     Assert.Equal("A", Program.dispW_G_G_gap(r, 1))
                 Next
-                ' The glass table's right border is at x 610 and its three rows span y 320 to 470;
-                ' the section picture starts further right. Text of the second gap or third pane
-                ' there would lie across the border.
+                ' The glass table's right border is at x 610 and its three rows span y 320 to 470
+                ' (x 434 and y 250 to 346 on the printed page); the section picture starts further
+                ' right. Text of the second gap or third pane there would lie across the border.
                 AssertNoInk({f.ReqAreaPictureBox.Image, f.ClipPictureBox.Image}, 614, 700, 322, 468)
+                PrintedPages(f, f.PrintToolStripMenuItem, Sub(page) AssertNoInk({page}, 437, 520, 252, 344))
             End Sub)
     End Sub
 
-    <Fact>
-    Sub Calculate_FourPanesWithTwoAirGaps_DrawsNothingRightOfTheGlassTable()
-        ShowCopiedGlass({2, 2, 1},
+    <Theory>
+    <InlineData(2, 2, 1)>
+    <InlineData(2, 1, 2)>
+    <InlineData(1, 2, 2)>
+    Sub Calculate_FourPanesWithAirGaps_DrawsNothingRightOfTheGlassTable(gap1 As Integer, gap2 As Integer, gap3 As Integer)
+        ShowCopiedGlass({gap1, gap2, gap3},
             Sub(f)
                 Assert.Equal(3, RowCount(f, "ca"))
                 For r = 1 To 3
                     Assert.Equal(3, Program.disp_Num_glass(r))
-                    Assert.Equal("A", Program.dispW_G_G_gap(r, 0))
-                    Assert.Equal("A", Program.dispW_G_G_gap(r, 1))
-                    Assert.Equal("L", Program.dispW_G_G_gap(r, 2))
+                    Assert.Equal({gap1, gap2, gap3}.Select(Function(g) If(g = 2, "A", "L")), Enumerable.Range(0, 3).Select(Function(n) Program.dispW_G_G_gap(r, n)))
                 Next
-                ' The printed page's glass table has its right border at x 434 and its rows span y
-                ' 250 to 346. Panes or gaps drawn on the border would lie across it.
+                ' The same places as for three panes: panes or gaps on the border would lie across it.
                 AssertNoInk({f.ReqAreaPictureBox.Image, f.ClipPictureBox.Image}, 614, 700, 322, 468)
                 PrintedPages(f, f.PrintToolStripMenuItem, Sub(page) AssertNoInk({page}, 437, 520, 252, 344))
             End Sub)
@@ -75,11 +76,13 @@ Public Class Result_ReqArea_wallTests
                             kinds(n).SelectedIndex = g.KindComboBox1.SelectedIndex
                             thicks(n).SelectedIndex = g.GlassThickComboBox1.SelectedIndex
                         Next
+                        Dim widths = {g.GapThickTextBox1, g.GapThickTextBox2, g.GapThickTextBox3}
                         For n = 0 To gapKinds.Length - 1
                             gaps(n).SelectedIndex = gapKinds(n)
                         Next
-                        g.GapThickTextBox1.Text = "12"
-                        g.GapThickTextBox2.Text = "12"
+                        For n = 0 To gapKinds.Length - 1
+                            If gapKinds(n) = 2 Then widths(n).Text = "12"
+                        Next
                     End Sub},
             setUp:=Sub(scc)
                        scc.CopyButton.PerformClick()
